@@ -1,0 +1,246 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmTipoProcesso
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+    'Requerido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido pelo Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Ribbon = New Syncfusion.Windows.Forms.Tools.RibbonControlAdv()
+        Me.btSair = New System.Windows.Forms.Button()
+        Me.btAnular = New System.Windows.Forms.Button()
+        Me.btCancelar = New System.Windows.Forms.Button()
+        Me.BtConfirmar = New System.Windows.Forms.Button()
+        Me.Painel = New Syncfusion.Windows.Forms.Tools.GradientPanel()
+        Me.cb_ProcessoAuto = New System.Windows.Forms.CheckBox()
+        Me.bt_Lista = New Syncfusion.Windows.Forms.ButtonAdv()
+        Me.tb_Nome = New Syncfusion.Windows.Forms.Tools.TextBoxExt()
+        Me.tb_Codigo = New Syncfusion.Windows.Forms.Tools.TextBoxExt()
+        Me.lb_Nome = New System.Windows.Forms.Label()
+        Me.Lb_Codigo = New System.Windows.Forms.Label()
+        CType(Me.Ribbon, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Painel, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Painel.SuspendLayout()
+        CType(Me.tb_Nome, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tb_Codigo, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Ribbon
+        '
+        Me.Ribbon.CaptionFont = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Ribbon.Font = New System.Drawing.Font("Segoe UI", 8.25!)
+        Me.Ribbon.Location = New System.Drawing.Point(1, 0)
+        Me.Ribbon.MenuButtonFont = New System.Drawing.Font("Segoe UI", 8.25!)
+        Me.Ribbon.MenuButtonText = ""
+        Me.Ribbon.MenuButtonWidth = 56
+        Me.Ribbon.MenuColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(114, Byte), Integer), CType(CType(198, Byte), Integer))
+        Me.Ribbon.Name = "Ribbon"
+        Me.Ribbon.OfficeColorScheme = Syncfusion.Windows.Forms.Tools.ToolStripEx.ColorScheme.Silver
+        '
+        '
+        '
+        Me.Ribbon.OfficeMenu.Name = "OfficeMenu"
+        Me.Ribbon.OfficeMenu.ShowItemToolTips = True
+        Me.Ribbon.OfficeMenu.Size = New System.Drawing.Size(12, 65)
+        Me.Ribbon.QuickPanelImageLayout = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.Ribbon.RibbonHeaderImage = Syncfusion.Windows.Forms.Tools.RibbonHeaderImage.None
+        Me.Ribbon.RibbonStyle = Syncfusion.Windows.Forms.Tools.RibbonStyle.Office2016
+        Me.Ribbon.SelectedTab = Nothing
+        Me.Ribbon.ShowRibbonDisplayOptionButton = False
+        Me.Ribbon.Size = New System.Drawing.Size(528, 35)
+        Me.Ribbon.SystemText.QuickAccessDialogDropDownName = "Start menu"
+        Me.Ribbon.SystemText.RenameDisplayLabelText = "&Display Name:"
+        Me.Ribbon.TabIndex = 0
+        Me.Ribbon.Text = "RibbonControlAdv1"
+        Me.Ribbon.TitleColor = System.Drawing.Color.Black
+        '
+        'btSair
+        '
+        Me.btSair.CausesValidation = False
+        Me.btSair.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btSair.Location = New System.Drawing.Point(348, 185)
+        Me.btSair.Name = "btSair"
+        Me.btSair.Size = New System.Drawing.Size(75, 23)
+        Me.btSair.TabIndex = 5
+        Me.btSair.Text = "&Sair"
+        Me.btSair.UseVisualStyleBackColor = True
+        '
+        'btAnular
+        '
+        Me.btAnular.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btAnular.Location = New System.Drawing.Point(258, 185)
+        Me.btAnular.Name = "btAnular"
+        Me.btAnular.Size = New System.Drawing.Size(75, 23)
+        Me.btAnular.TabIndex = 4
+        Me.btAnular.Text = "&Anular"
+        Me.btAnular.UseVisualStyleBackColor = True
+        '
+        'btCancelar
+        '
+        Me.btCancelar.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btCancelar.Location = New System.Drawing.Point(177, 185)
+        Me.btCancelar.Name = "btCancelar"
+        Me.btCancelar.Size = New System.Drawing.Size(75, 23)
+        Me.btCancelar.TabIndex = 3
+        Me.btCancelar.Text = "Ca&ncelar"
+        Me.btCancelar.UseVisualStyleBackColor = True
+        '
+        'BtConfirmar
+        '
+        Me.BtConfirmar.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.BtConfirmar.Location = New System.Drawing.Point(96, 185)
+        Me.BtConfirmar.Name = "BtConfirmar"
+        Me.BtConfirmar.Size = New System.Drawing.Size(75, 23)
+        Me.BtConfirmar.TabIndex = 2
+        Me.BtConfirmar.Text = "&Confirmar"
+        Me.BtConfirmar.UseVisualStyleBackColor = True
+        '
+        'Painel
+        '
+        Me.Painel.BackColor = System.Drawing.Color.White
+        Me.Painel.Border3DStyle = System.Windows.Forms.Border3DStyle.Flat
+        Me.Painel.BorderColor = System.Drawing.Color.Transparent
+        Me.Painel.BorderSingle = System.Windows.Forms.ButtonBorderStyle.None
+        Me.Painel.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.Painel.Controls.Add(Me.cb_ProcessoAuto)
+        Me.Painel.Controls.Add(Me.bt_Lista)
+        Me.Painel.Controls.Add(Me.tb_Nome)
+        Me.Painel.Controls.Add(Me.tb_Codigo)
+        Me.Painel.Controls.Add(Me.lb_Nome)
+        Me.Painel.Controls.Add(Me.Lb_Codigo)
+        Me.Painel.Location = New System.Drawing.Point(10, 53)
+        Me.Painel.Name = "Painel"
+        Me.Painel.Size = New System.Drawing.Size(512, 104)
+        Me.Painel.TabIndex = 0
+        '
+        'cb_ProcessoAuto
+        '
+        Me.cb_ProcessoAuto.AutoSize = True
+        Me.cb_ProcessoAuto.Location = New System.Drawing.Point(100, 70)
+        Me.cb_ProcessoAuto.Name = "cb_ProcessoAuto"
+        Me.cb_ProcessoAuto.Size = New System.Drawing.Size(123, 17)
+        Me.cb_ProcessoAuto.TabIndex = 7
+        Me.cb_ProcessoAuto.Text = "Processo Automóvel"
+        Me.cb_ProcessoAuto.UseVisualStyleBackColor = True
+        '
+        'bt_Lista
+        '
+        Me.bt_Lista.BeforeTouchSize = New System.Drawing.Size(23, 23)
+        Me.bt_Lista.CausesValidation = False
+        Me.bt_Lista.IsBackStageButton = False
+        Me.bt_Lista.Location = New System.Drawing.Point(185, 17)
+        Me.bt_Lista.Name = "bt_Lista"
+        Me.bt_Lista.Size = New System.Drawing.Size(23, 23)
+        Me.bt_Lista.TabIndex = 6
+        Me.bt_Lista.TabStop = False
+        Me.bt_Lista.Text = "..."
+        '
+        'tb_Nome
+        '
+        Me.tb_Nome.AcceptsReturn = True
+        Me.tb_Nome.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.tb_Nome.BeforeTouchSize = New System.Drawing.Size(78, 20)
+        Me.tb_Nome.Border3DStyle = System.Windows.Forms.Border3DStyle.Flat
+        Me.tb_Nome.BorderColor = System.Drawing.Color.FromArgb(CType(CType(197, Byte), Integer), CType(CType(197, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.tb_Nome.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tb_Nome.ForeColor = System.Drawing.Color.FromArgb(CType(CType(68, Byte), Integer), CType(CType(68, Byte), Integer), CType(CType(68, Byte), Integer))
+        Me.tb_Nome.Location = New System.Drawing.Point(100, 43)
+        Me.tb_Nome.MaxLength = 50
+        Me.tb_Nome.Metrocolor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(212, Byte), Integer))
+        Me.tb_Nome.Name = "tb_Nome"
+        Me.tb_Nome.Size = New System.Drawing.Size(409, 20)
+        Me.tb_Nome.Style = Syncfusion.Windows.Forms.Tools.TextBoxExt.theme.Office2016Black
+        Me.tb_Nome.TabIndex = 1
+        Me.tb_Nome.UseBorderColorOnFocus = True
+        '
+        'tb_Codigo
+        '
+        Me.tb_Codigo.AcceptsReturn = True
+        Me.tb_Codigo.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.tb_Codigo.BeforeTouchSize = New System.Drawing.Size(78, 20)
+        Me.tb_Codigo.Border3DStyle = System.Windows.Forms.Border3DStyle.Flat
+        Me.tb_Codigo.BorderColor = System.Drawing.Color.FromArgb(CType(CType(197, Byte), Integer), CType(CType(197, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.tb_Codigo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.tb_Codigo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(68, Byte), Integer), CType(CType(68, Byte), Integer), CType(CType(68, Byte), Integer))
+        Me.tb_Codigo.Location = New System.Drawing.Point(100, 17)
+        Me.tb_Codigo.MaxLength = 10
+        Me.tb_Codigo.Metrocolor = System.Drawing.Color.FromArgb(CType(CType(209, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(212, Byte), Integer))
+        Me.tb_Codigo.Name = "tb_Codigo"
+        Me.tb_Codigo.Size = New System.Drawing.Size(78, 20)
+        Me.tb_Codigo.Style = Syncfusion.Windows.Forms.Tools.TextBoxExt.theme.Office2016Black
+        Me.tb_Codigo.TabIndex = 0
+        Me.tb_Codigo.UseBorderColorOnFocus = True
+        '
+        'lb_Nome
+        '
+        Me.lb_Nome.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lb_Nome.Location = New System.Drawing.Point(26, 44)
+        Me.lb_Nome.Name = "lb_Nome"
+        Me.lb_Nome.Size = New System.Drawing.Size(57, 19)
+        Me.lb_Nome.TabIndex = 1
+        Me.lb_Nome.Text = "Nome"
+        '
+        'Lb_Codigo
+        '
+        Me.Lb_Codigo.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Lb_Codigo.Location = New System.Drawing.Point(26, 18)
+        Me.Lb_Codigo.Name = "Lb_Codigo"
+        Me.Lb_Codigo.Size = New System.Drawing.Size(57, 19)
+        Me.Lb_Codigo.TabIndex = 0
+        Me.Lb_Codigo.Text = "Código"
+        '
+        'FrmTipoProcesso
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(526, 229)
+        Me.Controls.Add(Me.Painel)
+        Me.Controls.Add(Me.btSair)
+        Me.Controls.Add(Me.btAnular)
+        Me.Controls.Add(Me.btCancelar)
+        Me.Controls.Add(Me.BtConfirmar)
+        Me.Controls.Add(Me.Ribbon)
+        Me.Name = "FrmTipoProcesso"
+        Me.Padding = New System.Windows.Forms.Padding(1, 0, 1, 1)
+        Me.ShowApplicationIcon = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Form2"
+        CType(Me.Ribbon, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Painel, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Painel.ResumeLayout(False)
+        Me.Painel.PerformLayout()
+        CType(Me.tb_Nome, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.tb_Codigo, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Ribbon As Syncfusion.Windows.Forms.Tools.RibbonControlAdv
+    Friend WithEvents btSair As System.Windows.Forms.Button
+    Friend WithEvents btAnular As System.Windows.Forms.Button
+    Friend WithEvents btCancelar As System.Windows.Forms.Button
+    Friend WithEvents BtConfirmar As System.Windows.Forms.Button
+    Friend WithEvents Painel As Syncfusion.Windows.Forms.Tools.GradientPanel
+    Friend WithEvents bt_Lista As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents tb_Nome As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents tb_Codigo As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents lb_Nome As System.Windows.Forms.Label
+    Friend WithEvents Lb_Codigo As System.Windows.Forms.Label
+    Friend WithEvents cb_ProcessoAuto As System.Windows.Forms.CheckBox
+End Class

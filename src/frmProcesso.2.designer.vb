@@ -1,0 +1,52 @@
+Partial Class frmProcesso
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+    Friend WithEvents Ribbon As Syncfusion.Windows.Forms.Tools.RibbonControlAdv
+    Friend WithEvents ToolStripTabItem1 As Syncfusion.Windows.Forms.Tools.ToolStripTabItem
+    Friend WithEvents Painel As Syncfusion.Windows.Forms.Tools.GradientPanel
+    Friend WithEvents bt_Lista_Processos As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents tb_Agente As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents lb_Numero As System.Windows.Forms.Label
+    Friend WithEvents Lb_Setor As System.Windows.Forms.Label
+    Friend WithEvents btSair As System.Windows.Forms.Button
+    Friend WithEvents btAnular As System.Windows.Forms.Button
+    Friend WithEvents btCancelar As System.Windows.Forms.Button
+    Friend WithEvents BtConfirmar As System.Windows.Forms.Button
+    Friend WithEvents cb_Setor As Syncfusion.Windows.Forms.Tools.ComboBoxAdv
+    Friend WithEvents lb_DataAbertura As System.Windows.Forms.Label
+    Friend WithEvents dt_DataAbertura As Syncfusion.WinForms.Input.SfDateTimeEdit
+    Friend WithEvents bt_Lista_Agente As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_Agente As System.Windows.Forms.Label
+    Friend WithEvents desc_Agente As System.Windows.Forms.Label
+    Friend WithEvents desc_fia2 As System.Windows.Forms.Label
+    Friend WithEvents bt_Lista_Fiador2 As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_fia2 As System.Windows.Forms.Label
+    Friend WithEvents tb_Fia2 As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents desc_Fia1 As System.Windows.Forms.Label
+    Friend WithEvents bt_Lista_Fiador1 As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_Fia1 As System.Windows.Forms.Label
+    Friend WithEvents tb_Fia1 As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents desc_Titular3 As System.Windows.Forms.Label
+    Friend WithEvents bt_Lista_Titular3 As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_Tit3 As System.Windows.Forms.Label
+    Friend WithEvents tb_Titular_3 As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents desc_Titular2 As System.Windows.Forms.Label
+    Friend WithEvents bt_Lista_Titular2 As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_Tit2 As System.Windows.Forms.Label
+    Friend WithEvents tb_Titular_2 As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents desc_Titular1 As System.Windows.Forms.Label
+    Friend WithEvents bt_Lista_Titular1 As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_Tit1 As System.Windows.Forms.Label
+    Friend WithEvents tb_Titular_1 As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents desc_Comercial As System.Windows.Forms.Label
+    Friend WithEvents bt_Lista_Comercial As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents lb_Comercial As System.Windows.Forms.Label
+    Friend WithEvents tb_Comercial As Syncfusion.Windows.Forms.Tools.TextBoxExt
+    Friend WithEvents TabControl As Syncfusion.Windows.Forms.Tools.TabControlAdv
+    Friend WithEvents Resumo As Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Friend WithEvents TabPage_Financiamento As Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Friend WithEvents TabPage_Documentos As Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Friend WithEvents TabPage_Custos As Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Friend WithEvents gr_Pedidos As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl
+    Friend WithEvents gr_Documentos As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl
+End Class

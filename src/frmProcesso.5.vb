@@ -1,0 +1,324 @@
+Imports GestaoCreditos.RotinasBase
+Imports Syncfusion.Windows.Forms.Tools
+Imports Syncfusion.Grouping
+Imports Syncfusion.Windows.Forms
+Imports System.ComponentModel
+
+Partial Public Class frmProcesso
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+    Private Sub lista_preponente(iQual As Integer)
+        Dim oFrm As New Cl_Listas, strProponentes As String, iResult As Integer
+
+        strProponentes = oFrm.Proponentes(False)
+
+        ' In Visual Basic a Nothing string compares as empty, so both an empty and a Nothing
+        ' result only return focus to the field.
+        If strProponentes > "" Then
+            ' Values 1 to 3 are the holders and 4 to 5 the guarantors. Any other value selects
+            ' nothing.
+            Select Case iQual
+                Case 1
+                    tb_Titular_1.Text = strProponentes.ToString
+                    tb_Titular_1.Select()
+                Case 2
+                    tb_Titular_2.Text = strProponentes.ToString
+                    tb_Titular_2.Select()
+                Case 3
+                    tb_Titular_3.Text = strProponentes.ToString
+                    tb_Titular_3.Select()
+                Case 4
+                    tb_Fia1.Text = strProponentes.ToString
+                    tb_Fia1.Select()
+                Case 5
+                    tb_Fia2.Text = strProponentes.ToString
+                    tb_Fia2.Select()
+            End Select
+            ' TAB moves focus on from the filled field, so its leave and validation events run as
+            ' if the user had typed it.
+            SendKeys.Send("{TAB}")
+        Else
+            Select Case iQual
+                Case 1
+                    tb_Titular_1.Select()
+                Case 2
+                    tb_Titular_2.Select()
+                Case 3
+                    tb_Titular_3.Select()
+                Case 4
+                    tb_Fia1.Select()
+                Case 5
+                    tb_Fia2.Select()
+            End Select
+
+        End If
+    End Sub
+
+    Private Sub mtb_Matricula_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+        ' Only clears the cancel flag while leaving the form. Otherwise e.Cancel is left as it
+        ' was.
+        If myQueroSair Then
+            e.Cancel = False
+        End If
+    End Sub
+
+    Private Sub Painel_Paint(sender As Object, e As PaintEventArgs) Handles Painel.Paint
+
+    End Sub
+
+    Private Sub PedeDocumentos(dt As DataTable)
+        Dim myDOc As String, dr As DataRow
+        Dim mstrPedido As String
+
+        mstrPedido = String.Empty
+
+        ' A null or False flag means the document has not been requested. Each such row is added
+        ' as one paragraph and flagged True here, before the e-mail call.
+        For Each dr In dt.Rows
+            If IsDBNull(dr("Pedido Enviado")) = True Then
+                mstrPedido &= "<p>" & dr("Documento") & " - " & dr("Observações") & "</p>"
+                dr("Pedido Enviado") = True
+            ElseIf dr("Pedido Enviado") = False Then
+                mstrPedido &= "<p>" & dr("Documento") & " - " & dr("Observações") & "</p>"
+                dr("Pedido Enviado") = True
+            End If
+        Next
+
+        Dim mymail As New cl_email
+        ' The recipient is looked up from the first holder's NIF. The reference is the sector text
+        ' and process number joined by "/".
+        If mymail.eMail_Enviar(oProc.eMailPessoal_Get(tb_Titular_1.Text.ToString), "", desc_Titular1.Text.ToString, cb_Setor.Text.ToString & "/" & tb_numero.Text, mstrPedido, 2, "Solicitação de Documentos") Then
+            MsgBox("eMail enviado com suceso !", vbOKOnly + vbInformation, "")
+        Else
+            MsgBox("Não foi possivel enviar o email!", vbOKOnly + vbCritical, "Envio de email")
+        End If
+
+    End Sub
+
+    Private Function PodeGravar() As Boolean
+        '   variaveis de maberto
+        Dim myDt As DataTable,
+            dr As DataRow
+        Dim myDtDocumentos As DataTable
+        Dim SelectProduct As String
+        Dim SelectVendedor As String
+        Dim mybol As Boolean = False
+        Dim mybol3 As Boolean = False
+
+        ' A saved process is never below Aberto.
+        If myEstado < cl_Processo.sitProc.Aberto Then
+            myEstado = cl_Processo.sitProc.Aberto
+        End If
+
+        '   verifica anomalias no encerramento do processo
+        If Me.rsMode <> rsTipo.NewRecord Then
+            If TransformaEmInteiro(myEstado) > dtProc.Rows(0).Item("Estado") Then
+                If dtProc.Rows(0).Item("Estado") = 30 Then
+
+                End If
+                ' Contracts are issued only on a forward move into this state, and only before the
+                ' process row is written.
+                If myEstado = cl_Processo.sitProc.Envio_de_contracto_para_assinatura Then
+                    If MsgBox("Deseja proceder a emissão dos documentos para assinar ?", vbQuestion + vbYesNo, "") = MsgBoxResult.Yes Then
+                        EmissaoDeContratos()
+                    End If
+                End If
+            End If
+
+            ' Each date/user pair is stamped only when the state changes into that state, so
+            ' saving again in the same state keeps the first stamp. The comparison reads the
+            ' stored Estado, which is why this chain must run before it is overwritten below.
+            If myEstado = cl_Processo.sitProc.Aprovação_condicional And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("dtAprovCondicional") = Now.Date
+                dtProc.Rows(0).Item("userAprovCondicional") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Aprovado And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("DataAprovacao") = Now.Date
+                dtProc.Rows(0).Item("UserAprovacao") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Suspenso And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("DataSuspensao") = Now.Date
+                dtProc.Rows(0).Item("UserSuspenso") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Envio_de_contracto_para_assinatura And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("dtEnvioAssinatura") = Now.Date
+                dtProc.Rows(0).Item("UserDtEnvioAssinatura") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Envio_Do_processo_a_financeira And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("dtEnvioFinanceira") = Now.Date
+                dtProc.Rows(0).Item("userDtEnvioFinanceira") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Recepção_Do_pagamento And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("DataFinanciamento") = Now.Date
+                dtProc.Rows(0).Item("dtRecPagamento") = Now.Date
+                dtProc.Rows(0).Item("userdtRecPagamento") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Processo_concluido And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("dtConclusao") = Now.Date
+                dtProc.Rows(0).Item("userdtConclusao") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Processo_recusado And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("dtRecusa") = Now.Date
+                dtProc.Rows(0).Item("userRecusa") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Processo_anulado And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("Anulado") = True
+                dtProc.Rows(0).Item("DataAnulacao") = Now.Date
+                dtProc.Rows(0).Item("UserAnulacao") = mySession.User_Id
+            ElseIf myEstado = cl_Processo.sitProc.Desistencia_do_cliente And myEstado <> dtProc.Rows(0).Item("Estado") Then
+                dtProc.Rows(0).Item("dtDesCliente") = Now.Date
+                dtProc.Rows(0).Item("userDesCliente") = mySession.User_Id
+            End If
+
+            ' Estado is replaced only here, after every comparison against the previous value has
+            ' been made.
+            dtProc.Rows(0).Item("Estado") = TransformaEmInteiro(myEstado)
+            dtProc.Rows(0).Item("Data") = dt_DataAbertura.Value
+            dtProc.Rows(0).Item("CodVen") = tb_Comercial.Text.ToString
+            dtProc.Rows(0).Item("Angariador_Id") = tb_Angariador.Text.ToString
+            dtProc.Rows(0).Item("CodAgente") = tb_Agente.Text.ToString
+            dtProc.Rows(0).Item("TipoProcesso") = cb_Processo.SelectedValue()
+            dtProc.Rows(0).Item("Seguros_Id") = cb_seguro.SelectedValue
+            dtProc.Rows(0).Item("Nif") = tb_Titular_1.Text.ToString
+            dtProc.Rows(0).Item("Nif2") = tb_Titular_2.Text.ToString
+            dtProc.Rows(0).Item("Nif3") = tb_Titular_3.Text.ToString
+            dtProc.Rows(0).Item("NifFiador") = tb_Fia1.Text.ToString
+            dtProc.Rows(0).Item("Nif2Fiador") = tb_Fia2.Text.ToString
+            dtProc.Rows(0).Item("Marca") = tb_Marca.Text.ToString
+            dtProc.Rows(0).Item("ModeloCarro") = tb_Modelo.Text.ToString
+            dtProc.Rows(0).Item("Matricula") = mtb_Matricula.Text.ToString
+            dtProc.Rows(0).Item("NumChassis") = tb_numerochassis.Text.ToString
+            dtProc.Rows(0).Item("Cilindrada") = TransformaEmInteiro(tb_cilindrada.Text.ToString)
+            dtProc.Rows(0).Item("Potencia") = TransformaEmInteiro(tb_Potencia.Text.ToString)
+            dtProc.Rows(0).Item("TipoCombustivel_Id") = cb_tipoCombunstivel.SelectedValue()
+            dtProc.Rows(0).Item("valor") = tb_ValorPvp.DecimalValue
+            dtProc.Rows(0).Item("Ano") = tb_ano.Text
+            dtProc.Rows(0).Item("EntradaInicial") = tb_EntradaInicial.DecimalValue
+            dtProc.Rows(0).Item("ValorCredito") = tb_valorCredito.DecimalValue
+            dtProc.Rows(0).Item("NumeroMeses") = TransformaEmInteiro(tb_numeroMeses.Text.ToString)
+            dtProc.Rows(0).Item("mensalidade") = tb_Mensalidade.DecimalValue
+            dtProc.Rows(0).Item("Subvencao") = tb_subvencao.DecimalValue
+            dtProc.Rows(0).Item("Observacoes") = tb_Observacoes.Text.ToString
+            dtProc.Rows(0).Item("Cp_valDes") = ctb_Servico.DecimalValue
+            dtProc.Rows(0).Item("cp_ValIva") = ctb_Iva.DecimalValue
+            dtProc.Rows(0).Item("Cp_Cheque") = tb_NumeroCheque.Text.ToString
+            dtProc.Rows(0).Item("Cp_Banco") = tb_Banco.Text.ToString
+            ' Financing result fields are saved only for state codes 31 to 100.
+            If dtProc.Rows(0).Item("Estado") > 30 And dtProc.Rows(0).Item("Estado") < 101 Then
+                dtProc.Rows(0).Item("DataFim") = dt_DataFimProcesso.Value
+                dtProc.Rows(0).Item("CodFinanceira") = tb_NumeroProcessoFinanceira.Text.ToString
+                dtProc.Rows(0).Item("CondicaoAprovacao") = tb_CondicaoAprovacao.Text
+                dtProc.Rows(0).Item("PedidoSeleccionado") = tb_PedidoAprovado.Text.ToString
+                dtProc.Rows(0).Item("tabComAgente") = tb_ComissaoAgente.IntegerValue
+            End If
+
+            ' One column holds both reasons: the refusal text when refused, otherwise the
+            ' withdrawal text.
+            If myEstado = cl_Processo.sitProc.Processo_recusado Then
+                dtProc.Rows(0).Item("MotRecusa") = tb_MotivoRecusa.Text
+            Else
+                dtProc.Rows(0).Item("MotRecusa") = tb_MotivoDesistencia.Text
+            End If
+        End If
+
+        ' This runs for new records too, and after the payment branch, so a value in dtRecMapa
+        ' takes precedence over today's date for DataFinanciamento.
+        If dtRecMapa.Value IsNot Nothing Then dtProc.Rows(0).Item("DataFinanciamento") = dtRecMapa.Value
+
+        dtProc.Rows(0).Item("QuemAlterou") = mySession.User_Id
+        dtProc.Rows(0).Item("DataAlteracao") = Now()
+
+        '********* Actualiza Pedidos Financiamento.
+        myDt = gr_Pedidos.DataSource
+        ' Reading fields of a deleted DataRow throws, so deleted requests are skipped. They keep
+        ' their Deleted state for the write.
+        For Each dr In myDt.Rows
+            If dr.rowState <> DataRowState.Deleted Then
+                dr.Item("Sector_Id") = TransformaEmInteiro(cb_Setor.SelectedValue.ToString)
+                ' CType throws if tb_numero does not hold an integer.
+                dr.Item("NumeroProcesso") = CType(tb_numero.Text, Integer)
+                If IsDBNull(dr("Motivo Recusa")) Then
+                    dr("Motivo Recusa") = ""
+                End If
+                ' An approved request must have a response date, an entry value, and a nonzero
+                ' credit, term and instalment. Entrada may be zero but not null. One failing row
+                ' is enough to block the save.
+                If TransformaEmBoolean(dr.Item("Aprovado")) = True Then
+                    If IsDBNull(dr.Item("Dt.Resposta")) Then mybol = True
+                    If TransformaEmDouble(dr.Item("Vl.Crédito")) = 0 Then mybol = True
+                    If IsDBNull(dr.Item("Entrada")) Then mybol = True
+                    If TransformaEmDouble(dr.Item("Meses")) = 0 Then mybol = True
+                    If TransformaEmDouble(dr.Item("Mensalidade")) = 0 Then mybol = True
+                End If
+            End If
+        Next
+
+        ' Returns before anything is written. The row edits made above remain in memory.
+        If mybol Then
+            MostraErro(118, 2)
+            PodeGravar = False
+            Exit Function
+        End If
+
+        myDtDocumentos = gr_Documentos.DataSource
+
+        For Each dr In myDtDocumentos.Rows
+            dr.Item("Sector_Id") = TransformaEmInteiro(cb_Setor.SelectedValue.ToString)
+            dr.Item("NumeroProcesso") = CType(tb_numero.Text, Integer)
+            '   detectou algum documento pendente
+            If IsDBNull(dr("Pedido Enviado")) = True Then
+                mybol3 = True
+            ElseIf dr("Pedido Enviado") = False Then
+                mybol3 = True
+            End If
+        Next
+
+        If mybol3 Then
+            ' DefaultButton2 makes No the answer to Enter.
+            If MsgBox("Existem pedidos de documentos que não foram enviados." & vbCrLf & "Deseja envia-los agora ?", vbYesNo + MsgBoxStyle.DefaultButton2 + vbQuestion, "Gestão de Créditos") = vbYes Then
+                ' Sending marks the rows as sent in myDtDocumentos, which is written later, so the
+                ' flags are persisted with the process.
+                PedeDocumentos(myDtDocumentos)
+            End If
+        End If
+
+        '   verifica se falta alguma comissao
+        If myEstado = cl_Processo.sitProc.Recepção_Do_pagamento And cb_Processo.Text <> "PES" Then
+            ' The commission is registered once. A nonzero stored reference means it already
+            ' exists. Convert.ToInt32 throws if tb_PedidoAprovado is empty or not numeric.
+            If TransformaEmInteiro(dtProc.Rows(0).Item("comissaoFinanceira_reg")) = 0 Then
+                dtProc.Rows(0).Item("comissaoFinanceira_reg") = GravaComissoes(Convert.ToInt32(tb_PedidoAprovado.Text.ToString))
+            End If
+        End If
+
+        '   escreve o processo original.
+        If oProc.Escrever(dtProc) Then
+
+            '  grava os pedidos de financiamento
+            oProc.PedidosFinanciamento_Escrever(myDt)
+            '   actualiza a lista de documentos do processo
+            oProc.PedDocumentos_Escrever(myDtDocumentos)
+
+            ' The NIF links are rebuilt from the form fields, not from dtProc.
+            oProc.GravaNifProcesso(TransformaEmInteiro(cb_Setor.SelectedValue), TransformaEmInteiro(tb_numero.Text), tb_Titular_1.Text.ToString, tb_Titular_2.Text.ToString, tb_Titular_3.Text.ToString, tb_Fia1.Text.ToString, tb_Fia2.Text.ToString)
+
+            '   Actualiza custos
+            EscreverCustos()
+
+            '   grava Log
+            Dim myLog As New cl_Logs()
+            If rsMode = rsTipo.NewRecord Then
+                myLog.Log_inserir("Processo adicionado - " & tb_numero.Text.ToString)
+            Else
+                myLog.Log_inserir("Processo alterado - " & tb_numero.Text.ToString)
+            End If
+            myLog = Nothing
+
+            ' The brand and model are added to the lookup lists only after the process row is
+            ' written.
+            Dim myObj As New cl_Marcas()
+            myObj.Add(tb_Marca.Text)
+            Dim myObj2 As New cl_Modelos
+            myObj2.add(tb_Marca.Text, tb_Modelo.Text)
+
+        End If
+
+        ' Reached whether or not Escrever succeeded. Only the check on approved requests returns
+        ' False.
+        Return True
+
+    End Function
+
+End Class
