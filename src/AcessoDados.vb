@@ -13,12 +13,71 @@ Public Class AcessoDados
         my_DataSetName = "NomeDataSet"
     End Sub
 
+    Private my_ConectionString As String = String.Empty
+
+    ''' <summary>
+    ''' The connection used by every call; callers that leave it empty use the session's.
+    ''' </summary>
+    Public Property ConectionString As String
+        Get
+            If my_ConectionString = "" Then Return mySession.ConnectionString
+            Return my_ConectionString
+        End Get
+        Set(value As String)
+            my_ConectionString = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Runs every statement in one transaction: all of them are kept, or none when one fails.
+    ''' </summary>
+    Public Function ExecutaSqlEmTransacao(ByVal lSql As List(Of String)) As Boolean
+        Using cn As SqlConnection = New SqlConnection(ConectionString)
+            cn.Open()
+            Dim tr As SqlTransaction = cn.BeginTransaction()
+            Try
+                For Each sSql As String In lSql
+                    Using cmd As SqlCommand = New SqlCommand(sSql, cn, tr)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
+                tr.Commit()
+                Return True
+            Catch ex As Exception
+                tr.Rollback()
+                Return False
+            End Try
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Stores the picture file as the logo of application iAplicacao, replacing the one before.
+    ''' </summary>
+    Public Function Logotipo_Add(ByVal sFicheiro As String, ByVal iAplicacao As Integer) As Boolean
+        Try
+            Using cn As SqlConnection = New SqlConnection(ConectionString)
+                cn.Open()
+                Using cmd As SqlCommand = New SqlCommand("DELETE FROM isi_Logotipo WHERE Aplicacao = @Aplicacao", cn)
+                    cmd.Parameters.AddWithValue("@Aplicacao", iAplicacao)
+                    cmd.ExecuteNonQuery()
+                    cmd.CommandText = "INSERT INTO isi_Logotipo (Aplicacao, Logotipo) VALUES (@Aplicacao, @Logotipo)"
+                    cmd.Parameters.AddWithValue("@Logotipo", IO.File.ReadAllBytes(sFicheiro))
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, "Logotipo")
+            Return False
+        End Try
+    End Function
+
     Public Function DataTable_Get(ByRef sSql As String) As DataTable
         Dim oDataTable As Object = New DataTable
 
         Try
 
-            Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(mySession.ConnectionString.ToString())
+            Dim cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(ConectionString)
             cn.Open()
             Using da As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter(sSql.ToString(), cn)
                 da.Fill(oDataTable)
@@ -44,7 +103,7 @@ Public Class AcessoDados
 
         ' Cria uma SqlConnection para se conectar ao bando de dados SQL Server
         ' com a cadeia de caracteres connectionString.
-        Dim cn As SqlConnection = New SqlConnection(mySession.ConnectionString.ToString())
+        Dim cn As SqlConnection = New SqlConnection(ConectionString)
 
         Try
             cn.Open()
@@ -111,7 +170,7 @@ Public Class AcessoDados
     ''' </summary>
     Public Function ExecutaSql(ByRef sSql As String) As Boolean
         Try
-            Using cn As SqlConnection = New SqlConnection(mySession.ConnectionString.ToString())
+            Using cn As SqlConnection = New SqlConnection(ConectionString)
                 Using cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSql)
                     cmd.Connection = cn
                     cn.Open()
@@ -151,7 +210,7 @@ Public Class AcessoDados
         Dim sMaquina As String = My.Computer.Name
 
         Try
-            Using cn As SqlConnection = New SqlConnection(mySession.ConnectionString.ToString())
+            Using cn As SqlConnection = New SqlConnection(ConectionString)
                 Using cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSql)
                     cmd.Parameters.AddWithValue("@CodigoUtil", sCodigoUtil)
                     cmd.Parameters.AddWithValue("@Accao", sAccaoTratada)
@@ -190,7 +249,7 @@ Public Class AcessoDados
 
         Try
 
-            Using cn As SqlConnection = New SqlConnection(mySession.ConnectionString.ToString())
+            Using cn As SqlConnection = New SqlConnection(ConectionString)
                 cn.Open()
                 Using da As SqlClient.SqlDataAdapter = New SqlClient.SqlDataAdapter(sSql, cn)
                     da.Fill(dt_Dados)

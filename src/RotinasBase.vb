@@ -123,7 +123,7 @@ Module RotinasBase
         Else
             ' Parts are not zero-padded: month 3, day 5, 9:07:03 gives '…-3-5 9:7:3'. Style 102
             ' reads the date part as year, month, day, whatever the server language.
-            sqlFD = "Convert(DateTime, '" & Year(oIn) & "-" & Month(oIn) & "-" & Day(oIn) & " " & Hour(oIn) & ":" & Minute(oIn) & ":" & Second(oIn) & "', 102)"
+            sqlFD = "Convert(DateTime, '" & Year(oIn) & "-" & Month(oIn) & "-" & DateAndTime.Day(oIn) & " " & Hour(oIn) & ":" & Minute(oIn) & ":" & Second(oIn) & "', 102)"
         End If
 
         Return sqlFD

@@ -309,6 +309,15 @@ Public Class FrmMain
         _frmCon.Show()
     End Sub
 
+    Private Sub AlertasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlertasToolStripMenuItem.Click
+        Dim _painelAlertas = New frmPainelAlertas
+        _painelAlertas.MdiParent = Me
+        _painelAlertas.Show()
+    End Sub
+    Private Sub SQLServerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SQLServerToolStripMenuItem.Click
+        Dim _frmSql As New frmSqlServer
+        _frmSql.ShowDialog(Me)
+    End Sub
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
