@@ -38,48 +38,8 @@ Public Class cl_Paineis
         Throw New NotImplementedException()
     End Function
 End Class
-Public Class cl_Comissoes
-    Public Function Comissoes_Empresa_Ler(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Comissoes_Agente_Ler(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Comissoes_Comerciais_ler(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Comissoes_Empresa_Gravar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Comissoes_Agente_Gravar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Comissoes_Comerciais_Gravar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function MovimentosFinanceiros_Adicionar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Financeiras_Validar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Agentes_Validar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-    Public Function Comerciais_Validar(ParamArray a() As Object) As Object
-        Throw New NotImplementedException()
-    End Function
-End Class
 Public Class frmArquivoDigital : Inherits Form
     Public iNumeroSector As Integer, iNumeroProcesso As Integer, sPontoVenda As String
-End Class
-Public Class frmContasCorrentes : Inherits Form
-    Public Enum tipo
-        Financeiras
-        Agentes
-        Comerciais
-    End Enum
-    Public ccTipo As tipo, myParent As FrmMain
 End Class
 Public Class frmCodPostal : Inherits Form : End Class
 Public Class frmConfiguracoes : Inherits Form : End Class
