@@ -76,6 +76,7 @@ Public Class Session
                 r = New Result With {.ErrText = ex.Message, .ErrNumber = 50000}
             End Try
             If r Is Nothing Then Continue For
+            If r.ErrText IsNot Nothing Then Console.Error.WriteLine("error " & r.ErrNumber & ": " & r.ErrText & " in: " & Sql.Emit(st).Trim())
             res.Add(r)
             If r.ErrText IsNot Nothing Then Exit For
         Next
@@ -310,7 +311,6 @@ Public Module Engine
         Fn(db, "datepart", Function(a) DatePart(CStr(a(0)), a(1)))
         Fn(db, "dateadd", AddressOf DateAdd)
         Fn(db, "datediff", AddressOf DateDiff)
-        Fn(db, "isnull", Function(a) If(IsNull(a(0)), a(1), a(0)))
         Fn(db, "len", Function(a) If(IsNull(a(0)), DBNull.Value, CObj(CLng(ToStr(a(0)).TrimEnd(" "c).Length))))
         Fn(db, "tds_convert", AddressOf Convert)
         Fn(db, "like", AddressOf LikeFn)

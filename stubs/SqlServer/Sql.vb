@@ -197,8 +197,10 @@ Public Module Sql
         i = 0
         While i < t.Count
             Dim x = t(i)
-            If x.Kind = K.Word AndAlso i + 1 < t.Count AndAlso t(i + 1).Text = "(" Then
+            If x.Kind = K.Word AndAlso x.Up <> "TOP" AndAlso i + 1 < t.Count AndAlso t(i + 1).Text = "(" Then
                 Select Case x.Up
+                    Case "ISNULL"
+                        x.Text = "coalesce"
                     Case "CONVERT"
                         Dim j = i + 2, d = 0, sb As New StringBuilder
                         While j < t.Count AndAlso Not (d = 0 AndAlso t(j).Text = ",")

@@ -124,7 +124,8 @@ Public Class TdsConnection
                 Send(w.M.ToArray(), &H4)
             Loop
         Catch ex As IOException
-        Catch ex As SocketException
+        Catch ex As Exception
+            Console.Error.WriteLine("connection " & _spid & ": " & ex.Message)
         Finally
             If _session IsNot Nothing Then _session.Dispose()
             _client.Close()
@@ -327,7 +328,8 @@ Public Class TdsConnection
             w.U32(0)
             Dim flags = If(c.Nullable, 1, 0) Or If(c.Identity, &H10, 0) Or If(c.BaseTable IsNot Nothing, &HC, 0)
             w.U16(flags)
-            Dim max = c.Size < 0
+            Dim max = c.Size < 0, fixedType = TdsConnection.FixedType(c)
+            If fixedType <> 0 Then w.B(fixedType) : w.BStr(c.Name) : Continue For
             Select Case c.Type
                 Case "bit" : w.B(&H68) : w.B(1)
                 Case "tinyint" : w.B(&H26) : w.B(1)
@@ -371,8 +373,32 @@ Public Class TdsConnection
         w.EndLen(s)
     End Sub
 
+    ''' <summary>A NOT NULL column of a fixed-size type goes as that type (INT4, BIT, DATETIME...), its values without a length.</summary>
+    Private Shared Function FixedType(c As Column) As Integer
+        If c.Nullable Then Return 0
+        Select Case c.Type
+            Case "bit" : Return &H32
+            Case "tinyint" : Return &H30
+            Case "smallint" : Return &H34
+            Case "int" : Return &H38
+            Case "bigint" : Return &H7F
+            Case "real" : Return &H3B
+            Case "float" : Return &H3E
+            Case "money" : Return &H3C
+            Case "smallmoney" : Return &H7A
+            Case "datetime" : Return &H3D
+        End Select
+        Return 0
+    End Function
+
     Private Shared Sub WriteValue(w As TokenWriter, c As Column, v As Object)
         Dim max = c.Size < 0
+        If FixedType(c) <> 0 Then
+            Dim t As New TokenWriter
+            WriteValue(t, New Column With {.Type = c.Type}, If(IsNull(v), 0L, v))
+            w.Bytes(t.M.ToArray().Skip(1).ToArray())
+            Return
+        End If
         If IsNull(v) Then
             If c.Type = "nvarchar" OrElse c.Type = "varbinary" Then
                 If max Then w.U64(-1) Else w.U16(&HFFFF)

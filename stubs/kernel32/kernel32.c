@@ -1,38 +1,19 @@
 /* Stand-in for the two Windows profile (.ini) functions of kernel32.dll that cl_Geral declares
  * (GetPrivateProfileStringW, WritePrivateProfileStringW), for Mono on Linux, where no kernel32
  * exists. Built by gcc into libkernel32.so beside GestaoCreditos.exe.
- * Under Mono, with "Declare Unicode", the input strings arrive as UTF-16 while the ByVal String
- * buffer for the result is passed and read back as UTF-8 bytes; paths arrive with backslashes. */
+ * Under Mono the strings of these "Declare Unicode" functions (ByVal String, marshalled as VB
+ * by-ref strings) arrive, and the result buffer is read back, as UTF-8 bytes; paths arrive with
+ * backslashes. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
 #include <strings.h>
-#include <stdint.h>
 
-/* UTF-16 (NUL-terminated) to a new UTF-8 string. */
-static char *utf8(const uint16_t *w)
+/* A new copy of the path with the Windows separators turned into '/'. */
+static char *path(const char *w)
 {
-    size_t n = 0, i, o = 0;
-    char *s;
-    if (!w) return NULL;
-    while (w[n]) n++;
-    s = malloc(n * 3 + 1);
-    for (i = 0; i < n; i++) {
-        unsigned c = w[i];
-        if (c >= 0xD800 && c < 0xDC00 && i + 1 < n) c = 0x10000 + ((c - 0xD800) << 10) + (w[++i] - 0xDC00);
-        if (c < 0x80) s[o++] = (char)c;
-        else if (c < 0x800) { s[o++] = 0xC0 | (c >> 6); s[o++] = 0x80 | (c & 0x3F); }
-        else if (c < 0x10000) { s[o++] = 0xE0 | (c >> 12); s[o++] = 0x80 | ((c >> 6) & 0x3F); s[o++] = 0x80 | (c & 0x3F); }
-        else { s[o++] = 0xF0 | (c >> 18); s[o++] = 0x80 | ((c >> 12) & 0x3F); s[o++] = 0x80 | ((c >> 6) & 0x3F); s[o++] = 0x80 | (c & 0x3F); }
-    }
-    s[o] = 0;
-    return s;
-}
-
-static char *path(const uint16_t *w)
-{
-    char *p = utf8(w), *c;
-    for (c = p; c && *c; c++) if (*c == '\\') *c = '/';
+    char *p = strdup(w), *c;
+    for (c = p; *c; c++) if (*c == '\\') *c = '/';
     return p;
 }
 
@@ -89,11 +70,11 @@ static const char *find(const char *buf, const char *sect, const char *key, cons
     return found;
 }
 
-int GetPrivateProfileStringW(const uint16_t *app, const uint16_t *key, const uint16_t *def,
-                             char *ret, int size, const uint16_t *file)
+int GetPrivateProfileStringW(const char *app, const char *key, const char *def,
+                             char *ret, int size, const char *file)
 {
-    char *a = utf8(app), *k = utf8(key), *d = utf8(def), *f = path(file), *buf = slurp(f);
-    const char *end, *line = find(buf, a, k, &end);
+    char *f = path(file), *buf = slurp(f);
+    const char *end, *line = find(buf, app, key, &end);
     char val[4096] = "";
     int n = 0, i;
     if (line) {
@@ -102,43 +83,42 @@ int GetPrivateProfileStringW(const uint16_t *app, const uint16_t *key, const uin
         char tmp[4096];
         snprintf(tmp, sizeof tmp, "%.*s", (int)(len < sizeof tmp ? len : sizeof tmp - 1), line);
         snprintf(val, sizeof val, "%s", trim(strchr(tmp, '=') + 1));
-    } else if (d) {
-        snprintf(val, sizeof val, "%s", d);
+    } else if (def) {
+        snprintf(val, sizeof val, "%s", def);
     }
     if (size > 0) {
         snprintf(ret, size, "%s", val);
         /* The count is of characters, as the caller takes Left$ of the decoded string. */
         for (i = 0; ret[i]; i++) if ((ret[i] & 0xC0) != 0x80) n++;
     }
-    free(a); free(k); free(d); free(f); free(buf);
+    free(f); free(buf);
     return n;
 }
 
-int WritePrivateProfileStringW(const uint16_t *app, const uint16_t *key, const uint16_t *value,
-                               const uint16_t *file)
+int WritePrivateProfileStringW(const char *app, const char *key, const char *value, const char *file)
 {
-    char *a = utf8(app), *k = utf8(key), *v = utf8(value), *f = path(file), *buf = slurp(f);
-    const char *end, *line = find(buf, a, k, &end);
+    char *f = path(file), *buf = slurp(f);
+    const char *end, *line = find(buf, app, key, &end);
     FILE *o = fopen(f, "wb");
     int ok = o != NULL;
     if (o) {
         if (line) {                       /* replace the line */
             const char *nl = strchr(line, '\n');
             fwrite(buf, 1, line - buf, o);
-            if (v) fprintf(o, "%s=%s\n", k, v);
+            if (value) fprintf(o, "%s=%s\n", key, value);
             if (nl) fputs(nl + 1, o);
         } else if (end) {                 /* add the key at the end of its section */
             fwrite(buf, 1, end - buf, o);
             if (end > buf && end[-1] != '\n') fputc('\n', o);
-            if (v) fprintf(o, "%s=%s\n", k, v);
+            if (value) fprintf(o, "%s=%s\n", key, value);
             fputs(end, o);
         } else {                          /* add the section */
             fputs(buf, o);
             if (*buf && buf[strlen(buf) - 1] != '\n') fputc('\n', o);
-            if (v) fprintf(o, "[%s]\n%s=%s\n", a, k, v);
+            if (value) fprintf(o, "[%s]\n%s=%s\n", app, key, value);
         }
         fclose(o);
     }
-    free(a); free(k); free(v); free(f); free(buf);
+    free(f); free(buf);
     return ok;
 }

@@ -41,13 +41,14 @@ Public Module Ui
             Arranca()
         End SyncLock
         Dim erro As Exception = Nothing
-        myControlo.Invoke(New MethodInvoker(Sub()
-                                                Try
-                                                    acao()
-                                                Catch ex As Exception
-                                                    erro = ex
-                                                End Try
-                                            End Sub))
+        Dim r = myControlo.BeginInvoke(New MethodInvoker(Sub()
+                                                             Try
+                                                                 acao()
+                                                             Catch ex As Exception
+                                                                 erro = ex
+                                                             End Try
+                                                         End Sub))
+        If Not r.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("A janela não respondeu: " & String.Join(" | ", Mensagens))
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub
 
@@ -75,6 +76,28 @@ Public Module Ui
             Return Mensagens(Mensagens.Count - 1)
         End SyncLock
     End Function
+
+    ''' <summary>A double-click on a grid row, as the user makes it (TableControlCellDoubleClick).</summary>
+    Public Sub DuploClique(ByVal grelha As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl, ByVal iLinha As Integer)
+        grelha.Table.CurrentRecord = grelha.Table.Records(iLinha)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(grelha.TableControl, New Object() {New DataGridViewCellEventArgs(0, iLinha)})
+    End Sub
+
+    ''' <summary>The next pick window (Lista) chooses the row whose first column is sCodigo; Nothing closes it.</summary>
+    Public Sub EscolheNaLista(ByVal sCodigo As String)
+        Dialogos.Enqueue(Sub(f)
+                             Dim g = DirectCast(f, FrmGrelha).Grid
+                             Dim dt = DirectCast(g.DataSource, DataTable)
+                             For i = 0 To g.Table.Records.Count - 1
+                                 If sCodigo IsNot Nothing AndAlso g.Table.Records(i).GetValue(dt.Columns(0).ColumnName).ToString() = sCodigo Then
+                                     DuploClique(g, i)
+                                     Exit Sub
+                                 End If
+                             Next
+                             f.Close()
+                         End Sub)
+    End Sub
 
     Private Sub Vigia(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
