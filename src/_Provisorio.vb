@@ -82,12 +82,6 @@ Public Class frmContasCorrentes : Inherits Form
     Public ccTipo As tipo, myParent As FrmMain
 End Class
 Public Class frmCodPostal : Inherits Form : End Class
-Public Class frmConfiguracoes : Inherits Form : End Class
-Public Class frmATR : Inherits Form : End Class
-Public Class FrmComerciais : Inherits Form : End Class
-Public Class FrmFinanceiras : Inherits Form : End Class
-Public Class frmConsultaLog : Inherits Form : End Class
-Public Class frmAjuda : Inherits Form : End Class
 Partial Class frmProcesso
     Private Sub preparaEcran()
         Throw New NotImplementedException()

@@ -663,7 +663,7 @@ Public Class FrmMain
     ''' The help form gets no MdiParent, so it opens as a separate top-level window, and each click
     ''' opens another one.
     ''' </summary>
-    Private Sub HelpMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenu.Click
+    Private Sub HelpMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchToolStripMenuItem.Click, AboutToolStripMenuItem.Click
         Dim f = New frmAjuda
 
         f.Show()

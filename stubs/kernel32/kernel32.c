@@ -15,6 +15,7 @@ static char *utf8(const uint16_t *w)
     size_t n = 0, i, o = 0;
     char *s;
     if (!w) return NULL;
+    if (((const unsigned char *)w)[0] && ((const unsigned char *)w)[1]) return strdup((const char *)w);
     while (w[n]) n++;
     s = malloc(n * 3 + 1);
     for (i = 0; i < n; i++) {
