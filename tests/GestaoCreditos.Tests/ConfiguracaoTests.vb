@@ -112,7 +112,7 @@ Public Class ConfiguracaoTests
                    f.bt_AddObjectivos.PerformClick()
                    f.BtConfirmar.PerformClick()
                End Sub)
-        Assert.Equal(750D, Programa.Valor("SELECT Valor FROM isi_objectivos WHERE Tipo = 1 AND Codigo = 'CT1' AND Mes = 3"))
+        Assert.Equal(750D, Convert.ToDecimal(Programa.Valor("SELECT Valor FROM isi_objectivos WHERE Tipo = 1 AND Codigo = 'CT1' AND Mes = 3"), Globalization.CultureInfo.InvariantCulture))
         Assert.Equal(1, Conta("SELECT COUNT(*) FROM isi_objectivos WHERE Tipo = 1 AND Codigo = 'CT1'"))
         Assert.Equal(0, Ui.Run(Function() New cl_Comerciais().Lista(False).Select("Código = 'CT1'").Length))
 
