@@ -42,12 +42,6 @@ Public Class frmArquivoDigital : Inherits Form
     Public iNumeroSector As Integer, iNumeroProcesso As Integer, sPontoVenda As String
 End Class
 Public Class frmCodPostal : Inherits Form : End Class
-Public Class frmConfiguracoes : Inherits Form : End Class
-Public Class frmATR : Inherits Form : End Class
-Public Class FrmComerciais : Inherits Form : End Class
-Public Class FrmFinanceiras : Inherits Form : End Class
-Public Class frmConsultaLog : Inherits Form : End Class
-Public Class frmAjuda : Inherits Form : End Class
 Partial Class frmProcesso
     Private Sub preparaEcran()
         Throw New NotImplementedException()
