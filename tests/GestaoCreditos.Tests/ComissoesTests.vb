@@ -4,10 +4,25 @@
 ''' </summary>
 <Collection("Programa")>
 Public Class ComissoesTests
+    Implements IDisposable
 
     Private Shared iProposta As Integer = 500
+    Private ReadOnly myJanelas As New List(Of FrmMain)
 
     Public Sub New(p As Programa)
+    End Sub
+
+    ''' <summary>Leaves as the user does (Sair), so no code box left invalid holds the focus later.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub()
+                   For Each m In myJanelas
+                       For Each c In m.MdiChildren
+                           Dim b = c.Controls.Find("btSair", True).FirstOrDefault()
+                           If b IsNot Nothing Then DirectCast(b, Button).PerformClick()
+                       Next
+                       m.Close()
+                   Next
+               End Sub)
     End Sub
 
     Private Shared Sub Sql(ByVal sSql As String)
@@ -39,9 +54,10 @@ Public Class ComissoesTests
     End Sub
 
     ''' <summary>Clicks the menu item of a new FrmMain and returns the window it opened.</summary>
-    Private Shared Function Menu(ByVal item As Func(Of FrmMain, ToolStripMenuItem)) As Form
+    Private Function Menu(ByVal item As Func(Of FrmMain, ToolStripMenuItem)) As Form
         Return Ui.Run(Function()
                           Dim m As New FrmMain
+                          myJanelas.Add(m)
                           m.Show()
                           item(m).PerformClick()
                           Return m.ActiveMdiChild
