@@ -93,26 +93,3 @@ Partial Class frmProcesso
         Throw New NotImplementedException()
     End Sub
 End Class
-Namespace Global.Geral
-    Public Class Mail
-        Public PercursoFicheiroConfiguracao As String
-        Public Sub Configurar()
-            Throw New NotImplementedException()
-        End Sub
-        Public Function Enviar(ParamArray a() As Object) As Boolean
-        Throw New NotImplementedException()
-    End Function
-    End Class
-    Public Class Cristal2013
-        Public NomeDoMapa, SqlServidor, SqlNomeBaseDados, SqlUser, SqlPassword, PercursoMapa, Connection As String
-        Public JanelaMae As Form
-        Public ParametrosLIvres As New List(Of String)
-        Public Parametros As New DataTable
-        Public Sub ExtraiMapa()
-            Throw New NotImplementedException()
-        End Sub
-        Public Sub ExecutaMapa()
-            Throw New NotImplementedException()
-        End Sub
-    End Class
-End Namespace
