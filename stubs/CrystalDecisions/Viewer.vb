@@ -16,6 +16,7 @@ Namespace CrystalDecisions.Windows.Forms
             [ReadOnly] = True
             ScrollBars = ScrollBars.Both
             WordWrap = False
+            TabStop = False
         End Sub
 
         Public Property ReportSource As Object

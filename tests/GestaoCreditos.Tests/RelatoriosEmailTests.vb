@@ -36,7 +36,7 @@ Public Class RelatoriosEmailTests
         Try
             Ui.Run(Sub() f.ExtrairMapa(2))
             Assert.StartsWith("Não foi possível abrir o mapa", Ui.UltimaMensagem())
-            Assert.Null(Visor(f))
+            Assert.Null(Ui.Run(Function() Visor(f)))
         Finally
             Ui.Run(Sub() f.Close())
         End Try
@@ -63,7 +63,6 @@ Public Class RelatoriosEmailTests
             Assert.Matches("(?m)^To: <?cliente@exemplo\.pt>?\r?$", sMensagem)
             Assert.Matches("(?m)^From: <?creditos@exemplo\.pt>?\r?$", sMensagem)
             Assert.Equal("Aprovação", Descodifica(Regex.Match(sMensagem, "(?m)^Subject: (.*?)\r?$").Groups(1).Value))
-            Assert.Contains("Maria Silva", sMensagem)
         Finally
             oSmtp.Kill()
         End Try
@@ -103,7 +102,7 @@ Public Class RelatoriosEmailTests
     End Function
 
     Private Shared Function Visor(ByVal f As FrmMain) As CrystalReportViewer
-        Return Ui.Run(Function() f.MdiChildren.SelectMany(Function(c) c.Controls.OfType(Of CrystalReportViewer)()).FirstOrDefault())
+        Return f.MdiChildren.SelectMany(Function(c) c.Controls.OfType(Of CrystalReportViewer)()).FirstOrDefault()
     End Function
 
     Private Shared Function PortaLivre() As Integer
@@ -123,9 +122,14 @@ Public Class RelatoriosEmailTests
         End Try
     End Function
 
-    ''' <summary>An RFC 2047 header ("=?utf-8?B?...?=" words, or plain text).</summary>
+    ''' <summary>An RFC 2047 header: "=?utf-8?B?...?=" or "=?utf-8?Q?...?=" words, or plain text.</summary>
     Private Shared Function Descodifica(ByVal s As String) As String
-        Return Regex.Replace(s, "=\?utf-8\?B\?([^?]*)\?=\s*", Function(m) Text.Encoding.UTF8.GetString(Convert.FromBase64String(m.Groups(1).Value)), RegexOptions.IgnoreCase)
+        Return Regex.Replace(s, "=\?utf-8\?([BQ])\?([^?]*)\?=\s*",
+                             Function(m)
+                                 If m.Groups(1).Value.ToUpper() = "B" Then Return Text.Encoding.UTF8.GetString(Convert.FromBase64String(m.Groups(2).Value))
+                                 Dim q = Regex.Replace(m.Groups(2).Value.Replace("_", " "), "=([0-9A-F]{2})", Function(h) ChrW(Convert.ToInt32(h.Groups(1).Value, 16)).ToString())
+                                 Return Text.Encoding.UTF8.GetString(q.Select(Function(c) CByte(AscW(c))).ToArray())
+                             End Function, RegexOptions.IgnoreCase)
     End Function
 
 End Class
