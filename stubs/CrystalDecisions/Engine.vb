@@ -6,15 +6,8 @@ Imports System.IO
 
 Namespace CrystalDecisions.CrystalReports.Engine
 
-    Public Class EngineException
-        Inherits ApplicationException
-        Public Sub New(ByVal message As String)
-            MyBase.New(message)
-        End Sub
-    End Class
-
     Public Class LoadSaveReportException
-        Inherits EngineException
+        Inherits ApplicationException
         Public Sub New(ByVal message As String)
             MyBase.New(message)
         End Sub
@@ -52,11 +45,7 @@ End Namespace
 
 Namespace CrystalDecisions.Shared
 
-    Public MustInherit Class ParameterValue
-    End Class
-
     Public Class ParameterDiscreteValue
-        Inherits ParameterValue
         Public Property Value As Object
     End Class
 
