@@ -126,7 +126,7 @@ Partial Class frmContasCorrentes
         Me.Grelha.BackColor = System.Drawing.SystemColors.Window
         Me.Grelha.Location = New System.Drawing.Point(10, 80)
         Me.Grelha.Name = "Grelha"
-        Me.Grelha.Size = New System.Drawing.Size(880, 250)
+        Me.Grelha.Size = New System.Drawing.Size(880, 192)
         Me.Grelha.TabIndex = 1
         Me.Grelha.TabStop = False
         '
@@ -144,7 +144,7 @@ Partial Class frmContasCorrentes
         Me.gb_Movimento.Controls.Add(Me.lb_Documento)
         Me.gb_Movimento.Controls.Add(Me.dt_Data)
         Me.gb_Movimento.Controls.Add(Me.lb_Data)
-        Me.gb_Movimento.Location = New System.Drawing.Point(10, 340)
+        Me.gb_Movimento.Location = New System.Drawing.Point(10, 282)
         Me.gb_Movimento.Name = "gb_Movimento"
         Me.gb_Movimento.Size = New System.Drawing.Size(880, 75)
         Me.gb_Movimento.TabIndex = 2
@@ -266,7 +266,7 @@ Partial Class frmContasCorrentes
         'btSair
         '
         Me.btSair.CausesValidation = False
-        Me.btSair.Location = New System.Drawing.Point(815, 425)
+        Me.btSair.Location = New System.Drawing.Point(815, 367)
         Me.btSair.Name = "btSair"
         Me.btSair.Size = New System.Drawing.Size(75, 23)
         Me.btSair.TabIndex = 5
@@ -276,7 +276,7 @@ Partial Class frmContasCorrentes
         'bt_Confirmar
         '
         Me.bt_Confirmar.CausesValidation = False
-        Me.bt_Confirmar.Location = New System.Drawing.Point(10, 425)
+        Me.bt_Confirmar.Location = New System.Drawing.Point(10, 367)
         Me.bt_Confirmar.Name = "bt_Confirmar"
         Me.bt_Confirmar.Size = New System.Drawing.Size(75, 23)
         Me.bt_Confirmar.TabIndex = 3
@@ -286,7 +286,7 @@ Partial Class frmContasCorrentes
         'bt_cancelar
         '
         Me.bt_cancelar.CausesValidation = False
-        Me.bt_cancelar.Location = New System.Drawing.Point(95, 425)
+        Me.bt_cancelar.Location = New System.Drawing.Point(95, 367)
         Me.bt_cancelar.Name = "bt_cancelar"
         Me.bt_cancelar.Size = New System.Drawing.Size(75, 23)
         Me.bt_cancelar.TabIndex = 4
@@ -297,7 +297,7 @@ Partial Class frmContasCorrentes
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 458)
+        Me.ClientSize = New System.Drawing.Size(900, 400)
         Me.Controls.Add(Me.bt_cancelar)
         Me.Controls.Add(Me.bt_Confirmar)
         Me.Controls.Add(Me.btSair)

@@ -40,6 +40,8 @@ Public Class frmContasCorrentes
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2
 
         LimpaEcran()
+        ' Lays the controls out again on the final size (the font scaling comes after the first Resize).
+        frmContasCorrentes_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub LimpaEcran()
