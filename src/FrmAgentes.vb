@@ -89,7 +89,7 @@ Public Class FrmAgentes
 
         FormataGrelha(grid_Objectivos, False, False, True)
         With grid_Objectivos
-            .DataSource = oObj.Agentes_Objectivos_Ler(tb_Codigo.Text.ToString, cb_MostraAno.SelectedText.ToString)
+            .DataSource = oObj.Agentes_Objectivos_Ler(tb_Codigo.Text.ToString, cb_MostraAno.Text.ToString)
             .BackColor = Painel.BackColor
             .BorderStyle = BorderStyle.None
             .TableDescriptor.Columns(0).Width = 100
@@ -104,6 +104,10 @@ Public Class FrmAgentes
 
         Return True
     End Function
+
+    Private Sub cb_MostraAno_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cb_MostraAno.SelectedIndexChanged
+        If rsMode = rsTipo.UpdateRecord AndAlso Trim(tb_Codigo.Text) <> "" Then CarregaObjectivos()
+    End Sub
 
     Private Sub FrmAgentes_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         myQueroSair = True
@@ -560,10 +564,13 @@ Public Class FrmAgentes
 
     Private Sub tb_Comercial_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles tb_Comercial.KeyDown
         If (e.KeyCode And Keys.KeyCode) = Keys.F AndAlso e.Modifiers = Keys.Control Then
+            Dim _frmComerciais = New FrmComerciais
+            _frmComerciais.MdiParent = myParent
+            _frmComerciais.Show()
             Exit Sub
         End If
         If (e.KeyCode And Keys.KeyCode) = Keys.L AndAlso e.Modifiers = Keys.Control Then
-
+            bt_ListaComerciais_Click(sender, e)
             Exit Sub
         End If
     End Sub

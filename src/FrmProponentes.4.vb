@@ -314,7 +314,7 @@ Partial Public Class FrmProponentes
     Private Sub tb_CodigoValidacaoIrs_TextChanged(sender As Object, e As EventArgs) Handles tb_CodigoValidacaoIrs.TextChanged
     End Sub
 
-    Private Sub tb_Iban_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub tb_Iban_Validating(sender As Object, e As CancelEventArgs) Handles tb_Iban.Validating
         TabControl.SelectedIndex = 2
         cb_SituacaoProfissional.Select()
     End Sub
@@ -359,7 +359,7 @@ Partial Public Class FrmProponentes
 
     End Sub
 
-    Private Sub tb_RendimentosNao_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub tb_RendimentosNao_Validating(sender As Object, e As CancelEventArgs) Handles tb_RendimentosNao.Validating
         ' Leaving this field moves to the second tab and the bank account date. The index
         ' depends on the page order.
         TabControl.SelectedIndex = 1

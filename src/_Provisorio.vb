@@ -70,9 +70,6 @@ Public Class cl_Comissoes
         Throw New NotImplementedException()
     End Function
 End Class
-Public Class frmArquivoDigital : Inherits Form
-    Public iNumeroSector As Integer, iNumeroProcesso As Integer, sPontoVenda As String
-End Class
 Public Class frmContasCorrentes : Inherits Form
     Public Enum tipo
         Financeiras
@@ -81,7 +78,6 @@ Public Class frmContasCorrentes : Inherits Form
     End Enum
     Public ccTipo As tipo, myParent As FrmMain
 End Class
-Public Class frmCodPostal : Inherits Form : End Class
 Public Class frmConfiguracoes : Inherits Form : End Class
 Public Class frmATR : Inherits Form : End Class
 Public Class FrmComerciais : Inherits Form : End Class

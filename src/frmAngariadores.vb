@@ -13,6 +13,13 @@ Public Class frmAngariadores
         UpdateRecord = 2
     End Enum
 
+    Protected Sub Mensagem(ByVal sTitulo As String, ByVal sMensagem As String, ByVal iNivel As Integer) _
+        Handles oAnga.Mensagem
+
+        MsgBox(sMensagem, iNivel, sTitulo)
+
+    End Sub
+
     Private Sub bt_Lista_Click(sender As Object, e As EventArgs) Handles bt_Lista.Click
         PedeLista()
     End Sub

@@ -47,7 +47,7 @@ Public Class frmSector
         Dim oLog As New cl_Logs()
         oLog.Log_inserir("Apagar sector - " & tb_Codigo.Text.ToString())
 
-        oSector.Apagar(Convert.ToInt32(tb_Codigo.Text.ToString()))
+        If Not oSector.Apagar(Convert.ToInt32(tb_Codigo.Text.ToString())) Then Exit Sub
 
         Try
             cl_DataAcess.Sectores_Apagar(myDataTable)
