@@ -88,11 +88,6 @@ Public Class FrmComerciais : Inherits Form : End Class
 Public Class FrmFinanceiras : Inherits Form : End Class
 Public Class frmConsultaLog : Inherits Form : End Class
 Public Class frmAjuda : Inherits Form : End Class
-Partial Class frmProcesso
-    Private Sub preparaEcran()
-        Throw New NotImplementedException()
-    End Sub
-End Class
 Namespace Global.Geral
     Public Class Mail
         Public PercursoFicheiroConfiguracao As String

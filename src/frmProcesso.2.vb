@@ -45,6 +45,7 @@ Partial Public Class frmProcesso
                 ToolBar_PedirFinanciamento.Visible = True
                 ToolBar_PedirDocumentacao.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
@@ -55,6 +56,7 @@ Partial Public Class frmProcesso
                 ToolBar_ApCondicional.Visible = True
                 ToolBar_Aprovar.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
@@ -63,6 +65,7 @@ Partial Public Class frmProcesso
                 ToolBar_ApCondicional.Visible = True
                 ToolBar_Aprovar.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
@@ -72,6 +75,7 @@ Partial Public Class frmProcesso
                 ToolBar_PedirDocumentacao.Visible = False
                 ToolBar_Aprovar.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
@@ -100,6 +104,7 @@ Partial Public Class frmProcesso
                 ToolBar_PedirDocumentacao.Visible = False
                 ToolBar_Assinar.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
@@ -126,6 +131,7 @@ Partial Public Class frmProcesso
                 ToolBar_EnvioFinanceira1.Visible = True
                 Toolbar_RecProcesso1.Visible = False
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
@@ -157,6 +163,7 @@ Partial Public Class frmProcesso
                 ToolBar_PedirDocumentacao.Visible = False
                 Toolbar_RecProcesso1.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = True
 
@@ -168,6 +175,7 @@ Partial Public Class frmProcesso
                 ToolBar_PedirDocumentacao.Visible = False
                 ToolBar_Concluir1.Visible = True
                 ToolBar_Recusar1.Visible = True
+                ToolBar_Desistir.Visible = True
                 ToolBar_Anular1.Visible = True
                 ToolBar_Custos1.Visible = False
                 TabPage_Custos.TabVisible = True
@@ -412,9 +420,6 @@ Partial Public Class frmProcesso
 
                 lb_DataFimProcesso.Visible = True
                 dt_DataFimProcesso.Visible = True
-                ' The end date defaults to one month after today. DateAdd clamps to the month's
-                ' last day, so approving on 31 January gives 28 or 29 February.
-                dt_DataFimProcesso.Text = DateAdd(DateInterval.Month, 1, Now.Date)
 
                 ' A full approval carries no condition, so editing moves on to the agent
                 ' commission.
@@ -425,4 +430,114 @@ Partial Public Class frmProcesso
         End Select
         Return True
     End Function
+
+#Region "Estados da proposta"
+
+    ''' <summary>
+    ''' Moves the proposal on screen to iEstado and shows its toolbar; PodeGravar stamps the date
+    ''' and user of the new state when the proposal is saved.
+    ''' </summary>
+    Private Sub MudaEstado(ByVal iEstado As cl_Processo.sitProc, Optional ByVal oPagina As Syncfusion.Windows.Forms.Tools.TabPageAdv = Nothing)
+        myEstado = iEstado
+        ActualizaEstados()
+        If oPagina IsNot Nothing Then TabControl.SelectedTab = oPagina
+    End Sub
+
+    Private Sub ToolBar_PedirFinanciamento_Click(sender As Object, e As EventArgs) Handles ToolBar_PedirFinanciamento.Click
+        MudaEstado(cl_Processo.sitProc.Envio_de_pedidos, TabPage_Financiamento)
+    End Sub
+
+    Private Sub ToolBar_PedirDocumentacao_Click(sender As Object, e As EventArgs) Handles ToolBar_PedirDocumentacao.Click
+        MudaEstado(cl_Processo.sitProc.Pedido_de_elementos, TabPage_Documentos)
+    End Sub
+
+    Private Sub ToolBar_ApCondicional_Click(sender As Object, e As EventArgs) Handles ToolBar_ApCondicional.Click
+        TabControl.SelectedTab = Resumo
+        AprovarProcesso(0)
+    End Sub
+
+    Private Sub ToolBar_Aprovar_Click(sender As Object, e As EventArgs) Handles ToolBar_Aprovar.Click
+        TabControl.SelectedTab = Resumo
+        AprovarProcesso(1)
+    End Sub
+
+    Private Sub ToolBar_Suspender_Click(sender As Object, e As EventArgs) Handles ToolBar_Suspender.Click
+        MudaEstado(cl_Processo.sitProc.Suspenso)
+    End Sub
+
+    Private Sub ToolBar_Assinar_Click(sender As Object, e As EventArgs) Handles ToolBar_Assinar.Click
+        ' The contracts are issued when the proposal is saved (PodeGravar).
+        MudaEstado(cl_Processo.sitProc.Envio_de_contracto_para_assinatura)
+    End Sub
+
+    Private Sub ToolBar_EnvioFinanceira1_Click(sender As Object, e As EventArgs) Handles ToolBar_EnvioFinanceira1.Click
+        MudaEstado(cl_Processo.sitProc.Envio_Do_processo_a_financeira)
+    End Sub
+
+    Private Sub Toolbar_RecProcesso1_Click(sender As Object, e As EventArgs) Handles Toolbar_RecProcesso1.Click
+        ' The company commission is recorded when the proposal is saved (PodeGravar).
+        MudaEstado(cl_Processo.sitProc.Recepção_Do_pagamento, TabPage_Custos)
+    End Sub
+
+    Private Sub ToolBar_Concluir1_Click(sender As Object, e As EventArgs) Handles ToolBar_Concluir1.Click
+        MudaEstado(cl_Processo.sitProc.Processo_concluido)
+    End Sub
+
+    Private Sub ToolBar_Recusar1_Click(sender As Object, e As EventArgs) Handles ToolBar_Recusar1.Click
+        tb_MotivoRecusa.Text = ""
+        MudaEstado(cl_Processo.sitProc.Processo_recusado, Resumo)
+        tb_MotivoRecusa.Select()
+    End Sub
+
+    Private Sub ToolBar_Desistir_Click(sender As Object, e As EventArgs) Handles ToolBar_Desistir.Click
+        tb_MotivoDesistencia.Text = ""
+        MudaEstado(cl_Processo.sitProc.Desistencia_do_cliente, Resumo)
+        gb_DesistenciaTitular.Visible = True
+        tb_MotivoDesistencia.Select()
+    End Sub
+
+    Private Sub ToolBar_Custos1_Click(sender As Object, e As EventArgs) Handles ToolBar_Custos1.Click
+        TabPage_Custos.TabVisible = True
+        TabControl.SelectedTab = TabPage_Custos
+        ' Cheque and bank of the personal credit (Cp_Cheque, Cp_Banco).
+        gb_PagamentoPessoal.Visible = (FichaTipoCredito = myTipoCredito.Pessoal)
+    End Sub
+
+    Private Sub stb_Anexar_Click(sender As Object, e As EventArgs) Handles stb_Anexar.Click
+        If TransformaEmInteiro(tb_numero.Text) <> 0 Then
+            Dim frm As frmArquivoDigital = New frmArquivoDigital
+            frm.iNumeroSector = TransformaEmInteiro(cb_Setor.SelectedValue)
+            frm.iNumeroProcesso = TransformaEmInteiro(tb_numero.Text)
+            frm.sPontoVenda = ""
+            frm.Show()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The statements of the proposal's accounts (lender, sales point, sales person), one list
+    ''' window after the other.
+    ''' </summary>
+    Private Sub ToolResumoFinanceiro_Click(sender As Object, e As EventArgs) Handles ToolResumoFinanceiro.Click
+        Dim oResumo As New cl_PropostaResumo
+        oResumo.Sector_Id = TransformaEmInteiro(cb_Setor.SelectedValue)
+        oResumo.Numero = TransformaEmInteiro(tb_numero.Text)
+        MostraExtracto("Extracto da financeira", oResumo.Extracto_Financeira)
+        MostraExtracto("Extracto do ponto de venda", oResumo.Extracto_Agente)
+        MostraExtracto("Extracto do comercial", oResumo.Extracto_Comercial)
+    End Sub
+
+    Private Sub MostraExtracto(ByVal sTitulo As String, ByVal dtExtracto As DataTable)
+        Dim oLista As New Lista
+        oLista.Titulo = sTitulo & " - proposta " & tb_numero.Text
+        oLista.LarguraDaJanela = 800
+        oLista.Lista_Prepara(dtExtracto)
+        oLista.Grelha.TableDescriptor.Columns("Data").Appearance.AnyRecordFieldCell.Format = "dd-MM-yyyy"
+        oLista.Grelha.TableDescriptor.Columns("Descrição").Width = 250
+        For Each sColuna As String In {"Crédito", "Débito", "Saldo"}
+            oLista.Grelha.TableDescriptor.Columns(sColuna).Appearance.AnyRecordFieldCell.Format = "###,##0.00"
+        Next
+        oLista.Lista_Mostra()
+    End Sub
+
+#End Region
 End Class

@@ -204,6 +204,8 @@ Partial Public Class frmProcesso
     Public Sub MostraProposta(iProposta As Integer, sSector As String)
 
         Me.Show()
+        ' The callers pass the sector's name, as shown in cb_Setor.
+        If cb_Setor.FindStringExact(sSector) >= 0 Then cb_Setor.SelectedIndex = cb_Setor.FindStringExact(sSector)
         tb_numero.Text = iProposta.ToString
         tb_numero.Select()
         ' The form is shown first because keys go to the active window. The Tab then leaves
@@ -320,6 +322,7 @@ Partial Public Class frmProcesso
             desc_tabela.Text = dtAprovacao.Rows(0).Item("sTabela")
             desc_MensalidadeAprovada.Text = dtAprovacao.Rows(0).Item("sMensalidade")
             desc_PedidoAprovado.Text = dtAprovacao.Rows(0).Item("sCodigoFinanceira")
+            desc_DataAprovacao.Text = dtAprovacao.Rows(0).Item("sDataAprovacao")
         Else
             desc_DataAprovacao.Text = ""
             desc_financeira.Text = ""
@@ -365,7 +368,7 @@ Partial Public Class frmProcesso
         Lista_Marcas()
 
     End Sub
-    Private Sub bt_PedidoAprovado_Click(sender As Object, e As EventArgs)
+    Private Sub bt_PedidoAprovado_Click(sender As Object, e As EventArgs) Handles bt_PedidoAprovado.Click
 
         Dim oLista As New Lista
         Dim oDados As DataTable
@@ -426,8 +429,10 @@ Partial Public Class frmProcesso
         End Try
 
     End Sub
-    Private Sub btAnular_Click(sender As Object, e As EventArgs) Handles btAnular.Click
+    Private Sub btAnular_Click(sender As Object, e As EventArgs) Handles btAnular.Click, ToolBar_Anular1.Click
 
+        ' With no proposal on screen, oProc and dtProc still hold the last one loaded.
+        If TransformaEmInteiro(tb_numero.Text) = 0 Then Exit Sub
         ApagarProposta()
 
     End Sub
@@ -438,6 +443,8 @@ Partial Public Class frmProcesso
     End Sub
     Private Sub BtConfirmar_Click(sender As Object, e As EventArgs) Handles BtConfirmar.Click
 
+        ' With no proposal on screen, dtProc still holds the last one loaded.
+        If TransformaEmInteiro(tb_numero.Text) = 0 Then Exit Sub
         If PodeGravar() Then
             ' The screen is cleared only when the save succeeds, so entered data stays for
             ' correction.
@@ -515,7 +522,7 @@ Partial Public Class frmProcesso
         End If
 
     End Function
-    Private Sub cb_Processo_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cb_Processo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_Processo.SelectedIndexChanged
 
         Dim oCl As cl_TipoProcesso
         Dim iRet As cl_TipoProcesso.TipoDeCredito
@@ -523,6 +530,8 @@ Partial Public Class frmProcesso
 
         oCl = New cl_TipoProcesso
 
+        ' LimpaEcran binds the list again, which raises this event before a value is chosen.
+        If cb_Processo.SelectedValue Is Nothing Then Exit Sub
         iTipoProc = cb_Processo.SelectedValue.ToString
         iRet = oCl.QualTipoCredito(iTipoProc)
 
@@ -537,8 +546,26 @@ Partial Public Class frmProcesso
         ActivaTipoCreditoEcran()
 
     End Sub
+    ''' <summary>
+    ''' Reads the payment received (the 'C' movement) into dtProveito, which EscreverCustos writes,
+    ''' and shows it in PainelPagamento. The costs grid is bound by CarregaGrelhas.
+    ''' </summary>
     Private Sub Custos_Carregar()
 
+        dtProveito = oProc.Custos_Proveitos_Ler()
+        If dtProveito.Rows.Count > 0 Then
+            With dtProveito.Rows(0)
+                dt_RecepcaoPagamento.Value = TransformaEmdata(.Item("Data"))
+                cb_TipoDoc.SelectedIndex = cb_TipoDoc.FindStringExact(TransformaEmString(.Item("Documento")))
+                Tb_NumeroDocumento.Text = TransformaEmString(.Item("NumDoc"))
+                tbcu_ValorRecebido.DecimalValue = TransformaEmDouble(.Item("Valor"))
+            End With
+        Else
+            dt_RecepcaoPagamento.Value = Date.Now
+            cb_TipoDoc.SelectedIndex = 0
+            Tb_NumeroDocumento.Text = ""
+            tbcu_ValorRecebido.DecimalValue = 0
+        End If
 
     End Sub
     Private Sub Custos_Gravar()

@@ -326,6 +326,12 @@ Partial Public Class frmProcesso
 
     End Sub
 
+    Private Sub preparaEcran()
+        FormataRibbon(Ribbon)
+        oLista = New Cl_Listas
+        oValida = New Cl_validacoes
+    End Sub
+
     Private Sub frmProcesso_Resize(sender As Object, e As EventArgs) Handles Me.Resize
 
         With Painel
@@ -383,6 +389,25 @@ Partial Public Class frmProcesso
             ' right.
             .Width = Me.PainelPagamento.Left - 10
         End With
+    End Sub
+
+    Private Sub Resumo_Resize(sender As Object, e As EventArgs) Handles Resumo.Resize
+        ' The approval on the right; on the left the reason on top (refusal or withdrawal, one at a
+        ' time) and below it the notes and the personal-credit payment.
+        Dim iAltura As Integer = (Resumo.ClientSize.Height - 30) \ 2
+        With gb_Aprovacao
+            .Top = 10
+            .Left = Resumo.ClientSize.Width - (.Width + 10)
+            .Height = Resumo.ClientSize.Height - 20
+        End With
+        For Each oGrupo As GroupBox In {gb_ProcessoResusado, gb_DesistenciaTitular}
+            oGrupo.SetBounds(10, 10, gb_Aprovacao.Left - 20, iAltura)
+        Next
+        gb_PagamentoPessoal.SetBounds(gb_Aprovacao.Left - (gb_PagamentoPessoal.Width + 10), iAltura + 20, gb_PagamentoPessoal.Width, iAltura)
+        gb_Observacoes.SetBounds(10, iAltura + 20, gb_PagamentoPessoal.Left - 20, iAltura)
+        For Each oTexto As Control In {tb_MotivoRecusa, tb_MotivoDesistencia, tb_Observacoes}
+            oTexto.Size = New Size(oTexto.Parent.ClientSize.Width - 2 * oTexto.Left, oTexto.Parent.ClientSize.Height - (oTexto.Top + 7))
+        Next
     End Sub
 
     ''' <summary>

@@ -54,7 +54,7 @@ Partial Public Class frmProcesso
         End If
     End Sub
 
-    Private Sub mtb_Matricula_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub mtb_Matricula_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles mtb_Matricula.Validating
         ' Only clears the cancel flag while leaving the form. Otherwise e.Cancel is left as it
         ' was.
         If myQueroSair Then
@@ -123,6 +123,9 @@ Partial Public Class frmProcesso
                         EmissaoDeContratos()
                     End If
                 End If
+                ' The approval is sent by e-mail on the move into it, with the conditions typed.
+                If myEstado = cl_Processo.sitProc.Aprovação_condicional Then EnviarEmail_AprovacaoTemporaria()
+                If myEstado = cl_Processo.sitProc.Aprovado Then EnviarEmail_Aprovacao()
             End If
 
             ' Each date/user pair is stamped only when the state changes into that state, so
@@ -275,7 +278,7 @@ Partial Public Class frmProcesso
         End If
 
         '   verifica se falta alguma comissao
-        If myEstado = cl_Processo.sitProc.Recepção_Do_pagamento And cb_Processo.Text <> "PES" Then
+        If myEstado = cl_Processo.sitProc.Recepção_Do_pagamento And cb_Processo.SelectedValue <> "PES" Then
             ' The commission is registered once. A nonzero stored reference means it already
             ' exists. Convert.ToInt32 throws if tb_PedidoAprovado is empty or not numeric.
             If TransformaEmInteiro(dtProc.Rows(0).Item("comissaoFinanceira_reg")) = 0 Then
@@ -320,5 +323,306 @@ Partial Public Class frmProcesso
         Return True
 
     End Function
+
+#Region "Proposta: leitura e campos"
+
+    Private Sub Toolbar_Novo_Click(sender As Object, e As EventArgs) Handles Toolbar_Novo.Click
+        oProc.Sector_Id = TransformaEmInteiro(cb_Setor.SelectedValue)
+        tb_numero.Text = oProc.Criar().ToString
+        ' The Tab runs tb_numero's Validating, which loads the proposal just created.
+        tb_numero.Select()
+        SendKeys.Send("{TAB}")
+    End Sub
+
+    Private Sub tb_numero_Validating(sender As Object, e As CancelEventArgs) Handles tb_numero.Validating
+        If myQueroSair Then
+            e.Cancel = False
+            Exit Sub
+        End If
+        ' 0 or empty leaves the screen free for a new proposal.
+        If TransformaEmInteiro(tb_numero.Text) = 0 Then Exit Sub
+        If Not CarregaProposta() Then
+            MsgBox("A proposta " & tb_numero.Text & " não existe neste sector !", MsgBoxStyle.Information, "Gestão de Créditos")
+            e.Cancel = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the proposal of tb_numero in the sector of cb_Setor and fills the screen, the reverse
+    ''' of PodeGravar. False when it does not exist.
+    ''' </summary>
+    Private Function CarregaProposta() As Boolean
+        oProc.Sector_Id = TransformaEmInteiro(cb_Setor.SelectedValue)
+        oProc.processo_Numero = TransformaEmInteiro(tb_numero.Text)
+        dtProc = oProc.Ler()
+        If dtProc.Rows.Count = 0 Then Return False
+
+        Dim oNomes() As Label = {desc_Titular1, desc_Titular2, desc_Titular3, desc_Fia1, desc_fia2}
+        Dim sCampos() As String = {"Nif", "Nif2", "Nif3", "NifFiador", "Nif2Fiador"}
+        With dtProc.Rows(0)
+            myEstado = TransformaEmInteiro(.Item("Estado"))
+            If Not IsDBNull(.Item("Data")) Then dt_DataAbertura.Value = .Item("Data")
+            tb_Comercial.Text = TransformaEmString(.Item("CodVen"))
+            desc_Comercial.Text = oValida.DescricaoComercial_Get(tb_Comercial.Text)
+            tb_Angariador.Text = TransformaEmString(.Item("Angariador_Id"))
+            desc_Angariador.Text = oValida.DescricaoAngariador_Get(tb_Angariador.Text)
+            tb_Agente.Text = TransformaEmString(.Item("CodAgente"))
+            desc_Agente.Text = oValida.DescricaoAgente_Get(tb_Agente.Text)
+            ' Choosing the type runs cb_Processo_SelectedIndexChanged (credit type and layout).
+            If TransformaEmString(.Item("TipoProcesso")) > "" Then cb_Processo.SelectedValue = .Item("TipoProcesso")
+            If Not IsDBNull(.Item("Seguros_Id")) Then cb_seguro.SelectedValue = .Item("Seguros_Id")
+            For i As Integer = 0 To 4
+                Entidades()(i).Text = TransformaEmString(.Item(sCampos(i)))
+                oNomes(i).Text = oValida.DescricaoEntidade_Get(Entidades()(i).Text)
+                GestorErros.SetError(Entidades()(i), "")
+            Next
+            tb_Marca.Text = TransformaEmString(.Item("Marca"))
+            tb_Modelo.Text = TransformaEmString(.Item("ModeloCarro"))
+            mtb_Matricula.Text = TransformaEmString(.Item("Matricula"))
+            tb_numerochassis.Text = TransformaEmString(.Item("NumChassis"))
+            tb_cilindrada.Text = TransformaEmString(.Item("Cilindrada"))
+            tb_Potencia.Text = TransformaEmString(.Item("Potencia"))
+            If Not IsDBNull(.Item("TipoCombustivel_Id")) Then cb_tipoCombunstivel.SelectedValue = .Item("TipoCombustivel_Id")
+            tb_ValorPvp.DecimalValue = TransformaEmDouble(.Item("valor"))
+            tb_ano.Text = TransformaEmString(.Item("Ano"))
+            tb_EntradaInicial.DecimalValue = TransformaEmDouble(.Item("EntradaInicial"))
+            tb_valorCredito.DecimalValue = TransformaEmDouble(.Item("ValorCredito"))
+            tb_numeroMeses.Value = TransformaEmInteiro(.Item("NumeroMeses"))
+            tb_Mensalidade.DecimalValue = TransformaEmDouble(.Item("Mensalidade"))
+            tb_subvencao.DecimalValue = TransformaEmDouble(.Item("Subvencao"))
+            tb_Observacoes.Text = TransformaEmString(.Item("observacoes"))
+            ctb_Servico.DecimalValue = TransformaEmDouble(.Item("Cp_ValDes"))
+            ctb_Iva.DecimalValue = TransformaEmDouble(.Item("Cp_ValIva"))
+            ctb_vTotal.DecimalValue = ctb_Servico.DecimalValue + ctb_Iva.DecimalValue
+            tb_NumeroCheque.Text = TransformaEmString(.Item("Cp_Cheque"))
+            tb_Banco.Text = TransformaEmString(.Item("Cp_Banco"))
+            tb_NumeroProcessoFinanceira.Text = TransformaEmString(.Item("CodFinanceira"))
+            tb_CondicaoAprovacao.Text = TransformaEmString(.Item("CondicaoAprovacao"))
+            tb_ComissaoAgente.IntegerValue = TransformaEmInteiro(.Item("TabComAgente"))
+
+            ' The approval fills the end date from the request; a stored end date wins.
+            tb_PedidoAprovado.Text = ""
+            gb_Aprovacao.Visible = False
+            dt_DataFimProcesso.Value = Nothing
+            Aprovacao_PreencheCampos(TransformaEmInteiro(.Item("PedidoSeleccionado")))
+            If Not IsDBNull(.Item("DataFim")) Then dt_DataFimProcesso.Value = .Item("DataFim")
+            If IsDBNull(.Item("DataFinanciamento")) Then dtRecMapa.Value = Nothing Else dtRecMapa.Value = .Item("DataFinanciamento")
+
+            ' MotRecusa holds the refusal or the withdrawal reason (PodeGravar).
+            tb_MotivoRecusa.Text = ""
+            tb_MotivoDesistencia.Text = ""
+            If myEstado = cl_Processo.sitProc.Processo_recusado Then tb_MotivoRecusa.Text = TransformaEmString(.Item("MotRecusa"))
+            If myEstado = cl_Processo.sitProc.Desistencia_do_cliente Then tb_MotivoDesistencia.Text = TransformaEmString(.Item("MotRecusa"))
+            gb_DesistenciaTitular.Visible = (myEstado = cl_Processo.sitProc.Desistencia_do_cliente)
+        End With
+
+        CarregaGrelhas()
+        Custos_Carregar()
+        rsMode = rsTipo.UpdateRecord
+        ' ActualizaEstados only shows tabs, so those of a proposal read before are hidden first.
+        TabPage_Financiamento.TabVisible = False
+        TabPage_Documentos.TabVisible = False
+        TabPage_Custos.TabVisible = False
+        ActualizaEstados()
+        Return True
+    End Function
+
+    Private Sub tb_numero_TextChanged(sender As Object, e As EventArgs) Handles tb_numero.TextChanged
+
+    End Sub
+
+    Private Sub SoDigitos_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_numero.KeyPress, tb_Potencia.KeyPress, tb_cilindrada.KeyPress
+        If AscW(e.KeyChar) > 31 And (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub tb_Potencia_TextChanged(sender As Object, e As EventArgs) Handles tb_Potencia.TextChanged
+
+    End Sub
+
+    Private Sub tb_Agente_KeyDown(sender As Object, e As KeyEventArgs) Handles tb_Agente.KeyDown
+        If (e.KeyCode And Keys.KeyCode) = Keys.F AndAlso e.Modifiers = Keys.Control Then
+            myParent.Manutencao_Agentes()
+            Exit Sub
+        End If
+        If (e.KeyCode And Keys.KeyCode) = Keys.L AndAlso e.Modifiers = Keys.Control Then
+            Lista_Agente()
+        End If
+    End Sub
+
+    Private Sub tb_Agente_Validating(sender As Object, e As CancelEventArgs) Handles tb_Agente.Validating
+        Dim sNome As String
+        If myQueroSair Then
+            e.Cancel = False
+            Exit Sub
+        End If
+        desc_Agente.Text = ""
+        If tb_Agente.Text.Trim = "" Then
+            MostraErro(103, 0)
+            GestorErros.SetError(tb_Agente, "Deve indicar o agente !")
+            e.Cancel = True
+            Exit Sub
+        End If
+        sNome = oValida.DescricaoAgente_Get(tb_Agente.Text.Trim)
+        If sNome = "" Then
+            MostraErro(104, 0)
+            GestorErros.SetError(tb_Agente, "O Agente indicado não existe !")
+            e.Cancel = True
+            Exit Sub
+        End If
+        GestorErros.SetError(tb_Agente, "")
+        desc_Agente.Text = sNome
+        ' The sales person of the agent is proposed when none is given yet.
+        If tb_Comercial.Text.Trim = "" Then
+            tb_Comercial.Text = oProc.AgenteGetComercial(tb_Agente.Text.Trim)
+            desc_Comercial.Text = oValida.DescricaoComercial_Get(tb_Comercial.Text)
+        End If
+    End Sub
+
+    Private Sub tb_Angariador_KeyDown(sender As Object, e As KeyEventArgs) Handles tb_Angariador.KeyDown
+        If (e.KeyCode And Keys.KeyCode) = Keys.F AndAlso e.Modifiers = Keys.Control Then
+            myParent.manutencao_Angariadores()
+            Exit Sub
+        End If
+        If (e.KeyCode And Keys.KeyCode) = Keys.L AndAlso e.Modifiers = Keys.Control Then
+            lista_Angariador()
+        End If
+    End Sub
+
+    Private Sub tb_Angariador_TextChanged(sender As Object, e As EventArgs) Handles tb_Angariador.TextChanged
+        desc_Angariador.Text = ""
+    End Sub
+
+    Private Sub tb_Angariador_Validating(sender As Object, e As CancelEventArgs) Handles tb_Angariador.Validating
+        Dim sNome As String
+        If myQueroSair Then
+            e.Cancel = False
+            Exit Sub
+        End If
+        ' The referrer is optional.
+        GestorErros.SetError(tb_Angariador, "")
+        If tb_Angariador.Text.Trim = "" Then Exit Sub
+        sNome = oValida.DescricaoAngariador_Get(tb_Angariador.Text.Trim)
+        If sNome = "" Then
+            MostraErro(119, 0)
+            GestorErros.SetError(tb_Angariador, "Angariador não existe !")
+            e.Cancel = True
+        Else
+            desc_Angariador.Text = sNome
+        End If
+    End Sub
+
+    Private Sub tb_Comercial_KeyDown(sender As Object, e As KeyEventArgs) Handles tb_Comercial.KeyDown
+        If (e.KeyCode And Keys.KeyCode) = Keys.L AndAlso e.Modifiers = Keys.Control Then
+            Lista_Comercial()
+        End If
+    End Sub
+
+    Private Sub tb_Comercial_TextChanged(sender As Object, e As EventArgs) Handles tb_Comercial.TextChanged
+        desc_Comercial.Text = ""
+    End Sub
+
+    Private Sub tb_Comercial_Validating(sender As Object, e As CancelEventArgs) Handles tb_Comercial.Validating
+        Dim sNome As String
+        If myQueroSair Then
+            e.Cancel = False
+            Exit Sub
+        End If
+        If tb_Comercial.Text.Trim = "" Then
+            MostraErro(105, 0)
+            GestorErros.SetError(tb_Comercial, "Deve indicar o comercial !")
+            e.Cancel = True
+            Exit Sub
+        End If
+        sNome = oValida.DescricaoComercial_Get(tb_Comercial.Text.Trim)
+        If sNome = "" Then
+            MostraErro(2, 0)
+            GestorErros.SetError(tb_Comercial, "Comercial não existe !")
+            e.Cancel = True
+        Else
+            GestorErros.SetError(tb_Comercial, "")
+            desc_Comercial.Text = sNome
+        End If
+    End Sub
+
+    ''' <summary>Holders 1 to 3, then guarantors 1 and 2: the numbering of lista_preponente.</summary>
+    Private Function Entidades() As TextBoxExt()
+        Return {tb_Titular_1, tb_Titular_2, tb_Titular_3, tb_Fia1, tb_Fia2}
+    End Function
+
+    Private Sub tb_Entidade_KeyDown(sender As Object, e As KeyEventArgs) Handles tb_Titular_1.KeyDown, tb_Titular_2.KeyDown, tb_Titular_3.KeyDown, tb_Fia1.KeyDown, tb_Fia2.KeyDown
+        If (e.KeyCode And Keys.KeyCode) = Keys.F AndAlso e.Modifiers = Keys.Control Then
+            myParent.Manutencao_Proponentes(sender.Text.ToString)
+            Exit Sub
+        End If
+        If (e.KeyCode And Keys.KeyCode) = Keys.L AndAlso e.Modifiers = Keys.Control Then
+            lista_preponente(Array.IndexOf(Entidades(), sender) + 1)
+        End If
+    End Sub
+
+    Private Sub tb_Entidade_Validating(sender As Object, e As CancelEventArgs) Handles tb_Titular_1.Validating, tb_Titular_2.Validating, tb_Titular_3.Validating, tb_Fia1.Validating, tb_Fia2.Validating
+        Dim oCaixas() As TextBoxExt = Entidades()
+        Dim oNomes() As Label = {desc_Titular1, desc_Titular2, desc_Titular3, desc_Fia1, desc_fia2}
+        Dim iQual As Integer = Array.IndexOf(oCaixas, sender)
+        Dim sNif As String = oCaixas(iQual).Text.Trim
+        Dim sNome As String
+
+        If myQueroSair Then
+            e.Cancel = False
+            Exit Sub
+        End If
+        GestorErros.SetError(oCaixas(iQual), "")
+        ' Only the first holder is required.
+        If sNif = "" Then
+            oNomes(iQual).Text = ""
+            If iQual = 0 Then
+                MostraErro(100, 0)
+                GestorErros.SetError(oCaixas(iQual), "Deve indicar o primeiro titular !")
+                e.Cancel = True
+            End If
+            Exit Sub
+        End If
+        sNome = oValida.DescricaoEntidade_Get(sNif)
+        If sNome = "" Then
+            oNomes(iQual).Text = ""
+            MostraErro(101, 0)
+            GestorErros.SetError(oCaixas(iQual), "Entidade indicada não existe !")
+            e.Cancel = True
+            Exit Sub
+        End If
+        For i As Integer = 0 To oCaixas.Length - 1
+            If i <> iQual AndAlso oCaixas(i).Text.Trim = sNif Then
+                MostraErro(102, 0)
+                GestorErros.SetError(oCaixas(iQual), "Cada entidade só pode ser indicada uma vez !")
+                e.Cancel = True
+                Exit Sub
+            End If
+        Next
+        ' An entity reported as fraud must be accepted by the user, once (its name is then shown).
+        If oNomes(iQual).Text <> sNome AndAlso New Fraude().Verificar(sNif).Rows.Count > 0 AndAlso Not PreponenteEFraude(sNif) Then
+            GestorErros.SetError(oCaixas(iQual), "Contribuinte reportado como fraude !")
+            e.Cancel = True
+            Exit Sub
+        End If
+        oNomes(iQual).Text = sNome
+    End Sub
+
+    ''' <summary>
+    ''' Personal credit: the amount must lie within the fee bands, and the months and amount give the
+    ''' instalment and the fees (ValidarNumeroMesesCreditoPessoal, CalcularCustosPes).
+    ''' </summary>
+    Private Sub tb_CreditoPessoal_Validating(sender As Object, e As CancelEventArgs) Handles tb_valorCredito.Validating, tb_numeroMeses.Validating
+        If myQueroSair OrElse FichaTipoCredito <> myTipoCredito.Pessoal Then Exit Sub
+        If sender Is tb_valorCredito AndAlso Not oProc.ValidaCreditoPessoal(TransformaEmDouble(tb_valorCredito.DecimalValue)) Then
+            e.Cancel = True
+            Exit Sub
+        End If
+        If TransformaEmInteiro(tb_numeroMeses.Value) = 0 Then Exit Sub
+        ' A term that is refused is corrected in the months box.
+        If Not ValidarNumeroMesesCreditoPessoal() AndAlso sender Is tb_numeroMeses Then e.Cancel = True
+    End Sub
+
+#End Region
 
 End Class

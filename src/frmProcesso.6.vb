@@ -60,6 +60,30 @@ Partial Public Class frmProcesso
         End If
     End Sub
 
+    ''' <summary>
+    ''' Settles the proposal on screen before its end (the sibling of ts_liquidar_click, which
+    ''' settles an earlier proposal of the same holders), then reads it again.
+    ''' </summary>
+    Private Sub ToolBar_LiquidarAntecipadamente_Click(sender As Object, e As EventArgs) Handles ToolBar_LiquidarAntecipadamente.Click
+        Dim tabela As System.Data.DataTable
+        tabela = oProc.InfoParaLiquidacao(TransformaEmInteiro(Me.cb_Setor.SelectedValue), TransformaEmInteiro(tb_numero.Text))
+        If tabela.Rows.Count = 0 Then Exit Sub
+        Dim oLiquidar As New cl_LiquidacaoAntecipada
+        With oLiquidar
+            .Numero = TransformaEmInteiro(tb_numero.Text)
+            .Sector_Id = TransformaEmInteiro(Me.cb_Setor.SelectedValue)
+            .preponente_Nome = tabela.Rows(0)("Titular_Nome")
+            .Sector_Nome = tabela.Rows(0)("Sector_Nome")
+            .Agente_Nome = tabela.Rows(0)("Agente_Nome")
+            .Comercial_Nome = tabela.Rows(0)("Comercial_Nome")
+            .AgenteCodigo = tabela.Rows(0)("Agente_Codigo")
+            .ComercialCodigo = tabela.Rows(0)("Comercial_Codigo")
+            If .Liquidar(False) Then
+                CarregaProposta()
+            End If
+        End With
+    End Sub
+
 
 #End Region
     ''' <summary>

@@ -109,7 +109,7 @@ Partial Public Class frmProcesso
     Private myQueroSair As Boolean
 
     Private oLista As Cl_Listas
-    Private oProc As cl_Processo
+    Private oProc As New cl_Processo
     Private oValida As Cl_validacoes
     Private rsMode As rsTipo
 
