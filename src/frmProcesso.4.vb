@@ -405,8 +405,11 @@ Partial Public Class frmProcesso
         Next
         gb_PagamentoPessoal.SetBounds(gb_Aprovacao.Left - (gb_PagamentoPessoal.Width + 10), iAltura + 20, gb_PagamentoPessoal.Width, iAltura)
         gb_Observacoes.SetBounds(10, iAltura + 20, gb_PagamentoPessoal.Left - 20, iAltura)
-        For Each oTexto As Control In {tb_MotivoRecusa, tb_MotivoDesistencia, tb_Observacoes}
-            oTexto.Size = New Size(oTexto.Parent.ClientSize.Width - 2 * oTexto.Left, oTexto.Parent.ClientSize.Height - (oTexto.Top + 7))
+        ' Each of these holds only its text box (reason or notes), which fills it.
+        For Each oGrupo As GroupBox In {gb_ProcessoResusado, gb_DesistenciaTitular, gb_Observacoes}
+            For Each oTexto As Control In oGrupo.Controls
+                oTexto.Size = New Size(oGrupo.ClientSize.Width - 2 * oTexto.Left, oGrupo.ClientSize.Height - (oTexto.Top + 7))
+            Next
         Next
     End Sub
 

@@ -187,7 +187,7 @@ Partial Public Class frmProcesso
             dtProc.Rows(0).Item("Potencia") = TransformaEmInteiro(tb_Potencia.Text.ToString)
             dtProc.Rows(0).Item("TipoCombustivel_Id") = cb_tipoCombunstivel.SelectedValue()
             dtProc.Rows(0).Item("valor") = tb_ValorPvp.DecimalValue
-            dtProc.Rows(0).Item("Ano") = tb_ano.Text
+            dtProc.Rows(0).Item("Ano") = TransformaEmInteiro(tb_ano.Text)
             dtProc.Rows(0).Item("EntradaInicial") = tb_EntradaInicial.DecimalValue
             dtProc.Rows(0).Item("ValorCredito") = tb_valorCredito.DecimalValue
             dtProc.Rows(0).Item("NumeroMeses") = TransformaEmInteiro(tb_numeroMeses.Text.ToString)
@@ -427,6 +427,14 @@ Partial Public Class frmProcesso
         Return True
     End Function
 
+    ''' <summary>
+    ''' No proposal on screen (the number is 0, as LimpaEcran leaves it): its fields are not
+    ''' checked, so clearing the screen does not stop on a required field.
+    ''' </summary>
+    Private Function SemProposta() As Boolean
+        Return TransformaEmInteiro(tb_numero.Text) = 0
+    End Function
+
     Private Sub tb_numero_TextChanged(sender As Object, e As EventArgs) Handles tb_numero.TextChanged
 
     End Sub
@@ -453,7 +461,7 @@ Partial Public Class frmProcesso
 
     Private Sub tb_Agente_Validating(sender As Object, e As CancelEventArgs) Handles tb_Agente.Validating
         Dim sNome As String
-        If myQueroSair Then
+        If myQueroSair Or SemProposta() Then
             e.Cancel = False
             Exit Sub
         End If
@@ -496,7 +504,7 @@ Partial Public Class frmProcesso
 
     Private Sub tb_Angariador_Validating(sender As Object, e As CancelEventArgs) Handles tb_Angariador.Validating
         Dim sNome As String
-        If myQueroSair Then
+        If myQueroSair Or SemProposta() Then
             e.Cancel = False
             Exit Sub
         End If
@@ -525,7 +533,7 @@ Partial Public Class frmProcesso
 
     Private Sub tb_Comercial_Validating(sender As Object, e As CancelEventArgs) Handles tb_Comercial.Validating
         Dim sNome As String
-        If myQueroSair Then
+        If myQueroSair Or SemProposta() Then
             e.Cancel = False
             Exit Sub
         End If
@@ -568,7 +576,7 @@ Partial Public Class frmProcesso
         Dim sNif As String = oCaixas(iQual).Text.Trim
         Dim sNome As String
 
-        If myQueroSair Then
+        If myQueroSair Or SemProposta() Then
             e.Cancel = False
             Exit Sub
         End If
