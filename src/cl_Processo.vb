@@ -360,10 +360,10 @@ Public Class cl_Processo
         Else
             If TransformaEmBoolean(dT.Rows(0).Item("PropostaLiquidadaAntecipadamente")) Then
                 myJaFoiLiquidado = True
-                myDataTerminoCredito = Format(dT.Rows(0).Item("DataLiquidacaoAntecipada"), "dd/MM/yyyy")
+                myDataTerminoCredito = CDate(dT.Rows(0).Item("DataLiquidacaoAntecipada")).Date
             Else
                 myJaFoiLiquidado = False
-                myDataTerminoCredito = Format(dT.Rows(0).Item("DataPrevistaDeFim"), "dd/MM/yyyy")
+                myDataTerminoCredito = CDate(dT.Rows(0).Item("DataPrevistaDeFim")).Date
             End If
 
         End If

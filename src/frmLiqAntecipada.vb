@@ -7,14 +7,15 @@ Public Class frmLiqAntecipada
     Private Sub BtConfirmar_Click(sender As Object, e As EventArgs) Handles BtConfirmar.Click
 
         iSaida = 1
-        ' Hidden, not closed, so the caller reads iSaida and the boxes afterward.
-        Me.Hide()
+        ' A window shown with ShowDialog is not disposed when closed, so the caller reads iSaida
+        ' and the boxes afterward. (Hiding it would leave, under Mono, the program disabled.)
+        Me.Close()
     End Sub
 
     Private Sub btSair_Click(sender As Object, e As EventArgs) Handles btSair.Click
 
         iSaida = -1
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub frmLiqAntecipada_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyData = Keys.Enter Then

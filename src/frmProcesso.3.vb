@@ -312,8 +312,9 @@ Partial Public Class frmProcesso
             ' The process end date is the approval date plus the approved months plus one more
             ' month: approval on day 15 with 36 months ends on day 15, 37 months later. DateAdd
             ' clamps to the last valid day, so a 31st can end on the 30th or on the 28th/29th. The
-            ' dtRecMapa handlers use the same rule, so change all three together.
-            dt_DataFimProcesso.Value = DateAdd("M", TransformaEmInteiro(dtAprovacao.Rows(0).Item("sMeses")) + 1, dtAprovacao.Rows(0).Item("sDataAprovacao"))
+            ' dtRecMapa handlers use the same rule, so change all three together. The date is read
+            ' back in the "dd/MM/yyyy" form PedidosFinanciamento_Existe writes it in.
+            dt_DataFimProcesso.Value = DateAdd("M", TransformaEmInteiro(dtAprovacao.Rows(0).Item("sMeses")) + 1, Date.ParseExact(dtAprovacao.Rows(0).Item("sDataAprovacao"), "dd/MM/yyyy", Nothing))
             desc_financeira.Text = TransformaEmString(dtAprovacao.Rows(0).Item("sFInanceira"))
             desc_TipoFinanciamento.Text = dtAprovacao.Rows(0).Item("sTipoFinanciamento")
             desc_ValorCreditoAprovado.Text = dtAprovacao.Rows(0).Item("sValorFinanciado")

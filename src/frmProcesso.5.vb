@@ -316,6 +316,10 @@ Partial Public Class frmProcesso
             Dim myObj2 As New cl_Modelos
             myObj2.add(tb_Marca.Text, tb_Modelo.Text)
 
+            ' Read again, so that the lines just inserted are updated, not inserted twice, when the
+            ' proposal is saved once more without being read (AprovarProcesso saves first).
+            CarregaGrelhas()
+            Custos_Carregar()
         End If
 
         ' Reached whether or not Escrever succeeded. Only the check on approved requests returns

@@ -197,4 +197,206 @@ Public Class ProcessoTests
         Assert.Equal(34.5D, CDec(dt.Rows(0)("Cp_ValIva")))
     End Sub
 
+    ''' <summary>A new line in a grid, with its values. (The stand-in grid's empty new-row line,
+    ''' which Mono's DataGridView opens when the table grows, is left as the user leaves it: Esc.)</summary>
+    Private Shared Sub NovaLinha(ByVal g As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl, ByVal ParamArray oValores() As Object)
+        Ui.Run(Sub()
+                   Dim dt = DirectCast(g.DataSource, DataTable)
+                   Dim oLinha = dt.NewRow()
+                   For i = 0 To oValores.Length - 1 Step 2
+                       oLinha(CStr(oValores(i))) = oValores(i + 1)
+                   Next
+                   dt.Rows.Add(oLinha)
+                   DirectCast(g.TableControl.DataSource, BindingSource).CancelEdit()
+               End Sub)
+    End Sub
+
+    ''' <summary>The lender's answer: 20000 approved over 36 months at table 2.5.</summary>
+    Private Shared Sub PedidoAprovado(ByVal f As frmProcesso, ByVal dResposta As Date)
+        NovaLinha(f.gr_Pedidos, "Financeira", "FIN01", "Financiamento", "CRD", "Data", dResposta.AddDays(-5), "Tabela", "T1",
+                  "Valor", 20000, "Aprovado", True, "Dt.Resposta", dResposta, "Vl.Crédito", 20000, "Entrada", 0, "Meses", 36,
+                  "Ap.Tab", 2.5, "Mensalidade", 600)
+    End Sub
+
+    ''' <summary>Reads the proposal, presses the state button and saves.</summary>
+    Private Shared Sub Avanca(ByVal f As frmProcesso, ByVal n As Integer, ByVal oBotao As ToolStripItem)
+        Le(f, n)
+        Assert.True(Visivel(oBotao), oBotao.Text)
+        Ui.Run(Sub() oBotao.PerformClick())
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub Proposta_DoPedidoAoFinanciamento_EConclusao()
+        Dim f = AbreProposta()
+        Dim n = PropostaGravada(f)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_PedirFinanciamento.PerformClick())
+        Assert.Equal("Pedido em análise", Ui.Run(Function() f.lb_Estado.Text))
+        Assert.Same(f.TabPage_Financiamento, Ui.Run(Function() f.TabControl.SelectedTab))
+        ' The answer typed, then Aprovar straight away: it saves, offers the approved requests, and
+        ' the end date is the answer + 37 months (31 Jan 2026 + 37 = 28 Feb 2029).
+        PedidoAprovado(f, New Date(2026, 1, 31))
+        Ui.Dialogos.Enqueue(Sub(d) Ui.DuploClique(DirectCast(d, FrmGrelha).Grid, 0))
+        Ui.Run(Sub() f.ToolBar_Aprovar.PerformClick())
+        Dim iPedido = CInt(Programa.Valor("SELECT MAX(Reg_id) FROM isi_pedidos WHERE Sector_Id = 1 AND NumeroProcesso = " & n))
+        Assert.Equal("Processo aprovado", Ui.Run(Function() f.lb_Estado.Text))
+        Assert.Equal("31/01/2026", Ui.Run(Function() f.desc_DataAprovacao.Text))
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Dim dt = Programa.Consulta("SELECT Estado, DataFim, PedidoSeleccionado, DataAprovacao, UserAprovacao FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
+        Assert.Equal(50, CInt(dt.Rows(0)("Estado")))
+        Assert.Equal(New Date(2029, 2, 28), CDate(dt.Rows(0)("DataFim")).Date)
+        Assert.Equal(iPedido, CInt(dt.Rows(0)("PedidoSeleccionado")))
+        Assert.Equal(Date.Today, CDate(dt.Rows(0)("DataAprovacao")).Date)
+        Assert.Equal("admin", dt.Rows(0)("UserAprovacao"))
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_pedidos WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
+
+        ' Signed (the contracts are asked for: not now), sent to the lender.
+        Ui.Respostas.Enqueue(DialogResult.No)
+        Avanca(f, n, f.ToolBar_Assinar)
+        Assert.Equal(70, Estado(n))
+        Avanca(f, n, f.ToolBar_EnvioFinanceira1)
+        Assert.Equal(80, Estado(n))
+        ' Financed: the company commission, 2.5% of 20000, is recorded once.
+        Avanca(f, n, f.Toolbar_RecProcesso1)
+        Assert.Equal(90, Estado(n))
+        Dim iComissao = CInt(Programa.Valor("SELECT comissaoFinanceira_reg FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n))
+        Assert.Equal(500D, CDec(Programa.Valor("SELECT Valor FROM isi_ccfinanceiras WHERE Reg_Id = " & iComissao)))
+        Avanca(f, n, f.ToolBar_Concluir1)
+        Assert.Equal(100, Estado(n))
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_ccfinanceiras WHERE Sector_Id = 1 AND Processo = " & n)))
+        Le(f, n)
+        Assert.Equal("Processo Financiado", Ui.Run(Function() f.lb_Estado.Text))
+        Assert.True(Visivel(f.ToolBar_LiquidarAntecipadamente))
+        Assert.True(Visivel(f.ToolResumoFinanceiro))
+    End Sub
+
+    <Fact>
+    Public Sub Recusa_Desistencia_EAnulacao_GuardamOMotivoEOEstado()
+        Dim f = AbreProposta()
+        Dim n = PropostaGravada(f)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_Recusar1.PerformClick())
+        Assert.True(Ui.Run(Function() f.gb_ProcessoResusado.Visible))
+        Ui.Run(Sub()
+                   f.tb_MotivoRecusa.Text = "Taxa de esforço elevada"
+                   f.BtConfirmar.PerformClick()
+               End Sub)
+        Dim dt = Programa.Consulta("SELECT Estado, MotRecusa, dtRecusa FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
+        Assert.Equal(110, CInt(dt.Rows(0)("Estado")))
+        Assert.Equal("Taxa de esforço elevada", dt.Rows(0)("MotRecusa"))
+        Assert.Equal(Date.Today, CDate(dt.Rows(0)("dtRecusa")).Date)
+        Le(f, n)
+        Assert.Equal("Taxa de esforço elevada", Ui.Run(Function() f.tb_MotivoRecusa.Text))
+        Assert.False(Visivel(f.ToolBar_Desistir))
+        ' A refused proposal can only be cancelled.
+        Ui.Run(Sub() f.ToolBar_Anular1.PerformClick())
+        Assert.Equal(120, Estado(n))
+        Assert.True(CBool(Programa.Valor("SELECT Anulado FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
+
+        Dim n2 = PropostaGravada(f)
+        Le(f, n2)
+        Ui.Run(Sub() f.ToolBar_Desistir.PerformClick())
+        Ui.Run(Sub()
+                   f.tb_MotivoDesistencia.Text = "Comprou a pronto"
+                   f.BtConfirmar.PerformClick()
+               End Sub)
+        Assert.Equal(130, Estado(n2))
+        Assert.Equal("Comprou a pronto", Programa.Valor("SELECT MotRecusa FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n2))
+        ' With the screen cleared, Anular touches nothing (the last proposal stays as it was).
+        Ui.Run(Sub() f.btAnular.PerformClick())
+        Assert.Equal(130, Estado(n2))
+    End Sub
+
+    <Fact>
+    Public Sub Custos_EPagamento_GravadosComAProposta_SemRepetir()
+        Dim f = AbreProposta()
+        Dim n = PropostaGravada(f)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_Custos1.PerformClick())
+        Assert.Same(f.TabPage_Custos, Ui.Run(Function() f.TabControl.SelectedTab))
+        NovaLinha(f.gr_Custos, "Data", Date.Today, "Documento", "Cheque", "NumDoc", "123", "Descrição", "Registo automóvel", "Valor", 75)
+        Ui.Run(Sub()
+                   f.cb_TipoDoc.Text = "Cheque"
+                   f.Tb_NumeroDocumento.Text = "CH9"
+                   f.tbcu_ValorRecebido.DecimalValue = 1000
+                   f.BtConfirmar.PerformClick()
+               End Sub)
+        ' Read and saved again: still one of each.
+        Le(f, n)
+        Assert.Equal(1000D, Ui.Run(Function() f.tbcu_ValorRecebido.DecimalValue))
+        Assert.Equal("CH9", Ui.Run(Function() f.Tb_NumeroDocumento.Text))
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Dim dt2 = Programa.Consulta("SELECT Sentido, Descricao, Valor, NumDoc FROM isi_movFinanceiros WHERE Sector_Id = 1 AND Processo = " & n & " ORDER BY Sentido")
+        Assert.Equal(2, dt2.Rows.Count)
+        Assert.Equal("C", dt2.Rows(0)("Sentido"))
+        Assert.Equal("Pagamento recebido", dt2.Rows(0)("Descricao"))
+        Assert.Equal(1000D, CDec(dt2.Rows(0)("Valor")))
+        Assert.Equal("D", dt2.Rows(1)("Sentido"))
+        Assert.Equal(75D, CDec(dt2.Rows(1)("Valor")))
+    End Sub
+
+    <Fact>
+    Public Sub LiquidacaoAntecipada_Ate14Meses_EstornaAsComissoes_DepoisSoMarca()
+        ' Two financed proposals of the same holder: commission paid a month ago, and 20 months ago.
+        Dim p1 = CriaFinanciada(-1, -2)
+        Dim p2 = CriaFinanciada(-20, -21)
+        Dim f = AbreProposta()
+        Ui.Run(Sub() myMain.ChamaProposta(p1, "Sede"))
+        f = Ui.Run(Function() myMain.MdiChildren.OfType(Of frmProcesso)().Last())
+        Tab(f)
+        Assert.True(Visivel(f.ToolBar_LiquidarAntecipadamente))
+        Ui.Dialogos.Enqueue(Sub(d)
+                                Dim l = DirectCast(d, frmLiqAntecipada)
+                                l.tb_EmpresaEmpresa.Text = "500"
+                                l.tb_AgenteComissao.Text = "100"
+                                l.tb_ComercialComissao.Text = "50"
+                                l.BtConfirmar.PerformClick()
+                            End Sub)
+        Ui.Run(Sub() f.ToolBar_LiquidarAntecipadamente.PerformClick())
+        Dim dt = Programa.Consulta("SELECT PropostaLiquidadaAntecipadamente, LiquidacaoComNovoContrato FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & p1)
+        Assert.True(CBool(dt.Rows(0)(0)))
+        Assert.False(CBool(dt.Rows(0)(1)))
+        Assert.Equal(500D, CDec(Programa.Valor("SELECT Valor FROM isi_ccfinanceiras WHERE Sentido = 'D' AND Processo = " & p1)))
+        Assert.Equal(100D, CDec(Programa.Valor("SELECT Valor FROM isi_movFinanceiros WHERE Sentido = 'D' AND CodAgente = 'A1' AND Processo = " & p1)))
+        Assert.Equal(50D, CDec(Programa.Valor("SELECT Valor FROM isi_ccVendedor WHERE Sentido = 'D' AND CodVen = 'V1' AND Processo = " & p1)))
+        Assert.Equal("Liquidado Antecipadamente", Ui.Run(Function() f.lb_Estado.Text))
+        ' The lender's statement: the commission, then its reversal.
+        Dim dtExtracto As DataTable = Nothing
+        Ui.Dialogos.Enqueue(Sub(d)
+                                dtExtracto = DirectCast(DirectCast(d, FrmGrelha).Grid.DataSource, DataTable)
+                                d.Close()
+                            End Sub)
+        Ui.Dialogos.Enqueue(Sub(d) d.Close())
+        Ui.Dialogos.Enqueue(Sub(d) d.Close())
+        Ui.Run(Sub() f.ToolResumoFinanceiro.PerformClick())
+        Assert.Equal({500.0, 0.0}, dtExtracto.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r("Saldo"))).ToArray())
+
+        ' A new proposal of the same holder, sent to the lender, settles the old one: past 14
+        ' months nothing is reversed, the proposal is only marked (with a new contract).
+        Ui.Run(Sub() f.btCancelar.PerformClick())
+        Dim n = PropostaGravada(f)
+        Executa("UPDATE isi_processo SET Estado = 80 WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
+        Le(f, n)
+        Assert.True(Visivel(f.ts_Liquidar))
+        Ui.EscolheNaLista(p2.ToString)
+        Ui.Run(Sub() f.ts_Liquidar.PerformClick())
+        dt = Programa.Consulta("SELECT PropostaLiquidadaAntecipadamente, LiquidacaoComNovoContrato FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & p2)
+        Assert.True(CBool(dt.Rows(0)(0)))
+        Assert.True(CBool(dt.Rows(0)(1)))
+        Assert.Equal(0, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_ccfinanceiras WHERE Sentido = 'D' AND Processo = " & p2)))
+    End Sub
+
+    ''' <summary>A financed proposal (state 100) of Titular, with its request answered and the
+    ''' company commission paid the given months ago; returns its number.</summary>
+    Private Shared Function CriaFinanciada(ByVal iMesesComissao As Integer, ByVal iMesesResposta As Integer) As Integer
+        Dim n = CInt(Programa.Valor("SELECT COALESCE(MAX(NumeroProcesso), 0) FROM isi_processo WHERE Sector_Id = 1")) + 1
+        Executa("INSERT INTO isi_pedidos (Sector_Id, NumeroProcesso, CodFinanceira, TipoFinac, DataResposta, ValorAprovado, EntradaInicial, NumeroMeses, resTabela, resMensalidade, Resultado) VALUES (1, " & n & ", N'FIN01', N'CRD', DATEADD(month, " & iMesesResposta & ", GETDATE()), 20000, 0, 60, 2.5, 400, 1)")
+        Executa("INSERT INTO isi_ccfinanceiras (Sector_Id, Processo, dtMov, Documento, NumDoc, Descricao, Valor, Sentido, CodFinac) VALUES (1, " & n & ", DATEADD(month, " & iMesesComissao & ", GETDATE()), N'Comissão', N'1', N'Comissão', 500, N'C', N'FIN01')")
+        Dim iPedido = Programa.Valor("SELECT MAX(Reg_id) FROM isi_pedidos")
+        Dim iComissao = Programa.Valor("SELECT MAX(Reg_Id) FROM isi_ccfinanceiras")
+        Executa("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, Nif, CodAgente, CodVen, TipoProcesso, PedidoSeleccionado, NumeroMeses, comissaoFinanceira_reg, vlComissaoAg, dtProcComissao, ComVend, dtComVend) VALUES (1, " & n & ", GETDATE(), 100, N'" & Titular & "', N'A1', N'V1', N'AUT', " & iPedido & ", 60, " & iComissao & ", 100, GETDATE(), 50, GETDATE())")
+        Return n
+    End Function
+
 End Class
