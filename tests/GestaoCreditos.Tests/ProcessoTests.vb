@@ -3,9 +3,9 @@
 Public Class ProcessoTests
     Implements IDisposable
 
-    Private Const Titular As String = "123456789"
-    Private Const Titular2 As String = "100000010"
-    Private Const Fiador As String = "500000000"
+    Private Const Titular As String = "250000001"
+    Private Const Titular2 As String = "250000002"
+    Private Const Fiador As String = "250000003"
     Private Shared myDados As Boolean
     Private myMain As FrmMain
 
@@ -226,6 +226,43 @@ Public Class ProcessoTests
         Ui.Run(Sub() f.BtConfirmar.PerformClick())
     End Sub
 
+    ''' <summary>Runs acao with the mail settings pointing at a local SMTP server (Debian's
+    ''' python3-aiosmtpd); returns what the server received, with the subject decoded.</summary>
+    Private Shared Function Correio(ByVal acao As Action) As String
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim iPorta = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim psi As New ProcessStartInfo("/usr/bin/python3", "-u -m aiosmtpd -n -l 127.0.0.1:" & iPorta) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim sRecebido As New Text.StringBuilder
+        Using oServidor = Process.Start(psi)
+            AddHandler oServidor.OutputDataReceived, Sub(o, e)
+                                                          SyncLock sRecebido
+                                                              sRecebido.AppendLine(e.Data)
+                                                          End SyncLock
+                                                      End Sub
+            oServidor.BeginOutputReadLine()
+            Threading.Thread.Sleep(1000)
+            Dim oGeral As New cl_Geral
+            oGeral.ini_Escrever("eMail", "Servidor", "127.0.0.1")
+            oGeral.ini_Escrever("eMail", "Porta", iPorta.ToString)
+            oGeral.ini_Escrever("eMail", "Remetente", "gestao@exemplo.pt")
+            Ui.Run(acao)
+            Threading.Thread.Sleep(500)
+            oServidor.Kill()
+        End Using
+        ' The subject is an encoded word: "=?utf-8?Q?...?=" (Mono) or "=?utf-8?B?...?=".
+        Dim m = Text.RegularExpressions.Regex.Match(sRecebido.ToString, "Subject: =\?utf-8\?([BQ])\?(.*?)\?=", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        Dim bAssunto As Byte()
+        If m.Groups(1).Value.ToUpper = "B" Then
+            bAssunto = Convert.FromBase64String(m.Groups(2).Value)
+        Else
+            bAssunto = Text.RegularExpressions.Regex.Split(m.Groups(2).Value.Replace("_", " "), "(=[0-9A-F]{2})").SelectMany(
+                Function(x) If(x.StartsWith("="), {Convert.ToByte(x.Substring(1), 16)}, Text.Encoding.ASCII.GetBytes(x))).ToArray()
+        End If
+        Return sRecebido.ToString & vbLf & "Assunto: " & Text.Encoding.UTF8.GetString(bAssunto)
+    End Function
+
     <Fact>
     Public Sub Proposta_DoPedidoAoFinanciamento_EConclusao()
         Dim f = AbreProposta()
@@ -242,7 +279,10 @@ Public Class ProcessoTests
         Dim iPedido = CInt(Programa.Valor("SELECT MAX(Reg_id) FROM isi_pedidos WHERE Sector_Id = 1 AND NumeroProcesso = " & n))
         Assert.Equal("Processo aprovado", Ui.Run(Function() f.lb_Estado.Text))
         Assert.Equal("31/01/2026", Ui.Run(Function() f.desc_DataAprovacao.Text))
-        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        ' Saved, the approval is e-mailed to the first holder (cl_Configuracao key 2 is not "1").
+        Dim sCorreio = Correio(Sub() f.BtConfirmar.PerformClick())
+        Assert.Contains("To: titular@exemplo.pt", sCorreio)
+        Assert.Contains("Assunto: Aprovação", sCorreio)
         Dim dt = Programa.Consulta("SELECT Estado, DataFim, PedidoSeleccionado, DataAprovacao, UserAprovacao FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
         Assert.Equal(50, CInt(dt.Rows(0)("Estado")))
         Assert.Equal(New Date(2029, 2, 28), CDate(dt.Rows(0)("DataFim")).Date)
@@ -251,10 +291,16 @@ Public Class ProcessoTests
         Assert.Equal("admin", dt.Rows(0)("UserAprovacao"))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_pedidos WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
 
-        ' Signed (the contracts are asked for: not now), sent to the lender.
-        Ui.Respostas.Enqueue(DialogResult.No)
+        ' Signed: the two contracts of a car credit (reports 47, 46) get its number and sector.
         Avanca(f, n, f.ToolBar_Assinar)
         Assert.Equal(70, Estado(n))
+        For Each sMapa In {"CartaResponsabilidadeAgente.rpt", "CartaResponsabilidadeCliente.rpt"}
+            Dim oJanela = Ui.Run(Function() Application.OpenForms.OfType(Of Form)().Last(Function(j) j.Text = sMapa))
+            Dim sVisor = Ui.Run(Function() oJanela.Controls(0).Text)
+            Assert.Matches("(?m)^\s*0: " & n & "\s*$", sVisor)
+            Assert.Matches("(?m)^\s*1: 1\s*$", sVisor)
+            Ui.Run(Sub() oJanela.Close())
+        Next
         Avanca(f, n, f.ToolBar_EnvioFinanceira1)
         Assert.Equal(80, Estado(n))
         ' Financed: the company commission, 2.5% of 20000, is recorded once.
@@ -269,6 +315,23 @@ Public Class ProcessoTests
         Assert.Equal("Processo Financiado", Ui.Run(Function() f.lb_Estado.Text))
         Assert.True(Visivel(f.ToolBar_LiquidarAntecipadamente))
         Assert.True(Visivel(f.ToolResumoFinanceiro))
+    End Sub
+
+    <Fact>
+    Public Sub PedirDocumentacao_PedidosPorEnviar_SaoEnviadosAoGravar()
+        Dim f = AbreProposta()
+        Dim n = PropostaGravada(f)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_PedirDocumentacao.PerformClick())
+        Assert.Same(f.TabPage_Documentos, Ui.Run(Function() f.TabControl.SelectedTab))
+        NovaLinha(f.gr_Documentos, "Data Pedido", Date.Today, "Documento", "IRS", "Observações", "Último ano")
+        ' Saving asks whether to send the requests (Yes): the first holder gets them.
+        Dim sCorreio = Correio(Sub() f.BtConfirmar.PerformClick())
+        Assert.Contains("Deseja envia-los agora ?", String.Join("|", Ui.Mensagens))
+        Assert.Contains("To: titular@exemplo.pt", sCorreio)
+        Assert.Contains("Assunto: Solicitação de Documentos", sCorreio)
+        Assert.Equal(30, Estado(n))
+        Assert.True(CBool(Programa.Valor("SELECT EnviouPedido FROM isi_pedidosDocumentos WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
     End Sub
 
     <Fact>
