@@ -392,19 +392,19 @@ Partial Public Class frmProcesso
     End Sub
 
     Private Sub Resumo_Resize(sender As Object, e As EventArgs) Handles Resumo.Resize
-        ' The approval on the right; on the left the reason on top (refusal or withdrawal, one at a
-        ' time) and below it the notes and the personal-credit payment.
+        ' The approval on the right. On the left, on top the reason (refusal or withdrawal, one at
+        ' a time) and the personal-credit payment; below them the notes.
         Dim iAltura As Integer = (Resumo.ClientSize.Height - 30) \ 2
         With gb_Aprovacao
             .Top = 10
             .Left = Resumo.ClientSize.Width - (.Width + 10)
             .Height = Resumo.ClientSize.Height - 20
         End With
+        gb_PagamentoPessoal.SetBounds(gb_Aprovacao.Left - (gb_PagamentoPessoal.Width + 10), 10, gb_PagamentoPessoal.Width, iAltura)
         For Each oGrupo As GroupBox In {gb_ProcessoResusado, gb_DesistenciaTitular}
-            oGrupo.SetBounds(10, 10, gb_Aprovacao.Left - 20, iAltura)
+            oGrupo.SetBounds(10, 10, gb_PagamentoPessoal.Left - 20, iAltura)
         Next
-        gb_PagamentoPessoal.SetBounds(gb_Aprovacao.Left - (gb_PagamentoPessoal.Width + 10), iAltura + 20, gb_PagamentoPessoal.Width, iAltura)
-        gb_Observacoes.SetBounds(10, iAltura + 20, gb_PagamentoPessoal.Left - 20, iAltura)
+        gb_Observacoes.SetBounds(10, iAltura + 20, gb_Aprovacao.Left - 20, iAltura)
         ' Each of these holds only its text box (reason or notes), which fills it.
         For Each oGrupo As GroupBox In {gb_ProcessoResusado, gb_DesistenciaTitular, gb_Observacoes}
             For Each oTexto As Control In oGrupo.Controls

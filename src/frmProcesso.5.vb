@@ -361,6 +361,7 @@ Partial Public Class frmProcesso
         dtProc = oProc.Ler()
         If dtProc.Rows.Count = 0 Then Return False
 
+        Dim oEntidades() As TextBoxExt = Entidades()
         Dim oNomes() As Label = {desc_Titular1, desc_Titular2, desc_Titular3, desc_Fia1, desc_fia2}
         Dim sCampos() As String = {"Nif", "Nif2", "Nif3", "NifFiador", "Nif2Fiador"}
         With dtProc.Rows(0)
@@ -376,9 +377,9 @@ Partial Public Class frmProcesso
             If TransformaEmString(.Item("TipoProcesso")) > "" Then cb_Processo.SelectedValue = .Item("TipoProcesso")
             If Not IsDBNull(.Item("Seguros_Id")) Then cb_seguro.SelectedValue = .Item("Seguros_Id")
             For i As Integer = 0 To 4
-                Entidades()(i).Text = TransformaEmString(.Item(sCampos(i)))
-                oNomes(i).Text = oValida.DescricaoEntidade_Get(Entidades()(i).Text)
-                GestorErros.SetError(Entidades()(i), "")
+                oEntidades(i).Text = TransformaEmString(.Item(sCampos(i)))
+                oNomes(i).Text = oValida.DescricaoEntidade_Get(oEntidades(i).Text)
+                GestorErros.SetError(oEntidades(i), "")
             Next
             tb_Marca.Text = TransformaEmString(.Item("Marca"))
             tb_Modelo.Text = TransformaEmString(.Item("ModeloCarro"))
@@ -625,7 +626,7 @@ Partial Public Class frmProcesso
     ''' instalment and the fees (ValidarNumeroMesesCreditoPessoal, CalcularCustosPes).
     ''' </summary>
     Private Sub tb_CreditoPessoal_Validating(sender As Object, e As CancelEventArgs) Handles tb_valorCredito.Validating, tb_numeroMeses.Validating
-        If myQueroSair OrElse FichaTipoCredito <> myTipoCredito.Pessoal Then Exit Sub
+        If myQueroSair OrElse SemProposta() OrElse FichaTipoCredito <> myTipoCredito.Pessoal Then Exit Sub
         If sender Is tb_valorCredito AndAlso Not oProc.ValidaCreditoPessoal(TransformaEmDouble(tb_valorCredito.DecimalValue)) Then
             e.Cancel = True
             Exit Sub

@@ -79,8 +79,8 @@ Public Class ProcessoTests
         Escreve(f, f.tb_numero, n.ToString)
     End Sub
 
-    Private Shared Function Estado(ByVal n As Integer, Optional ByVal iSector As Integer = 1) As Integer
-        Return CInt(Programa.Valor("SELECT Estado FROM isi_processo WHERE Sector_Id = " & iSector & " AND NumeroProcesso = " & n))
+    Private Shared Function Estado(ByVal n As Integer) As Integer
+        Return CInt(Programa.Valor("SELECT Estado FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n))
     End Function
 
     Private Shared Function Visivel(ByVal oBotao As ToolStripItem) As Boolean
@@ -91,7 +91,7 @@ Public Class ProcessoTests
     Public Sub NovaProposta_GravadaEReaberta_PorNumeroEPeloSector()
         Dim f = AbreProposta()
         Dim n = PropostaGravada(f)
-        Dim dt = Programa.Consulta("SELECT Estado, Nif, CodAgente, CodVen, Marca, matricula, ValorCredito, NumeroMeses, Ano FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
+        Dim dt = Programa.Consulta("SELECT Estado, Nif, CodAgente, CodVen, matricula, ValorCredito FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
         Assert.Equal(10, CInt(dt.Rows(0)("Estado")))
         Assert.Equal(Titular, dt.Rows(0)("Nif"))
         Assert.Equal("A1", dt.Rows(0)("CodAgente"))
@@ -157,6 +157,11 @@ Public Class ProcessoTests
         Assert.Equal("Fiador Um", Ui.Run(Function() f.desc_Fia1.Text))
         Escreve(f, f.tb_Agente, "X9")
         Assert.Equal("O Agente indicado não existe !", Ui.UltimaMensagem())
+        Escreve(f, f.tb_Agente, "A1")
+        Escreve(f, f.tb_Angariador, "X9")
+        Assert.Equal("Angariador não existe !", Ui.UltimaMensagem())
+        Escreve(f, f.tb_Angariador, "AN1")
+        Assert.Equal("Angariador Um", Ui.Run(Function() f.desc_Angariador.Text))
         Executa("DELETE FROM isi_Fraude WHERE NIF = N'" & Fiador & "'")
     End Sub
 
