@@ -208,9 +208,9 @@ Partial Public Class frmProcesso
         If cb_Setor.FindStringExact(sSector) >= 0 Then cb_Setor.SelectedIndex = cb_Setor.FindStringExact(sSector)
         tb_numero.Text = iProposta.ToString
         tb_numero.Select()
-        ' The form is shown first because keys go to the active window. The Tab then leaves
-        ' tb_numero, raising its Leave and Validating events with the new number.
-        SendKeys.Send("{TAB}")
+        ' The Tab leaves tb_numero, raising its Leave and Validating events with the new number.
+        ' It is made here: Mono's SendKeys fails (InvalidCastException) while an MDI window is active.
+        Me.SelectNextControl(tb_numero, True, True, True, True)
 
     End Sub
     Private Sub ActivaTipoCreditoEcran()

@@ -333,9 +333,10 @@ Partial Public Class frmProcesso
     Private Sub Toolbar_Novo_Click(sender As Object, e As EventArgs) Handles Toolbar_Novo.Click
         oProc.Sector_Id = TransformaEmInteiro(cb_Setor.SelectedValue)
         tb_numero.Text = oProc.Criar().ToString
-        ' The Tab runs tb_numero's Validating, which loads the proposal just created.
+        ' The Tab runs tb_numero's Validating, which loads the proposal just created (made here,
+        ' as in MostraProposta, not with SendKeys).
         tb_numero.Select()
-        SendKeys.Send("{TAB}")
+        Me.SelectNextControl(tb_numero, True, True, True, True)
     End Sub
 
     Private Sub tb_numero_Validating(sender As Object, e As CancelEventArgs) Handles tb_numero.Validating

@@ -34,24 +34,18 @@ Public Class ProcessoTests
         Return Ui.Run(Function() myMain.MdiChildren.OfType(Of frmProcesso)().Last())
     End Function
 
-    ''' <summary>The Tab the program sends (SendKeys) after a pick: leaves the active field.</summary>
-    Private Shared Sub Tab(ByVal f As frmProcesso)
-        Ui.Run(Sub() f.SelectNextControl(f.ActiveControl, True, True, True, True))
-    End Sub
-
-    ''' <summary>Types into a field and leaves it, which runs its Validating.</summary>
+    ''' <summary>Types into a field and leaves it with Tab, which runs its Validating.</summary>
     Private Shared Sub Escreve(ByVal f As frmProcesso, ByVal oCampo As Control, ByVal sTexto As String)
         Ui.Run(Sub()
                    oCampo.Select()
                    oCampo.Text = sTexto
                End Sub)
-        Tab(f)
+        Ui.Run(Sub() f.SelectNextControl(f.ActiveControl, True, True, True, True))
     End Sub
 
-    ''' <summary>Nova Proposta, then the Tab that loads it; returns its number.</summary>
+    ''' <summary>Nova Proposta, which loads the proposal it creates; returns its number.</summary>
     Private Shared Function NovaProposta(ByVal f As frmProcesso) As Integer
         Ui.Run(Sub() f.Toolbar_Novo.PerformClick())
-        Tab(f)
         Return CInt(Ui.Run(Function() f.tb_numero.Text))
     End Function
 
@@ -123,7 +117,6 @@ Public Class ProcessoTests
             Programa.Entra("admin", "admin")
             Ui.Run(Sub() myMain.ChamaProposta(n, "Norte"))
             Dim g = Ui.Run(Function() myMain.MdiChildren.OfType(Of frmProcesso)().Last())
-            Tab(g)
             Assert.Equal("Norte", Ui.Run(Function() g.cb_Setor.Text))
             Assert.Equal("Titular Dois", Ui.Run(Function() g.desc_Titular1.Text))
         Finally
@@ -412,7 +405,6 @@ Public Class ProcessoTests
         Dim f = AbreProposta()
         Ui.Run(Sub() myMain.ChamaProposta(p1, "Sede"))
         f = Ui.Run(Function() myMain.MdiChildren.OfType(Of frmProcesso)().Last())
-        Tab(f)
         Assert.True(Visivel(f.ToolBar_LiquidarAntecipadamente))
         Ui.Dialogos.Enqueue(Sub(d)
                                 Dim l = DirectCast(d, frmLiqAntecipada)
