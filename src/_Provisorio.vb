@@ -38,8 +38,3 @@ Public Class cl_Paineis
         Throw New NotImplementedException()
     End Function
 End Class
-Partial Class frmProcesso
-    Private Sub preparaEcran()
-        Throw New NotImplementedException()
-    End Sub
-End Class
