@@ -848,7 +848,7 @@ Public Class cl_Objectivos
         For Each rssql As DataRow In myDt.Rows
             ' Months whose total is zero keep the preset 0.
             If TransformaEmDouble(rssql("valor")) <> 0 Then
-                resultados(rssql("Mes")) = TransformaEmDouble(rssql("valor"))
+                resultados(rssql("Mes") - 1) = TransformaEmDouble(rssql("valor"))
             End If
         Next
 
