@@ -869,7 +869,7 @@ Public Class cl_Processo
         Dim sSql As String = String.Empty
 
         Try
-            sSql = "SELECT  Estado, "
+            sSql = "SELECT  NumeroProcesso, Sector_Id, Estado, "
             sSql = sSql & " dtRecusa, "
             sSql = sSql & " userRecusa, "
             sSql = sSql & " MotRecusa, "
