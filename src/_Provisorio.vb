@@ -4,8 +4,3 @@ Public Class frmArquivoDigital : Inherits Form
     Public iNumeroSector As Integer, iNumeroProcesso As Integer, sPontoVenda As String
 End Class
 Public Class frmCodPostal : Inherits Form : End Class
-Partial Class frmProcesso
-    Private Sub preparaEcran()
-        Throw New NotImplementedException()
-    End Sub
-End Class
