@@ -152,24 +152,13 @@ Public Class PaineisTests
         Ui.Run(Sub() f.tb_Matricula.Text = "PN-15")
         Dim achadas = Linhas(f.gr_Grelha)
         Assert.Equal({"Sede/9001"}, achadas.Select(Function(r) CStr(r("Setor")) & "/" & CStr(r("Proposta"))))
-        ' The double-click opens the proposal: FrmMain.ChamaProposta → frmProcesso.MostraProposta.
-        ' (frmProcesso's own loading is another item's: its errors are kept out of the way here.)
-        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) Ui.Mensagens.Add(e.Exception.Message)
-        AddHandler Application.ThreadException, h
-        Dim sNumero As String
-        Try
-            sNumero = Ui.Run(Function()
+        ' The double-click opens the proposal in frmProcesso (FrmMain.ChamaProposta), in its sector.
+        Dim aAberta = Ui.Run(Function()
                                  Ui.DuploClique(f.gr_Grelha, 0)
                                  Dim p = myMain.MdiChildren.OfType(Of frmProcesso)().Single()
-                                 Dim sTexto = p.tb_numero.Text
-                                 p.Dispose()
-                                 Return sTexto
+                                 Return {p.cb_Setor.Text, p.tb_numero.Text, p.tb_NumeroProcessoFinanceira.Text}
                              End Function)
-            Ui.Espera()
-        Finally
-            RemoveHandler Application.ThreadException, h
-        End Try
-        Assert.Equal("9001", sNumero)
+        Assert.Equal({"Sede", "9001", "C-77"}, aAberta)
     End Sub
 
     <Fact>
