@@ -360,10 +360,10 @@ Public Class cl_Processo
         Else
             If TransformaEmBoolean(dT.Rows(0).Item("PropostaLiquidadaAntecipadamente")) Then
                 myJaFoiLiquidado = True
-                myDataTerminoCredito = Format(dT.Rows(0).Item("DataLiquidacaoAntecipada"), "dd/MM/yyyy")
+                myDataTerminoCredito = CDate(dT.Rows(0).Item("DataLiquidacaoAntecipada")).Date
             Else
                 myJaFoiLiquidado = False
-                myDataTerminoCredito = Format(dT.Rows(0).Item("DataPrevistaDeFim"), "dd/MM/yyyy")
+                myDataTerminoCredito = CDate(dT.Rows(0).Item("DataPrevistaDeFim")).Date
             End If
 
         End If
@@ -869,7 +869,7 @@ Public Class cl_Processo
         Dim sSql As String = String.Empty
 
         Try
-            sSql = "SELECT  Estado, "
+            sSql = "SELECT  NumeroProcesso, Sector_Id, Estado, "
             sSql = sSql & " dtRecusa, "
             sSql = sSql & " userRecusa, "
             sSql = sSql & " MotRecusa, "
