@@ -40,10 +40,11 @@ Public Class ComissoesTests
         Cria("isi_agente", "CodAgente", sAgente, "Nome, Percentagem", "N'Stand " & sAgente & "', 1")
         Cria("isi_vendedor", "CodVen", sVendedor, "NomeVendedor", "N'Vendedor " & sVendedor & "'")
         Cria("isi_entidades", "NIF", "123456789", "Nome", "N'Ana Cliente'")
-        Sql("INSERT INTO isi_pedidos (Sector_Id, NumeroProcesso, CodFinanceira, ValorAprovado, resTabela, Resultado) VALUES (1, " & iProposta & ", N'FIN01', 10000, 2.5, 1)")
+        Sql("INSERT INTO isi_pedidos (Sector_Id, NumeroProcesso, CodFinanceira, TipoFinac, ValorFinanciado, ValorAprovado, EntradaInicial, NumeroMeses, resTabela, resMensalidade, Resultado, DataResposta)" _
+            & " VALUES (1, " & iProposta & ", N'FIN01', N'CRD', 10000, 10000, 0, 48, 2.5, 250, 1, " & sQuando & ")")
         Dim iPedido As Integer = Programa.Valor("SELECT MAX(Reg_id) FROM isi_pedidos")
-        Sql("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, TipoProcesso, Nif, CodAgente, CodVen, CodFinanceira, PedidoSeleccionado, dtRecPagamento" & sExtra & ")" _
-            & " VALUES (1, " & iProposta & ", " & sQuando & ", 100, N'" & sTipo & "', N'123456789', N'" & sAgente & "', N'" & sVendedor & "', N'LX-" & iProposta & "', " & iPedido & ", " & sQuando & sValores & ")")
+        Sql("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, NumeroMeses, TipoProcesso, Nif, CodAgente, CodVen, CodFinanceira, PedidoSeleccionado, dtRecPagamento" & sExtra & ")" _
+            & " VALUES (1, " & iProposta & ", " & sQuando & ", 100, 48, N'" & sTipo & "', N'123456789', N'" & sAgente & "', N'" & sVendedor & "', N'LX-" & iProposta & "', " & iPedido & ", " & sQuando & sValores & ")")
         Return iProposta
     End Function
 
@@ -201,6 +202,21 @@ Public Class ComissoesTests
         Assert.Equal(280D, CDec(Programa.Valor("SELECT SUM(CASE WHEN Sentido = 'C' THEN Valor ELSE -Valor END) FROM isi_movFinanceiros WHERE CodAgente = N'PVC'")))
         Assert.Equal(2, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_movFinanceiros WHERE CodAgente = N'PVC'")))
         Assert.Equal("Saldo: " & Format(280, "###,##0.00"), f.lb_Saldo.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ContaCorrente_DuploCliqueAbreAPropostaDoMovimento()
+        Dim iProp = Proposta("PVF", "VF", "", "")
+        Dim iReg As Integer = Ui.Run(Function() New cl_Comissoes().Comissoes_Empresa_Gravar(0, 1, iProp, 250, "FIN01"))
+        Dim f = DirectCast(Menu(Function(m) m.ExtratoDeContaDeFinanceirasToolStripMenuItem), frmContasCorrentes)
+        Dim sAberta = Ui.Run(Function()
+                                 f.tb_Codigo.Text = "FIN01"
+                                 Assert.True(f.ValidateChildren())
+                                 Dim dt = DirectCast(f.Grelha.DataSource, DataTable)
+                                 Ui.DuploClique(f.Grelha, dt.Rows.IndexOf(dt.Select("Reg_Id = " & iReg).Single()))
+                                 Return f.myParent.MdiChildren.OfType(Of frmProcesso)().Single().tb_numero.Text
+                             End Function)
+        Assert.Equal(CStr(iProp), sAberta)
     End Sub
 
     <Fact>
