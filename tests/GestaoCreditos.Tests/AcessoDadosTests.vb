@@ -33,7 +33,11 @@ Public Class AcessoDadosTests
         Dim sFicheiro = Path.GetTempFileName() & ".png"
         Dim bytes As Byte() = {137, 80, 78, 71, 1, 2, 3}
         File.WriteAllBytes(sFicheiro, bytes)
-        Ui.Run(Sub() Call New Geral.AcessoDados().Logotipo_Add(sFicheiro, 5))
+        Dim f As FrmMain = Ui.Run(Function() New FrmMain())
+        Ui.Run(Sub() f.Show())
+        Ui.EscolheFicheiro(sFicheiro)
+        Ui.Run(Sub() f.InserirLogotipoToolStripMenuItem.PerformClick())
+        Ui.Run(Sub() f.Close())
         Assert.Equal(bytes, DirectCast(Programa.Valor("SELECT Logotipo FROM isi_Logotipo WHERE Aplicacao = 5"), Byte()))
     End Sub
 

@@ -187,13 +187,7 @@ Public Class ManutencaoTests
         Dim a = Ui.Run(Function() Application.OpenForms.OfType(Of frmArquivoDigital)().Last())
         Dim sFicheiro = IO.Path.Combine(IO.Path.GetTempPath(), "contrato-a91.txt")
         IO.File.WriteAllText(sFicheiro, "contrato")
-        Ui.Dialogos.Enqueue(Sub(d)
-                                ' Mono's file dialog: the name typed in its box, then its Open button.
-                                Dim fd = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-                                Dim Campo = Function(s As String) GetType(FileDialog).GetField(s, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd)
-                                DirectCast(Campo("fileNameComboBox"), ComboBox).Text = sFicheiro
-                                DirectCast(Campo("openSaveButton"), Button).PerformClick()
-                            End Sub)
+        Ui.EscolheFicheiro(sFicheiro)
         Ui.Run(Sub() a.btAdicionar.PerformClick())
         Assert.Equal("contrato-a91.txt", Programa.Valor("SELECT Ficheiro FROM isi_ArquivoDigital WHERE PontoVenda = N'PVA91'"))
         Assert.Equal(1, Ui.Run(Function() a.Grelha.Table.Records.Count))

@@ -99,6 +99,16 @@ Public Module Ui
                          End Sub)
     End Sub
 
+    ''' <summary>The next file dialog (Mono's own window) opens sFicheiro: its name typed in the box, then Open.</summary>
+    Public Sub EscolheFicheiro(ByVal sFicheiro As String)
+        Dialogos.Enqueue(Sub(d)
+                             Dim fd = d.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+                             Dim Campo = Function(s As String) GetType(FileDialog).GetField(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fd)
+                             DirectCast(Campo("fileNameComboBox"), ComboBox).Text = sFicheiro
+                             DirectCast(Campo("openSaveButton"), Button).PerformClick()
+                         End Sub)
+    End Sub
+
     Private Sub Vigia(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse myVistos.Contains(f) Then Continue For
