@@ -10,13 +10,6 @@ Public Class ArranqueTests
         myPrograma = oPrograma
     End Sub
 
-    Private Function AbreMain() As FrmMain
-        Dim f As FrmMain = Ui.Run(Function() New FrmMain())
-        Ui.Run(Sub() f.Show())
-        Ui.Espera()
-        Return f
-    End Function
-
     <Fact>
     Public Sub Login_ComAPalavraPasseCerta_PreencheASessao()
         Dim f = Programa.Entra("admin", "admin")
@@ -77,7 +70,8 @@ Public Class ArranqueTests
         Ui.Run(Sub() Call New AcessoDados().ExecutaSql("INSERT INTO isi_utilizadores (CodigoUtil, Nome, Nivel, palavrapasse, Activo) VALUES (N'leitor', N'Leitor', 0, N'" & oGeral.Encripta("leitor") & "', 0)"))
         Try
             Assert.True(Programa.Entra("leitor", "leitor").PodeSeguir)
-            Dim f = AbreMain()
+            Dim f = Ui.AbreMain()
+        Ui.Espera()
             Assert.False(f.Menu_Configuração.Enabled)
             Assert.False(f.menu_Utilitários.Enabled)
             Assert.False(f.ComissoesToolStripMenuItem.Enabled)
@@ -91,7 +85,8 @@ Public Class ArranqueTests
     <Fact>
     Public Sub PainelDeAlertas_MostraAPropostaCondicionalHaMaisDe20Dias()
         Ui.Run(Sub() Call New AcessoDados().ExecutaSql("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, dtAprovCondicional) VALUES (1, 9001, GETDATE() - 30, 20, GETDATE() - 25)"))
-        Dim f = AbreMain()
+        Dim f = Ui.AbreMain()
+        Ui.Espera()
         Dim p = Ui.Run(Function() f.MdiChildren.OfType(Of frmPainelAlertas)().Single())
         Assert.Contains(p.gr_Condicionados.Table.Records, Function(r) CInt(r.GetValue("Proposta")) = 9001)
         ' The Alertas menu opens it again.

@@ -12,11 +12,7 @@ Public Class ManutencaoTests
     Private ReadOnly myMain As FrmMain
 
     Public Sub New(p As Programa)
-        myMain = Ui.Run(Function()
-                            Dim m As New FrmMain
-                            m.Show()
-                            Return m
-                        End Function)
+        myMain = Ui.AbreMain()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -49,11 +49,7 @@ Public Class PaineisTests
                 "INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, Nif, DataFinanciamento, CodFinanceira, PedidoSeleccionado, Anulado, DataAnulacao, UserAnulacao, matricula) VALUES " &
                 "(1, 9001, '2015-05-01 00:00:00', 100, '111111111', '2015-05-20 00:00:00', 'C-77', 0, NULL, NULL, NULL, 'PN-15-01'), " &
                 "(1, 9002, '2015-05-02 00:00:00', 120, '111111111', '2015-05-21 00:00:00', 'C-78', 5, 1, '2015-06-01 00:00:00', 'ana', NULL)")
-        myMain = Ui.Run(Function()
-                            Dim m As New FrmMain
-                            m.Show()
-                            Return m
-                        End Function)
+        myMain = Ui.AbreMain()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -16,7 +16,7 @@ Public Class RelatoriosEmailTests
 
     <Fact>
     Public Sub MapaDeProducao_ChegaAoVisorComOMapaALigacaoEOsParametrosPorOrdem()
-        Dim f = AbreMain()
+        Dim f = Ui.AbreMain()
         Try
             Ui.Run(Sub() f.MapaDeProduçãoToolStripMenuItem.PerformClick())
             Dim s As String = Ui.Run(Function() Visor(f).Text)
@@ -32,7 +32,7 @@ Public Class RelatoriosEmailTests
 
     <Fact>
     Public Sub MapaSemLinhaNoDicionario_AvisaENaoAbreOVisor()
-        Dim f = AbreMain()
+        Dim f = Ui.AbreMain()
         Try
             Ui.Run(Sub() f.ExtrairMapa(2))
             Assert.StartsWith("Não foi possível abrir o mapa", Ui.UltimaMensagem())
@@ -77,7 +77,7 @@ Public Class RelatoriosEmailTests
 
     ''' <summary>Configuração › eMail, as a user fills the dialog.</summary>
     Private Shared Sub Configura(ByVal iPorta As Integer)
-        Dim f = AbreMain()
+        Dim f = Ui.AbreMain()
         Ui.Dialogos.Enqueue(Sub(d)
                                 Dim c = DirectCast(d, Geral.frmConfigurarMail)
                                 c.tb_Servidor.Text = "127.0.0.1"
@@ -92,14 +92,6 @@ Public Class RelatoriosEmailTests
                    f.Close()
                End Sub)
     End Sub
-
-    Private Shared Function AbreMain() As FrmMain
-        Return Ui.Run(Function()
-                          Dim f As New FrmMain
-                          f.Show()
-                          Return f
-                      End Function)
-    End Function
 
     Private Shared Function Visor(ByVal f As FrmMain) As CrystalReportViewer
         Return f.MdiChildren.SelectMany(Function(c) c.Controls.OfType(Of CrystalReportViewer)()).FirstOrDefault()

@@ -109,6 +109,15 @@ Public Module Ui
                          End Sub)
     End Sub
 
+    ''' <summary>A new main window, shown, as the program opens it after the login.</summary>
+    Public Function AbreMain() As FrmMain
+        Return Run(Function()
+                       Dim m As New FrmMain
+                       m.Show()
+                       Return m
+                   End Function)
+    End Function
+
     Private Sub Vigia(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse myVistos.Contains(f) Then Continue For
