@@ -37,6 +37,8 @@ Public Class Programa
         l.Stop()
         Pasta = Path.Combine(Path.GetTempPath(), "gc-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Pasta)
+        ' Mono's file dialog starts on the desktop and refuses to open a file while that folder is missing.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Pasta)
 
 #If DEBUG Then
         Const sConfiguracao As String = "Debug"

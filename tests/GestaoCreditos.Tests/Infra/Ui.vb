@@ -131,7 +131,9 @@ Public Module Ui
                 f.Close()
             ElseIf f.Modal AndAlso Dialogos.Count > 0 Then
                 myVistos.Add(f)
-                Dialogos.Dequeue()(f)
+                Dim acao = Dialogos.Dequeue()
+                ' Not inside the tick: a message box the dialog opens must still be answered.
+                myControlo.BeginInvoke(New MethodInvoker(Sub() acao(f)))
             End If
         Next
     End Sub
