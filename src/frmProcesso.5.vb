@@ -198,8 +198,9 @@ Partial Public Class frmProcesso
             dtProc.Rows(0).Item("cp_ValIva") = ctb_Iva.DecimalValue
             dtProc.Rows(0).Item("Cp_Cheque") = tb_NumeroCheque.Text.ToString
             dtProc.Rows(0).Item("Cp_Banco") = tb_Banco.Text.ToString
-            ' Financing result fields are saved only for state codes 31 to 100.
-            If dtProc.Rows(0).Item("Estado") > 30 And dtProc.Rows(0).Item("Estado") < 101 Then
+            ' Financing result fields are saved only for state codes 31 to 100, once a request is
+            ' approved (a proposal suspended before its approval has none).
+            If dtProc.Rows(0).Item("Estado") > 30 And dtProc.Rows(0).Item("Estado") < 101 And tb_PedidoAprovado.Text <> "" Then
                 dtProc.Rows(0).Item("DataFim") = dt_DataFimProcesso.Value
                 dtProc.Rows(0).Item("CodFinanceira") = tb_NumeroProcessoFinanceira.Text.ToString
                 dtProc.Rows(0).Item("CondicaoAprovacao") = tb_CondicaoAprovacao.Text
@@ -207,11 +208,11 @@ Partial Public Class frmProcesso
                 dtProc.Rows(0).Item("tabComAgente") = tb_ComissaoAgente.IntegerValue
             End If
 
-            ' One column holds both reasons: the refusal text when refused, otherwise the
-            ' withdrawal text.
+            ' One column holds both reasons: the refusal text when refused, the withdrawal text
+            ' when withdrawn; any other state (a cancellation) keeps the reason it had.
             If myEstado = cl_Processo.sitProc.Processo_recusado Then
                 dtProc.Rows(0).Item("MotRecusa") = tb_MotivoRecusa.Text
-            Else
+            ElseIf myEstado = cl_Processo.sitProc.Desistencia_do_cliente Then
                 dtProc.Rows(0).Item("MotRecusa") = tb_MotivoDesistencia.Text
             End If
         End If

@@ -330,6 +330,12 @@ Public Class ProcessoTests
         Assert.Contains("Assunto: Solicitação de Documentos", sCorreio)
         Assert.Equal(30, Estado(n))
         Assert.True(CBool(Programa.Valor("SELECT EnviouPedido FROM isi_pedidosDocumentos WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
+        ' Suspended before any approval: no end date and no approved request are written.
+        Avanca(f, n, f.ToolBar_Suspender)
+        Dim dt = Programa.Consulta("SELECT Estado, DataFim, PedidoSeleccionado FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
+        Assert.Equal(60, CInt(dt.Rows(0)("Estado")))
+        Assert.True(IsDBNull(dt.Rows(0)("DataFim")))
+        Assert.Equal(0, TransformaEmInteiro(dt.Rows(0)("PedidoSeleccionado")))
     End Sub
 
     <Fact>
@@ -354,6 +360,7 @@ Public Class ProcessoTests
         Ui.Run(Sub() f.ToolBar_Anular1.PerformClick())
         Assert.Equal(120, Estado(n))
         Assert.True(CBool(Programa.Valor("SELECT Anulado FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
+        Assert.Equal("Taxa de esforço elevada", Programa.Valor("SELECT MotRecusa FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n))
 
         Dim n2 = PropostaGravada(f)
         Le(f, n2)
