@@ -47,6 +47,10 @@ Public Class FrmMain
         ActivaPermissoes()
 
 
+        Dim oMdi = Controls.OfType(Of MdiClient)().First()
+        AddHandler oMdi.ControlAdded, AddressOf FilhoAdicionado
+        AddHandler oMdi.Layout, AddressOf FilhosReordenados
+
         ' The alert panel opens as an MDI child on every start, before the user picks anything.
         Dim _painelAlertas = New frmPainelAlertas
         _painelAlertas.MdiParent = Me
@@ -668,4 +672,68 @@ Public Class FrmMain
 
         f.Show()
     End Sub
+#Region "Janelas filhas sob Mono"
+
+    ' The child that last raised Activated and has not raised Deactivate since.
+    Private myFilhoActivo As Form
+
+    Private Sub FilhoAdicionado(ByVal sender As Object, ByVal e As ControlEventArgs)
+        Dim oFilho As Form = e.Control
+        AddHandler oFilho.Activated, Sub() myFilhoActivo = oFilho
+        AddHandler oFilho.Deactivate, Sub() If myFilhoActivo Is oFilho Then myFilhoActivo = Nothing
+        LigaSaidas(oFilho)
+    End Sub
+
+    ''' <summary>
+    ''' Mono brings a child to the front (Windows menu, a click on it, another closed) without its
+    ''' Activated, nor the Deactivate of the one it leaves, when this window already names it as its
+    ''' ActiveControl. Once the activation is over, the front child that did not raise Activated
+    ''' gets the pair, as on Windows.
+    ''' </summary>
+    Private Sub FilhosReordenados(ByVal sender As Object, ByVal e As LayoutEventArgs)
+        If IsHandleCreated AndAlso Not IsDisposed Then BeginInvoke(New MethodInvoker(AddressOf ConfirmaActivacao))
+    End Sub
+
+    Private Sub ConfirmaActivacao()
+        Dim oFrente = ActiveMdiChild
+        If oFrente Is Nothing OrElse oFrente Is myFilhoActivo Then Exit Sub
+        Dim Dispara = Sub(f As Form, sEvento As String) GetType(Form).GetMethod(sEvento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+        If myFilhoActivo IsNot Nothing AndAlso Not myFilhoActivo.IsDisposed Then Dispara(myFilhoActivo, "OnDeactivate")
+        Dispara(oFrente, "OnActivated")
+    End Sub
+
+    ''' <summary>
+    ''' Mono leaves the box that holds the focus in an MDI child, and runs its Validating, whenever
+    ''' this window activates that child again (the child shown, this window activated after a
+    ''' message box). Windows checks a box only when the user leaves it. A move inside the child
+    ''' names its new ActiveControl before the Leave, so a Leave while the child still names the box
+    ''' comes from here: the box causes no validation until this activation is over, or until the
+    ''' user really leaves it, whichever comes first.
+    ''' </summary>
+    Private Sub LigaSaidas(ByVal oControlo As Control)
+        AddHandler oControlo.Leave, AddressOf Filho_Leave
+        For Each c As Control In oControlo.Controls
+            LigaSaidas(c)
+        Next
+    End Sub
+
+    Private ReadOnly myCaixasSuspensas As New HashSet(Of Control)
+
+    Private Sub Filho_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        Dim oCaixa As Control = sender
+        Dim oActivo As Control = oCaixa.FindForm()
+        Do While TypeOf oActivo Is ContainerControl AndAlso CType(oActivo, ContainerControl).ActiveControl IsNot Nothing
+            oActivo = CType(oActivo, ContainerControl).ActiveControl
+        Loop
+        If oActivo IsNot oCaixa Then
+            If myCaixasSuspensas.Remove(oCaixa) Then oCaixa.CausesValidation = True
+        ElseIf oCaixa.CausesValidation Then
+            oCaixa.CausesValidation = False
+            myCaixasSuspensas.Add(oCaixa)
+            BeginInvoke(New MethodInvoker(Sub() If myCaixasSuspensas.Remove(oCaixa) Then oCaixa.CausesValidation = True))
+        End If
+    End Sub
+
+#End Region
+
 End Class

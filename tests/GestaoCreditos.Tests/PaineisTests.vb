@@ -117,13 +117,18 @@ Public Class PaineisTests
 
     <Fact>
     Public Sub PainelDeCliente_ListaAsPropostasDoProponente()
+        ' Opening checks nothing; an unknown code left with Tab says so once, and keeps the focus.
+        Dim iMensagens = Ui.Mensagens.Count
         Dim f = Abre(Of frmPainelCliente)(myMain.PainelDeClienteToolStripMenuItem)
-        Dim bCancelado = Ui.Run(Function()
-                                    f.Tb_Codigo.Text = "000000000"
-                                    Return Valida(f.Tb_Codigo)
-                                End Function)
-        Assert.True(bCancelado)
-        Assert.Equal("Entidade indicada não existe !", Ui.UltimaMensagem())
+        Ui.Espera(1000)
+        Assert.Equal(iMensagens, Ui.Mensagens.Count)
+        Ui.Run(Sub()
+                   f.Tb_Codigo.Text = "000000000"
+                   f.SelectNextControl(f.Tb_Codigo, True, True, True, True)
+               End Sub)
+        Ui.Espera(1500)
+        Assert.Equal({"Entidade indicada não existe !"}, Ui.Mensagens.Skip(iMensagens))
+        Assert.Same(f.Tb_Codigo, Ui.Run(Function() f.ActiveControl))
 
         Ui.Run(Sub()
                    f.Tb_Codigo.Text = Cliente
