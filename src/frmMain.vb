@@ -672,6 +672,7 @@ Public Class FrmMain
 
         f.Show()
     End Sub
+
 #Region "Janelas filhas sob Mono"
 
     ' The child that last raised Activated and has not raised Deactivate since.
