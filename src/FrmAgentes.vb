@@ -130,14 +130,16 @@ Public Class FrmAgentes
         Me.KeyPreview = True
 
         Ecran_Limpa()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        FrmAgentes_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub FrmAgentes_Resize(sender As Object, e As System.EventArgs) Handles MyBase.Resize
         With Painel
             .Top = Ribbon.Height + 10
             .Left = 10
-            .Width = Me.Width - 20
-            .Height = Me.Height - (Ribbon.Height + 30 + BtConfirmar.Height)
+            .Width = Me.ClientSize.Width - 20
+            .Height = Me.ClientSize.Height - (Ribbon.Height + 30 + BtConfirmar.Height)
         End With
 
         With TabControl
@@ -161,7 +163,7 @@ Public Class FrmAgentes
         End With
 
         With BtConfirmar
-            .Top = Me.Height - (.Height + 10)
+            .Top = Me.ClientSize.Height - (.Height + 10)
             .Left = Painel.Left
         End With
         With btCancelar
@@ -174,7 +176,7 @@ Public Class FrmAgentes
         End With
         With btSair
             .Top = BtConfirmar.Top
-            .Left = Me.Width - (btSair.Width + 10)
+            .Left = Me.ClientSize.Width - (btSair.Width + 10)
         End With
     End Sub
 

@@ -44,6 +44,8 @@ Public Class FrmGeraKey
         mylog.Log_inserir("Acesso a geração de chaves de clientes vip")
 
         Me.Text = "Gerar chave de acesso"
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        FrmGeraKey_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub FrmGeraKey_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
@@ -51,13 +53,13 @@ Public Class FrmGeraKey
         With Me.Painel
             .Top = Ribbon.Height + 10
             .Left = 10
-            .Width = Width - 20
-            .Height = Height - (Ribbon.Height + 30 + btSair.Height)
+            .Width = Me.ClientSize.Width - 20
+            .Height = Me.ClientSize.Height - (Ribbon.Height + 30 + btSair.Height)
         End With
 
         With Me.btSair
-            .Top = Height - (.Height + 10)
-            .Left = Width - (btSair.Width + 10)
+            .Top = Me.ClientSize.Height - (.Height + 10)
+            .Left = Me.ClientSize.Width - (btSair.Width + 10)
         End With
     End Sub
 

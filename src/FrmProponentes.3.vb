@@ -352,12 +352,15 @@ Partial Public Class FrmProponentes
             ' after typing.
             SendKeys.Send("{TAB}")
         End If
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        FrmPreponentes_Resize(Me, EventArgs.Empty)
 
     End Sub
     Private Sub FrmPreponentes_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         With TabControl
             .Left = 10
-            .Width = Painel.Width - 20
+            ' The panel, laid out below, is the client width less 20.
+            .Width = Me.ClientSize.Width - 40
         End With
 
         ' Observations stay 6 pixels narrower than the tab control.

@@ -87,6 +87,8 @@ Public Class FrmTipoFinanciamento
         Me.Text = "Tipo de Financiamento"
         ' Lets the form see Enter before the focused control, so KeyDown can turn it into Tab.
         Me.KeyPreview = True
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        FrmTipoFinanciamento_Resize(Me, EventArgs.Empty)
 
     End Sub
 
@@ -94,14 +96,14 @@ Public Class FrmTipoFinanciamento
         With Me.Painel
             .Top = Ribbon.Height + +10
             .Left = 10
-            .Width = Me.Width - 20
-            ' With Ribbon.Height 35 and button height 23, the panel is Height - 88 tall, starting
+            .Width = Me.ClientSize.Width - 20
+            ' With Ribbon.Height 35 and button height 23, the panel is the client height - 88 tall, starting
             ' at 45.
-            .Height = Me.Height - (Ribbon.Height + 30 + BtConfirmar.Height)
+            .Height = Me.ClientSize.Height - (Ribbon.Height + 30 + BtConfirmar.Height)
         End With
 
         With Me.BtConfirmar
-            .Top = Me.Height - (.Height + 10)
+            .Top = Me.ClientSize.Height - (.Height + 10)
             .Left = Me.Painel.Left
         End With
 
@@ -117,7 +119,7 @@ Public Class FrmTipoFinanciamento
 
         With Me.btSair
             .Top = Me.BtConfirmar.Top
-            .Left = Me.Width - (btSair.Width + 10)
+            .Left = Me.ClientSize.Width - (btSair.Width + 10)
         End With
 
     End Sub

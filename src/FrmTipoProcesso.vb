@@ -107,6 +107,8 @@ Public Class FrmTipoProcesso
         Me.Text = "Tipo de processo"
         Me.KeyPreview = True
         tb_Codigo.Select()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        FrmTipoProcesso_Resize(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>

@@ -107,6 +107,8 @@ Public Class frmAngariadores
         Icon = MdiParent.Icon
         Text = "Angariadores"
         KeyPreview = True
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmAngariadores_Resize(Me, EventArgs.Empty)
 
     End Sub
 

@@ -94,6 +94,8 @@ Public Class frmCodPostal
         Icon = MdiParent.Icon
         Text = "Códigos Postais"
         KeyPreview = True
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmCodPostal_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub frmCodPostal_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize

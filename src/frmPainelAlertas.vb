@@ -17,6 +17,8 @@ Public Class frmPainelAlertas
         KeyPreview = True
         'CarregaGrelhas
         CarregaGrelhas()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmPainelAlertas_Resize(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>

@@ -21,6 +21,8 @@ Public Class frmPainelBordo
         Tabulador.SelectedIndex = 0
         Call PreparaEcran()
         Call Update(True)
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmPainelBordo_Resize(Me, EventArgs.Empty)
     End Sub
     Private Sub Tabulador_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Tabulador.SelectedIndexChanged
     End Sub

@@ -16,6 +16,8 @@ Public Class frmPainelCliente
         ' Enter into Tab.
         Me.KeyPreview = True
         LimpaForm()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmPainelCliente_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub frmPainelCliente_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize

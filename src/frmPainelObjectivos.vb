@@ -178,6 +178,8 @@ Friend Class frmPainelObjectivos
         ' date-type selections it sets.
         PreparaEcra()
         CarregaObjectivos()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmPainelObjectivos_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub frmPainelObjectivos_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize

@@ -106,6 +106,8 @@ Public Class frmPesquisa
         Me.Top = (myParent.ClientSize.Height - Me.Height) / 2
 
         Call LimpaForm()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmPesquisa_Resize(Me, EventArgs.Empty)
 
     End Sub
 

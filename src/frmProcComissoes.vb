@@ -453,18 +453,19 @@ Public Class frmProcComissoes
     Private Sub frmProcComissoesvb_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         KeyPreview = True
+        ' The widths are the designer's (font 6 wide), scaled as the font scaled the controls.
         Select Case ccTipo
             Case tipo.Empresa
                 Me.Text = "Comissões de Empresa"
-                Me.Width = 830
+                Me.Width = 830 * CurrentAutoScaleDimensions.Width / 6
             Case tipo.Agentes
                 Me.Text = "Comissões de Ponto de Venda"
-                Me.Width = 830
+                Me.Width = 830 * CurrentAutoScaleDimensions.Width / 6
             Case tipo.Comerciais
                 Me.Text = "Comissões de  Comerciais"
                 ' The target boxes sit near the right edge at x 1100, so only the Comerciais width
                 ' shows them. They stay hidden for the other types.
-                Me.Width = 1235
+                Me.Width = 1235 * CurrentAutoScaleDimensions.Width / 6
             Case Else
                 Me.Text = ""
         End Select
@@ -780,8 +781,14 @@ Public Class frmProcComissoes
                 .Verb = "open"
             End With
 
-            ' The exported file is opened with the program associated with its extension.
-            processo.Start()
+            ' The exported file is opened with the program associated with its extension. Where none
+            ' starts (Mono hands no document to the desktop's opener), the file stays written and the
+            ' reason is shown.
+            Try
+                processo.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, Me.Text)
+            End Try
         End If
     End Sub
 

@@ -303,7 +303,8 @@ Partial Public Class frmProcesso
     End Sub
 
     Private Sub frmProcesso_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Width = 1000
+        ' The width is the designer's (font 6 wide), scaled as the font scaled the controls.
+        Me.Width = 1000 * CurrentAutoScaleDimensions.Width / 6
         Me.Height = 718
 
         ' This centres the form on the primary screen's working area. A 1920-wide area gives (1920

@@ -501,12 +501,6 @@ Partial Class frmProcesso
         Me.Painel.Controls.Add(Me.tb_Angariador)
         Me.Painel.Controls.Add(Me.TabControlAdv1)
         Me.Painel.Controls.Add(Me.tb_numero)
-        Me.Painel.Controls.Add(Me.lb_vTotal)
-        Me.Painel.Controls.Add(Me.ctb_vTotal)
-        Me.Painel.Controls.Add(Me.lb_vIva)
-        Me.Painel.Controls.Add(Me.ctb_Iva)
-        Me.Painel.Controls.Add(Me.lb_vServico)
-        Me.Painel.Controls.Add(Me.ctb_Servico)
         Me.Painel.Controls.Add(Me.lb_Estado)
         Me.Painel.Controls.Add(Me.cb_Processo)
         Me.Painel.Controls.Add(Me.lb_TipoProc)
@@ -893,6 +887,12 @@ Partial Class frmProcesso
         Me.tab_Valores.Controls.Add(Me.tb_valorCredito)
         Me.tab_Valores.Controls.Add(Me.lb_EntradaInicial)
         Me.tab_Valores.Controls.Add(Me.tb_EntradaInicial)
+        Me.tab_Valores.Controls.Add(Me.lb_vTotal)
+        Me.tab_Valores.Controls.Add(Me.ctb_vTotal)
+        Me.tab_Valores.Controls.Add(Me.lb_vIva)
+        Me.tab_Valores.Controls.Add(Me.ctb_Iva)
+        Me.tab_Valores.Controls.Add(Me.lb_vServico)
+        Me.tab_Valores.Controls.Add(Me.ctb_Servico)
         Me.tab_Valores.ForeColor = System.Drawing.Color.FromArgb(CType(CType(38, Byte), Integer), CType(CType(38, Byte), Integer), CType(CType(38, Byte), Integer))
         Me.tab_Valores.Image = Nothing
         Me.tab_Valores.ImageSize = New System.Drawing.Size(16, 16)
@@ -1034,7 +1034,7 @@ Partial Class frmProcesso
         '
         Me.lb_vTotal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lb_vTotal.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.lb_vTotal.Location = New System.Drawing.Point(648, 200)
+        Me.lb_vTotal.Location = New System.Drawing.Point(61, 58)
         Me.lb_vTotal.Name = "lb_vTotal"
         Me.lb_vTotal.Size = New System.Drawing.Size(93, 19)
         Me.lb_vTotal.TabIndex = 67
@@ -1048,7 +1048,7 @@ Partial Class frmProcesso
         Me.ctb_vTotal.CurrencyGroupSeparator = ChrW(160) & "."
         Me.ctb_vTotal.DecimalValue = New Decimal(New Integer() {100, 0, 0, 131072})
         Me.ctb_vTotal.Enabled = False
-        Me.ctb_vTotal.Location = New System.Drawing.Point(747, 202)
+        Me.ctb_vTotal.Location = New System.Drawing.Point(160, 57)
         Me.ctb_vTotal.Name = "ctb_vTotal"
         Me.ctb_vTotal.Size = New System.Drawing.Size(92, 20)
         Me.ctb_vTotal.TabIndex = 66
@@ -1060,7 +1060,7 @@ Partial Class frmProcesso
         '
         Me.lb_vIva.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lb_vIva.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.lb_vIva.Location = New System.Drawing.Point(458, 200)
+        Me.lb_vIva.Location = New System.Drawing.Point(61, 32)
         Me.lb_vIva.Name = "lb_vIva"
         Me.lb_vIva.Size = New System.Drawing.Size(57, 19)
         Me.lb_vIva.TabIndex = 65
@@ -1074,7 +1074,7 @@ Partial Class frmProcesso
         Me.ctb_Iva.CurrencyGroupSeparator = ChrW(160) & "."
         Me.ctb_Iva.DecimalValue = New Decimal(New Integer() {100, 0, 0, 131072})
         Me.ctb_Iva.Enabled = False
-        Me.ctb_Iva.Location = New System.Drawing.Point(521, 199)
+        Me.ctb_Iva.Location = New System.Drawing.Point(160, 31)
         Me.ctb_Iva.Name = "ctb_Iva"
         Me.ctb_Iva.Size = New System.Drawing.Size(92, 20)
         Me.ctb_Iva.TabIndex = 64
@@ -1086,7 +1086,7 @@ Partial Class frmProcesso
         '
         Me.lb_vServico.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lb_vServico.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.lb_vServico.Location = New System.Drawing.Point(648, 177)
+        Me.lb_vServico.Location = New System.Drawing.Point(61, 6)
         Me.lb_vServico.Name = "lb_vServico"
         Me.lb_vServico.Size = New System.Drawing.Size(93, 19)
         Me.lb_vServico.TabIndex = 63
@@ -1100,7 +1100,7 @@ Partial Class frmProcesso
         Me.ctb_Servico.CurrencyGroupSeparator = ChrW(160) & "."
         Me.ctb_Servico.DecimalValue = New Decimal(New Integer() {100, 0, 0, 131072})
         Me.ctb_Servico.Enabled = False
-        Me.ctb_Servico.Location = New System.Drawing.Point(747, 176)
+        Me.ctb_Servico.Location = New System.Drawing.Point(160, 5)
         Me.ctb_Servico.Name = "ctb_Servico"
         Me.ctb_Servico.Size = New System.Drawing.Size(92, 20)
         Me.ctb_Servico.TabIndex = 62

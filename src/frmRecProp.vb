@@ -13,6 +13,8 @@ Public Class frmRecProp
         Me.Top = (myParent.ClientSize.Height - Me.Height) / 2
 
         LimpaForm()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmRecProp_Resize(Me, EventArgs.Empty)
 
     End Sub
 

@@ -21,6 +21,8 @@ Public Class frmRecusaPropostaFinanciada
         Top = CInt((myParent.ClientSize.Height - Height) / 2)
 
         LimpaForm()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmRecusaPropostaFinanciada_Resize(Me, EventArgs.Empty)
 
     End Sub
 

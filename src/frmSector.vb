@@ -119,6 +119,8 @@ Public Class frmSector
         FormataRibbon(Ribbon)
         Me.Text = "Setores"
         Me.KeyPreview = True
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmSector_Resize(Me, EventArgs.Empty)
     End Sub
     Private Sub frmSector_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 

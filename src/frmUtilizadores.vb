@@ -140,6 +140,8 @@ Public Class frmUtilizadores
         Me.Text = "Utilizadores"
 
         Call LimpaForm()
+        ' Laid out again: the form's autoscaling also scales what Resize has already placed.
+        frmUtilizadores_Resize(Me, EventArgs.Empty)
     End Sub
 
     Private Sub frmUtilizadores_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
@@ -147,11 +149,11 @@ Public Class frmUtilizadores
         With Painel
             .Top = Ribbon.Height + 10
             .Left = 10
-            .Width = Me.Width - 20
-            .Height = Me.Height - (Ribbon.Height + 30 + BtConfirmar.Height)
+            .Width = Me.ClientSize.Width - 20
+            .Height = Me.ClientSize.Height - (Ribbon.Height + 30 + BtConfirmar.Height)
         End With
         With BtConfirmar
-            .Top = Me.Height - (.Height + 10)
+            .Top = Me.ClientSize.Height - (.Height + 10)
             .Left = Painel.Left
         End With
         With btCancelar
@@ -164,7 +166,7 @@ Public Class frmUtilizadores
         End With
         With btSair
             .Top = BtConfirmar.Top
-            .Left = Me.Width - (btSair.Width + 10)
+            .Left = Me.ClientSize.Width - (btSair.Width + 10)
         End With
     End Sub
 
@@ -190,7 +192,7 @@ Public Class frmUtilizadores
                 tb_Codigo.Text = myDataTable.Rows(0).Item("Codigo").ToString
                 tb_Nome.Text = myDataTable.Rows(0).Item("Nome").ToString
                 tb_password.Text = Base.Desencripta(myDataTable.Rows(0).Item("PassWord").ToString)
-                cb_Nivel.SelectedValue = myDataTable.Rows(0).Item("Nivel").ToString
+                cb_Nivel.SelectedValue = myDataTable.Rows(0).Item("Nivel")
                 cb_Inactivo.Checked = TransformaEmBoolean(myDataTable.Rows(0).Item("Inactivo"))
 
                 rsMode = rsTipo.UpdateRecord

@@ -251,7 +251,12 @@ Namespace Syncfusion.Windows.Forms.Tools
                 If value = shown Then Return
                 shown = value
                 If owner Is Nothing Then Return
+                ' The page shown stays shown, and hiding it shows its neighbour, as the real control does:
+                ' Mono's TabControl selects a page that moves onto the selected index without showing it.
+                Dim selected As TabPage = owner.SelectedTab
                 If Not value Then
+                    Dim i As Integer = owner.TabPages.IndexOf(Me)
+                    If selected Is Me AndAlso owner.TabCount > 1 Then owner.SelectedIndex = If(i + 1 < owner.TabCount, i + 1, i - 1)
                     owner.TabPages.Remove(Me)
                 Else
                     Dim index As Integer = 0
@@ -260,6 +265,7 @@ Namespace Syncfusion.Windows.Forms.Tools
                         If other Is Nothing OrElse other.ordinal < ordinal Then index += 1
                     Next
                     owner.TabPages.Insert(index, Me)
+                    If selected IsNot Nothing Then owner.SelectedTab = selected
                 End If
             End Set
         End Property

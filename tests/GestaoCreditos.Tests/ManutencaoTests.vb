@@ -307,6 +307,29 @@ Public Class ManutencaoTests
     End Sub
 
     <Fact>
+    Public Sub Utilizadores_AlteradoGuardaNomeNivelESectores()
+        Executa("INSERT INTO isi_utilizadores (CodigoUtil, Nome, Nivel, palavrapasse) VALUES (N'u92', N'Antes', 2, N'" & New cl_Geral().Encripta("segredo") & "')")
+        Dim f = Abre(Of frmUtilizadores)(Function(m) m.UtilizadoresToolStripMenuItem)
+        Escreve(f.tb_Codigo, "u92", f.tb_Nome)
+        ' The stored level is shown; the name and a sector are changed, the level kept.
+        Assert.Equal(2, Ui.Run(Function() CInt(f.cb_Nivel.SelectedValue)))
+        Ui.Run(Sub()
+                   f.tb_Nome.Text = "Depois"
+                   DirectCast(f.DataGrid.DataSource, DataTable).Rows(0)("Acesso") = True
+                   f.BtConfirmar.PerformClick()
+               End Sub)
+        Dim dt = Programa.Consulta("SELECT Nome, Nivel FROM isi_utilizadores WHERE CodigoUtil = N'u92'")
+        Assert.Equal("Depois", dt.Rows(0)("Nome"))
+        Assert.Equal(2, CInt(dt.Rows(0)("Nivel")))
+        Assert.Equal(1, Conta("isi_Utilizador_Sector WHERE CodigoUtil = N'u92' AND Sector_Id = 1"))
+        Escreve(f.tb_Codigo, "u92", f.tb_Nome)
+        Assert.Equal("Depois", Ui.Run(Function() f.tb_Nome.Text))
+        Assert.Equal(2, Ui.Run(Function() CInt(f.cb_Nivel.SelectedValue)))
+        Assert.True(Ui.Run(Function() CBool(DirectCast(f.DataGrid.DataSource, DataTable).Rows(0)("Acesso"))))
+        Ui.Run(Sub() f.btAnular.PerformClick())
+    End Sub
+
+    <Fact>
     Public Sub TiposDeProcesso_CriaEApaga()
         Dim f = Abre(Of FrmTipoProcesso)(Function(m) m.TipoDeProcessoToolStripMenuItem)
         Escreve(f.tb_Codigo, "TP9", f.tb_Nome)

@@ -195,6 +195,43 @@ Public Class ProcessoTests
         Assert.Equal(34.5D, CDec(dt.Rows(0)("Cp_ValIva")))
     End Sub
 
+    <Fact>
+    Public Sub CreditoPessoal_EscolhidoELido_MostraOsValoresComAsDespesas()
+        Dim f = AbreProposta()
+        Dim n = NovaProposta(f)
+        ' Chosen while the vehicle page is showing.
+        Ui.Run(Sub() f.cb_Processo.SelectedValue = "PES")
+        VeValores(f)
+        Ui.Run(Sub() f.tb_numeroMeses.Value = 36)
+        Escreve(f, f.tb_valorCredito, "10000")
+        Escreve(f, f.tb_Agente, "A1")
+        Escreve(f, f.tb_Titular_1, Titular)
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        ' Read into a new window, which opens on the vehicle page.
+        Ui.Run(Sub() myMain.Menu_proposta.PerformClick())
+        Dim g = Ui.Run(Function() myMain.MdiChildren.OfType(Of frmProcesso)().Last())
+        Le(g, n)
+        VeValores(g)
+        Assert.Equal(184.5D, Ui.Run(Function() g.ctb_vTotal.DecimalValue))
+    End Sub
+
+    ''' <summary>The values page is the one shown, and each fee box is what the user sees at its place.</summary>
+    Private Shared Sub VeValores(ByVal f As frmProcesso)
+        Ui.Run(Sub()
+                   Assert.Same(f.tab_Valores, f.TabControlAdv1.SelectedTab)
+                   For Each c As Control In {f.ctb_Servico, f.ctb_Iva, f.ctb_vTotal}
+                       Dim p = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+                       Dim o As Control = f
+                       Dim k = o.GetChildAtPoint(o.PointToClient(p), GetChildAtPointSkip.Invisible)
+                       Do While k IsNot Nothing
+                           o = k
+                           k = o.GetChildAtPoint(o.PointToClient(p), GetChildAtPointSkip.Invisible)
+                       Loop
+                       Assert.Same(c, o)
+                   Next
+               End Sub)
+    End Sub
+
     ''' <summary>A new line in a grid, with its values. (The stand-in grid's empty new-row line,
     ''' which Mono's DataGridView opens when the table grows, is left as the user leaves it: Esc.)</summary>
     Private Shared Sub NovaLinha(ByVal g As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl, ByVal ParamArray oValores() As Object)
