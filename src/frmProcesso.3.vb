@@ -38,7 +38,8 @@ Partial Public Class frmProcesso
             .TableDescriptor.Columns("Financiamento").Width = 120
             .TableDescriptor.Columns("Financiamento").Appearance.AnyRecordFieldCell.CellType = GridCellTypeName.ComboBox
             DirectCast(.TableDescriptor.Columns("Financiamento").Appearance.AnyRecordFieldCell, GridStyleInfo).DataSource = oProc.TipoFinanciamento_Get
-            DirectCast(.TableDescriptor.Columns("Financiamento").Appearance.AnyRecordFieldCell, GridStyleInfo).DisplayMember = "Nome"
+            ' The financing types' list names its text column Descrição (cl_TipoFinanciamento.Lista).
+            DirectCast(.TableDescriptor.Columns("Financiamento").Appearance.AnyRecordFieldCell, GridStyleInfo).DisplayMember = "Descrição"
             DirectCast(.TableDescriptor.Columns("Financiamento").Appearance.AnyRecordFieldCell, GridStyleInfo).ValueMember = "Código"
             DirectCast(.TableDescriptor.Columns("Financiamento").Appearance.AnyRecordFieldCell, GridStyleInfo).DropDownStyle = GridDropDownStyle.AutoComplete
 

@@ -285,24 +285,21 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
             Dim s = Appearance.AnyRecordFieldCell
             If s.CellType = GridCellTypeName.ComboBox AndAlso (s.DataSource IsNot Nothing OrElse s.ChoiceList IsNot Nothing) Then
                 Dim combo = TryCast(col, DataGridViewComboBoxColumn)
-                If combo Is Nothing Then
-                    combo = New DataGridViewComboBoxColumn With {.Name = col.Name, .HeaderText = col.HeaderText,
-                        .DataPropertyName = col.DataPropertyName, .FlatStyle = FlatStyle.Flat}
+                ' Mono gives a combo column's list to its cell template only, not to the cells of the
+                ' rows it has, so a column with another list is made anew.
+                If combo Is Nothing OrElse combo.DataSource IsNot s.DataSource OrElse combo.DisplayMember <> s.DisplayMember OrElse combo.ValueMember <> s.ValueMember Then
+                    combo = New DataGridViewComboBoxColumn With {.CellTemplate = New CelulaLista, .Name = col.Name, .HeaderText = col.HeaderText,
+                        .DataPropertyName = col.DataPropertyName, .FlatStyle = FlatStyle.Flat, .DataSource = s.DataSource,
+                        .DisplayMember = s.DisplayMember, .ValueMember = s.ValueMember}
+                    If s.DataSource Is Nothing Then
+                        For Each item As String In s.ChoiceList
+                            combo.Items.Add(item)
+                        Next
+                    End If
                     Dim index = col.Index
                     dgv.Columns.RemoveAt(index)
                     dgv.Columns.Insert(index, combo)
                     col = combo
-                End If
-                If s.DataSource IsNot Nothing Then
-                    If combo.DataSource IsNot s.DataSource Then combo.DataSource = s.DataSource
-                    combo.DisplayMember = s.DisplayMember
-                    combo.ValueMember = s.ValueMember
-                Else
-                    combo.DataSource = Nothing
-                    combo.Items.Clear()
-                    For Each item As String In s.ChoiceList
-                        combo.Items.Add(item)
-                    Next
                 End If
             End If
             col.Visible = _visible
@@ -554,6 +551,77 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
         Public ReadOnly Property ColIndex As Integer
     End Class
 
+    ''' <summary>A cell that reads what is typed as a DataGridView's does: no text is no value,
+    ''' numbers and dates as its format shows them. (Mono's keeps "" and reads only the culture's
+    ''' plain forms, so a shown date or "1,000" can't be left.)</summary>
+    Friend Class CelulaTexto
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Return Ler(Me, formattedValue, cellStyle, Function() MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+        End Function
+
+        Public Overrides Sub DetachEditingControl()
+            Devolve(DataGridView)
+            MyBase.DetachEditingControl()
+        End Sub
+
+        ''' <summary>Mono takes the editing box out of the grid while it holds the focus, and the form
+        ''' gives the focus to its next box (which the grid's taking it back then validates): the
+        ''' grid takes the focus first.</summary>
+        Friend Shared Sub Devolve(grid As DataGridView)
+            If grid.EditingControl IsNot Nothing AndAlso grid.EditingControl.ContainsFocus Then grid.Focus()
+        End Sub
+
+        Friend Shared Function Ler(cell As DataGridViewCell, formattedValue As Object, cellStyle As DataGridViewCellStyle, base As Func(Of Object)) As Object
+            ' A bound row's cell has no ValueType of its own under Mono; its column has.
+            Dim texto = CStr(formattedValue), tipo = cell.OwningColumn.ValueType, d As Date, n As Decimal
+            If texto = "" Then Return DBNull.Value
+            If tipo Is GetType(Date) AndAlso cellStyle.Format <> "" AndAlso Date.TryParseExact(texto, cellStyle.Format, Nothing, Globalization.DateTimeStyles.None, d) Then Return d
+            If Type.GetTypeCode(tipo) >= TypeCode.SByte AndAlso Type.GetTypeCode(tipo) <= TypeCode.Decimal AndAlso Decimal.TryParse(texto, Globalization.NumberStyles.Number, Nothing, n) Then Return Convert.ChangeType(n, tipo)
+            Return base()
+        End Function
+    End Class
+
+    ''' <summary>A list cell that keeps the list's value and shows its text, as a DataGridView's
+    ''' does. (Mono's shows the value, opens on the list's first item and keeps the text.)</summary>
+    Friend Class CelulaLista
+        Inherits DataGridViewComboBoxCell
+
+        ''' <summary>The item of the list whose member holds the value, or Nothing.</summary>
+        Private Function Item(member As String, value As Object) As DataRow
+            Dim t = TryCast(DataSource, DataTable)
+            If t Is Nothing OrElse Not t.Columns.Contains(member) OrElse Not t.Columns.Contains(DisplayMember) Then Return Nothing
+            For Each r As DataRow In t.Rows
+                If r(member).ToString() = Convert.ToString(value) Then Return r
+            Next
+            Return Nothing
+        End Function
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
+            Dim r = Item(ValueMember, value)
+            If r IsNot Nothing Then Return r(DisplayMember).ToString()
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim r = Item(DisplayMember, formattedValue)
+            If r IsNot Nothing Then Return r(ValueMember)
+            Return CelulaTexto.Ler(Me, formattedValue, cellStyle, Function() MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+        End Function
+
+        Public Overrides Sub DetachEditingControl()
+            CelulaTexto.Devolve(DataGridView)
+            MyBase.DetachEditingControl()
+        End Sub
+
+        Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+            Dim lista = DirectCast(DataGridView.EditingControl, ComboBox)
+            lista.SelectedIndex = lista.FindStringExact(Convert.ToString(initialFormattedValue))
+        End Sub
+    End Class
+
     ''' <summary>Shows and edits a DataTable: a caption over a DataGridView.</summary>
     Public Class GridGroupingControl
         Inherits Control
@@ -571,7 +639,7 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
         Public Sub New()
             TableControl = New GridTableControl With {.Owner = Me, .Dock = DockStyle.Fill, .BindingContext = New BindingContext(),
                 .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False, .RowHeadersWidth = 24,
-                .BackgroundColor = SystemColors.Window}
+                .BackgroundColor = SystemColors.Window, .AllowUserToAddRows = False}
             TableDescriptor = New GridTableDescriptor(Me)
             Table = New GridTable(Me)
             TableModel = New GridTableModel(Me)
@@ -589,7 +657,10 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
             AddHandler dgv.CellEndEdit, Sub()
                                             RaiseValidated()
                                             editing = False
+                                            LinhaNova()
                                         End Sub
+            AddHandler dgv.Enter, Sub() LinhaNova()
+            AddHandler dgv.ColumnAdded, Sub(s, e) If e.Column.CellType Is GetType(DataGridViewTextBoxCell) Then e.Column.CellTemplate = New CelulaTexto
         End Sub
 
         ' Not zero: Mono's DataGridView throws when its current row moves while it has no height.
@@ -638,10 +709,11 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
             End Set
         End Property
 
-        ''' <summary>The DataTable given, with any pending cell edit committed to it.</summary>
+        ''' <summary>The DataTable given, with any pending cell edit committed to it and no empty line.</summary>
         Public Property DataSource As Object
             Get
                 Commit()
+                LinhaNova(True)
                 Return source
             End Get
             Set(value As Object)
@@ -679,13 +751,30 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
             If TableDescriptor Is Nothing OrElse TableModel Is Nothing Then Return
             With TableControl
                 .ReadOnly = Not TableDescriptor.AllowEdit OrElse BrowseOnly OrElse TableModel.ReadOnly
-                .AllowUserToAddRows = TableDescriptor.AllowNew
                 .AllowUserToDeleteRows = TableDescriptor.AllowRemove
             End With
             For Each c In TableDescriptor.Columns
                 c.Apply()
             Next
+            LinhaNova()
             UpdateCaption()
+        End Sub
+
+        ''' <summary>While records may be added, keeps one empty line in the table to type a new
+        ''' record into; empty lines are not records, and go when the table is read. (Mono's
+        ''' DataGridView's own new row adds and commits empty rows each time it is entered.)</summary>
+        Private Sub LinhaNova(Optional tirar As Boolean = False)
+            Dim t = TryCast(source, DataTable)
+            If t Is Nothing Then Return
+            Dim vazias As New List(Of DataRow)
+            For Each r As DataRow In t.Rows
+                If r.RowState = DataRowState.Added AndAlso Array.TrueForAll(r.ItemArray, Function(v) IsDBNull(v)) Then vazias.Add(r)
+            Next
+            If tirar OrElse Not TableDescriptor.AllowNew OrElse TableControl.ReadOnly Then
+                vazias.ForEach(Sub(r) r.Delete())
+            ElseIf vazias.Count = 0 Then
+                t.Rows.Add(t.NewRow())
+            End If
         End Sub
 
         Friend Sub UpdateCaption()

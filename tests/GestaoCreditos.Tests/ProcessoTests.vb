@@ -195,8 +195,7 @@ Public Class ProcessoTests
         Assert.Equal(34.5D, CDec(dt.Rows(0)("Cp_ValIva")))
     End Sub
 
-    ''' <summary>A new line in a grid, with its values. (The stand-in grid's empty new-row line,
-    ''' which Mono's DataGridView opens when the table grows, is left as the user leaves it: Esc.)</summary>
+    ''' <summary>A new line in a grid, with its values.</summary>
     Private Shared Sub NovaLinha(ByVal g As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl, ByVal ParamArray oValores() As Object)
         Ui.Run(Sub()
                    Dim dt = DirectCast(g.DataSource, DataTable)
@@ -205,7 +204,21 @@ Public Class ProcessoTests
                        oLinha(CStr(oValores(i))) = oValores(i + 1)
                    Next
                    dt.Rows.Add(oLinha)
-                   DirectCast(g.TableControl.DataSource, BindingSource).CancelEdit()
+               End Sub)
+    End Sub
+
+    ''' <summary>Types the grid's empty last line as a user does: each cell made the current one,
+    ''' its editing box given the text (a list's item by its name), and left as Tab leaves it.</summary>
+    Private Shared Sub EscreveLinha(ByVal g As Syncfusion.Windows.Forms.Grid.Grouping.GridGroupingControl, ByVal ParamArray sCampos() As String)
+        Ui.Run(Sub()
+                   Dim d As DataGridView = g.TableControl
+                   Dim oLinha = d.Rows(d.Rows.Count - 1)
+                   For i = 0 To sCampos.Length - 1 Step 2
+                       d.CurrentCell = oLinha.Cells(sCampos(i))
+                       d.BeginEdit(True)
+                       d.EditingControl.Text = sCampos(i + 1)
+                   Next
+                   d.EndEdit()
                End Sub)
     End Sub
 
@@ -313,6 +326,22 @@ Public Class ProcessoTests
         Assert.Equal("Processo Financiado", Ui.Run(Function() f.lb_Estado.Text))
         Assert.True(Visivel(f.ToolBar_LiquidarAntecipadamente))
         Assert.True(Visivel(f.ToolResumoFinanceiro))
+    End Sub
+
+    <Fact>
+    Public Sub PedidosDeFinanciamento_EscritosNaGrelha_GravadosSemLinhasVazias()
+        Dim f = AbreProposta()
+        Dim n = PropostaGravada(f)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_PedirFinanciamento.PerformClick())
+        ' The lender and the financing type are picked by name; each typed line opens the next.
+        EscreveLinha(f.gr_Pedidos, "Financeira", "Financeira", "Financiamento", "Crédito", "Data", "15-12-2026", "Tabela", "T1", "Valor", "20,000")
+        EscreveLinha(f.gr_Pedidos, "Financeira", "Financeira", "Financiamento", "Leasing", "Data", "16-12-2026", "Tabela", "T2", "Valor", "18000")
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Assert.Equal(20, Estado(n))
+        Dim dt = Programa.Consulta("SELECT CodFinanceira, TipoFinac, DataEnvio, TabelaAplicada, ValorFinanciado FROM isi_pedidos WHERE Sector_Id = 1 AND NumeroProcesso = " & n & " ORDER BY Reg_id")
+        Assert.Equal({"FIN01 CRD 2026-12-15 T1 20000", "FIN01 LEA 2026-12-16 T2 18000"},
+                     dt.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r(0), r(1), CDate(r(2)).ToString("yyyy-MM-dd"), r(3), CDbl(r(4)))).ToArray())
     End Sub
 
     <Fact>
