@@ -348,9 +348,9 @@ Partial Public Class FrmProponentes
 
             Tb_Codigo.Text = sEntraCodigo
             Tb_Codigo.Select()
-            ' Queues a Tab so focus leaves the code field as if the user had tabbed out of it
-            ' after typing.
-            SendKeys.Send("{TAB}")
+            ' Focus leaves the code field as if the user had tabbed out of it after typing. The
+            ' Tab is made here: Mono's SendKeys would reach the caller's window, still the active one.
+            Me.SelectNextControl(Tb_Codigo, True, True, True, True)
         End If
         ' Laid out again: the form's autoscaling also scales what Resize has already placed.
         FrmPreponentes_Resize(Me, EventArgs.Empty)

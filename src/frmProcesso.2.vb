@@ -32,6 +32,9 @@ Partial Public Class frmProcesso
         ToolBar_LiquidarAntecipadamente.Visible = False
         ts_Liquidar.Visible = False
         gb_ProcessoResusado.Visible = False
+        ' A concluded proposal (100) locks these; the next one shown in this window gets them back.
+        gb_ProcessoResusado.Enabled = True
+        gr_Pedidos.TableModel.ReadOnly = False
         Me.ToolResumoFinanceiro.Visible = False
         ' The numbers are the numeric stage codes of cl_Processo.sitProc. Stages with no Case keep
         ' only the hidden defaults from the reset above.
@@ -184,8 +187,6 @@ Partial Public Class frmProcesso
             Case 100
                 gb_ProcessoResusado.Visible = False
 
-                ' Nothing in this method makes the requests grid editable again, so it stays
-                ' read-only for the life of the form.
                 gr_Pedidos.TableModel.ReadOnly = True
                 gb_ProcessoResusado.Enabled = False
                 TabPage_Custos.TabVisible = True

@@ -136,6 +136,16 @@ Public Class ProcessoTests
         Assert.Equal("Entidade indicada não existe !", Ui.UltimaMensagem())
         Escreve(f, f.tb_Titular_1, Titular)
         Assert.Equal("Titular Um", Ui.Run(Function() f.desc_Titular1.Text))
+        ' Ctrl+F on a holder opens Proponentes in front, with that NIF read.
+        Ui.Run(Sub()
+                   f.tb_Titular_1.Select()
+                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.tb_Titular_1, {New KeyEventArgs(Keys.Control Or Keys.F)})
+               End Sub)
+        Ui.Espera()
+        Dim p = Ui.Run(Function() TryCast(myMain.ActiveMdiChild, FrmProponentes))
+        Assert.NotNull(p)
+        Assert.Equal("Titular Um", Ui.Run(Function() p.tb_Nome.Text))
+        Ui.Run(Sub() p.Close())
         Escreve(f, f.tb_Fia1, Titular)
         Assert.Equal("Cada entidade só pode ser indicada uma vez !", Ui.UltimaMensagem())
         Assert.Equal("", Ui.Run(Function() f.desc_Fia1.Text))
@@ -379,6 +389,33 @@ Public Class ProcessoTests
         Dim dt = Programa.Consulta("SELECT CodFinanceira, TipoFinac, DataEnvio, TabelaAplicada, ValorFinanciado FROM isi_pedidos WHERE Sector_Id = 1 AND NumeroProcesso = " & n & " ORDER BY Reg_id")
         Assert.Equal({"FIN01 CRD 2026-12-15 T1 20000", "FIN01 LEA 2026-12-16 T2 18000"},
                      dt.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r(0), r(1), CDate(r(2)).ToString("yyyy-MM-dd"), r(3), CDbl(r(4)))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub DepoisDeUmaConcluida_AProximaAceitaPedidosERecusa()
+        Dim p = CriaFinanciada(-1, -2)
+        Dim f = AbreProposta()
+        Le(f, p)
+        Assert.True(Ui.Run(Function() f.gr_Pedidos.TableModel.ReadOnly))
+        ' In the same window, the next proposal takes its requests typed in the grid...
+        Dim n = PropostaGravada(f)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_PedirFinanciamento.PerformClick())
+        EscreveLinha(f.gr_Pedidos, "Financeira", "Financeira", "Financiamento", "Crédito", "Data", "15-12-2026", "Tabela", "T1", "Valor", "20000")
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_pedidos WHERE CodFinanceira = 'FIN01' AND Sector_Id = 1 AND NumeroProcesso = " & n)))
+        ' ...and a refusal with its reason typed in the box.
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_Recusar1.PerformClick())
+        Assert.True(Ui.Run(Function() f.tb_MotivoRecusa.CanSelect))
+        Ui.Run(Sub()
+                   f.tb_MotivoRecusa.Text = "Sem rendimentos"
+                   f.BtConfirmar.PerformClick()
+               End Sub)
+        Dim dt = Programa.Consulta("SELECT Estado, MotRecusa, TipoProcesso FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
+        Assert.Equal({"110", "Sem rendimentos", "AUT"}, {dt.Rows(0)(0).ToString, dt.Rows(0)(1).ToString, dt.Rows(0)(2).ToString})
+        Le(f, p)
+        Assert.True(Ui.Run(Function() f.gr_Pedidos.TableModel.ReadOnly))
     End Sub
 
     <Fact>
