@@ -284,6 +284,19 @@ Public Class ProcessoTests
         Ui.Run(Sub() f.BtConfirmar.PerformClick())
     End Sub
 
+    ''' <summary>Reads the proposal, presses Recusar, and saves it with the reason typed in
+    ''' its box, which is shown and can take the focus.</summary>
+    Private Shared Sub Recusa(ByVal f As frmProcesso, ByVal n As Integer, ByVal sMotivo As String)
+        Le(f, n)
+        Ui.Run(Sub() f.ToolBar_Recusar1.PerformClick())
+        Assert.True(Ui.Run(Function() f.gb_ProcessoResusado.Visible))
+        Assert.True(Ui.Run(Function() f.tb_MotivoRecusa.CanSelect))
+        Ui.Run(Sub()
+                   f.tb_MotivoRecusa.Text = sMotivo
+                   f.BtConfirmar.PerformClick()
+               End Sub)
+    End Sub
+
     ''' <summary>Runs acao with the mail settings pointing at a local SMTP server (Debian's
     ''' python3-aiosmtpd); returns what the server received, with the subject decoded.</summary>
     Private Shared Function Correio(ByVal acao As Action) As String
@@ -405,13 +418,7 @@ Public Class ProcessoTests
         Ui.Run(Sub() f.BtConfirmar.PerformClick())
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM isi_pedidos WHERE CodFinanceira = 'FIN01' AND Sector_Id = 1 AND NumeroProcesso = " & n)))
         ' ...and a refusal with its reason typed in the box.
-        Le(f, n)
-        Ui.Run(Sub() f.ToolBar_Recusar1.PerformClick())
-        Assert.True(Ui.Run(Function() f.tb_MotivoRecusa.CanSelect))
-        Ui.Run(Sub()
-                   f.tb_MotivoRecusa.Text = "Sem rendimentos"
-                   f.BtConfirmar.PerformClick()
-               End Sub)
+        Recusa(f, n, "Sem rendimentos")
         Dim dt = Programa.Consulta("SELECT Estado, MotRecusa, TipoProcesso FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
         Assert.Equal({"110", "Sem rendimentos", "AUT"}, {dt.Rows(0)(0).ToString, dt.Rows(0)(1).ToString, dt.Rows(0)(2).ToString})
         Le(f, p)
@@ -445,13 +452,7 @@ Public Class ProcessoTests
     Public Sub Recusa_Desistencia_EAnulacao_GuardamOMotivoEOEstado()
         Dim f = AbreProposta()
         Dim n = PropostaGravada(f)
-        Le(f, n)
-        Ui.Run(Sub() f.ToolBar_Recusar1.PerformClick())
-        Assert.True(Ui.Run(Function() f.gb_ProcessoResusado.Visible))
-        Ui.Run(Sub()
-                   f.tb_MotivoRecusa.Text = "Taxa de esforço elevada"
-                   f.BtConfirmar.PerformClick()
-               End Sub)
+        Recusa(f, n, "Taxa de esforço elevada")
         Dim dt = Programa.Consulta("SELECT Estado, MotRecusa, dtRecusa FROM isi_processo WHERE Sector_Id = 1 AND NumeroProcesso = " & n)
         Assert.Equal(110, CInt(dt.Rows(0)("Estado")))
         Assert.Equal("Taxa de esforço elevada", dt.Rows(0)("MotRecusa"))
