@@ -210,12 +210,13 @@ Public Class Cl_ContasCorrentes
              & "CASE WHEN Sentido = 'D' THEN Valor ELSE 0 END AS Débito, " _
              & " isi_ccfinanceiras.Reg_Id" _
              & " FROM  isi_ccfinanceiras INNER JOIN  isi_Sectores ON isi_ccfinanceiras.Sector_Id = isi_Sectores.Sector_Id" _
-                & "WHERE (isi_ccfinanceiras.CodFinac = '321CRD')" _
+                & " WHERE (isi_ccfinanceiras.CodFinac = '321CRD')" _
              & "ORDER BY Data"
 
         Dim myAcesso As AcessoDados = New AcessoDados()
         myAcesso.ConectionString = mySession.ConnectionString.ToString
-        For Each dtrCc As DataRow In dtCc.Rows
+        Dim dtDados As DataTable = myAcesso.DataTable_Get(tSql)
+        For Each dtrCc As DataRow In dtDados.Rows
 
             dSaldo += dtrCc("Crédito") - dtrCc("Débito")
 
