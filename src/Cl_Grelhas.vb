@@ -27,9 +27,9 @@ Public Class cl_Grelhas
         ' 20 inclusive. An approval at 23:00 already counts as 1 day at 00:01, so it can appear
         ' here after 19 days and about one hour.
         SQL &= " AND 		(DATEDIFF([day], dtAprovCondicional, GETDATE()) >= 20)"
-        ' Only Estado 20 processes are listed. A conditional approval on a process in any other
+        ' Only Estado 40 processes are listed. A conditional approval on a process in any other
         ' status never raises this alert.
-        SQL &= " and		(estado=20)"
+        SQL &= " and		(estado=40)"
 
 
         Return oADO.DataTable_Get(SQL)

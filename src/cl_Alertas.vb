@@ -24,7 +24,7 @@ Public Class cl_Alertas
         sSql += " And (velvovo_processo.DataAprovacao Is NULL) "
         ' The Dias expression is repeated because a column alias cannot be used in WHERE.
         sSql += " And (DATEDIFF(day, velvovo_processo.dtAprovCondicional, GETDATE()) >= 20) "
-        sSql += " AND (velvovo_processo.Estado = 20)"
+        sSql += " AND (velvovo_processo.Estado = 40)"
 
 
         Dim oDb As New AcessoDados

@@ -84,7 +84,7 @@ Public Class ArranqueTests
 
     <Fact>
     Public Sub PainelDeAlertas_MostraAPropostaCondicionalHaMaisDe20Dias()
-        Ui.Run(Sub() Call New AcessoDados().ExecutaSql("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, dtAprovCondicional) VALUES (1, 9001, GETDATE() - 30, 20, GETDATE() - 25)"))
+        Ui.Run(Sub() Call New AcessoDados().ExecutaSql("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Data, Estado, dtAprovCondicional) VALUES (1, 9001, GETDATE() - 30, 40, GETDATE() - 25)"))
         Dim f = Ui.AbreMain()
         Ui.Espera()
         Dim p = Ui.Run(Function() f.MdiChildren.OfType(Of frmPainelAlertas)().Single())
