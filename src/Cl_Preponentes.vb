@@ -88,7 +88,8 @@ Public Class Cl_Preponentes
     Public Function TemProcessos(sNif As String) As Boolean
         Dim ada As Geral.AcessoDados = New Geral.AcessoDados With {.ConectionString = mySession.ConnectionString.ToString}
         Dim sSql As String = "SELECT COUNT(Nif) AS Quantos FROM isi_processo WHERE (Nif = N'" & SqlTexto(sNif) & "') " _
-                & " OR (NifFiador = N'" & SqlTexto(sNif) & "') OR (Nif2 = N'" & SqlTexto(sNif) & "') OR (Nif3 = N'" & SqlTexto(sNif) & "')"
+                & " OR (NifFiador = N'" & SqlTexto(sNif) & "') OR (Nif2 = N'" & SqlTexto(sNif) & "') OR (Nif3 = N'" & SqlTexto(sNif) & "')" _
+                & " OR (Nif2Fiador = N'" & SqlTexto(sNif) & "')"
 
         Dim dt As DataTable = ada.DataTable_Get(sSql)
         If dt.Rows.Count = 0 Then
