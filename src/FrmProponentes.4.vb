@@ -247,6 +247,7 @@ Partial Public Class FrmProponentes
                             Else
                                 clLogs.Log_inserir("Tentativa de acesso não autorizada a cliente VIP - " + Tb_Codigo.Text.ToString)
                                 MsgBox("Não tem acesso este proponente!", MsgBoxStyle.Critical, "Gestão de Créditos")
+                                myDataTable.Rows.Clear()
                                 e.Cancel = True
                                 Tb_Codigo.Text = ""
                                 Exit Sub
@@ -267,6 +268,7 @@ Partial Public Class FrmProponentes
                 ' If the read fails, focus may still leave the field, and rsMode and the
                 ' screen stay as they were.
                 MsgBox(ex.Message)
+                If myDataTable IsNot Nothing Then myDataTable.Rows.Clear()
                 e.Cancel = False
             End Try
         End If
