@@ -40,6 +40,10 @@ Public Class FrmTipoFinanciamento
                 MessageBox.Show(ex.InnerException.Message, "ERRO",
                                      MessageBoxButtons.OK,
                                     MessageBoxIcon.Error)
+            Else
+                MessageBox.Show(ex.Message, "ERRO",
+                                     MessageBoxButtons.OK,
+                                    MessageBoxIcon.Error)
             End If
         End Try
     End Sub
@@ -65,7 +69,9 @@ Public Class FrmTipoFinanciamento
             LimpaForm()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ERRO",
+                                 MessageBoxButtons.OK,
+                                MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub btSair_Click(sender As Object, e As EventArgs) Handles btSair.Click
@@ -160,6 +166,7 @@ Public Class FrmTipoFinanciamento
             e.Cancel = False              ' The validation succeeds.
 
         Catch ex As Exception
+            myDataTable = Nothing
             MsgBox(ex.Message)
             e.Cancel = False
         End Try
