@@ -44,6 +44,8 @@ Public Class FrmTipoProcesso
             oTipoProc.Apagar(tb_Codigo.Text.ToString)
             Call LimpaForm()
         Catch ex As Exception
+            cl_DataAcess.Log_inserir(ex.Message.ToString)
+            MessageBox.Show("Não foi possível anular o registo." & vbCrLf & ex.Message, "Anulação de Registo", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -75,7 +77,8 @@ Public Class FrmTipoProcesso
 
             Call LimpaForm()
         Catch ex As Exception
-
+            cl_DataAcess.Log_inserir(ex.Message.ToString)
+            MessageBox.Show("Não foi possível gravar o registo." & vbCrLf & ex.Message, "Gravação de Registo", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
 
         End Try
@@ -140,7 +143,7 @@ Public Class FrmTipoProcesso
 
         With btSair
             .Top = BtConfirmar.Top
-            .Left = Me.Width - (btSair.Width + 10)
+            .Left = Me.ClientSize.Width - (btSair.Width + 10)
         End With
     End Sub
 
@@ -185,7 +188,7 @@ Public Class FrmTipoProcesso
             e.Cancel = False
         Catch ex As Exception
             cl_DataAcess.Log_inserir(ex.Message.ToString)
-            e.Cancel = False
+            e.Cancel = True
         End Try
     End Sub
 

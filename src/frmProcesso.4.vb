@@ -374,9 +374,7 @@ Partial Public Class frmProcesso
         '-------------------
         With btSair
             .Top = Me.BtConfirmar.Top
-            ' Me.Width is the outer window width, so the gap on the right includes the window
-            ' border.
-            .Left = Me.Width - (Me.btSair.Width + 10)
+            .Left = Me.ClientSize.Width - (Me.btSair.Width + 10)
         End With
 
         With TabControl
