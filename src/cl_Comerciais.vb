@@ -17,13 +17,13 @@ Public Class cl_Comerciais
 
         Dim oDb As New AcessoDados
         oDb.ConectionString = mySession.ConnectionString.ToString
-        ' This result is replaced by the next statement, so Apagar returns only the outcome of the
-        ' objectives delete.
+        ' The objectives are deleted only when the sales person was, so Apagar returns True only
+        ' when both deletes succeed.
         Apagar = oDb.ExecutaSql(sSql)
 
         ' Apaga os objectivos
         sSql = "DELETE FROM velvovo_objectivos WHERE (Tipo = 1) AND (Codigo = N'" & Replace(sCodigo, "'", "''") & "')"
-        Apagar = oDb.ExecutaSql(sSql)
+        If Apagar Then Apagar = oDb.ExecutaSql(sSql)
 
     End Function
 
