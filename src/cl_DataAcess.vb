@@ -123,7 +123,7 @@ Public Class cl_DataAcess
 
     Public Shared Function Utilizadores_Ler(ByVal sCodigo As String, ByVal dt_Acessos As DataTable) As DataTable
         Dim dt As New DataTable
-        dt_Acessos = New DataTable
+        If dt_Acessos Is Nothing Then dt_Acessos = New DataTable
         Dim sSql As String = String.Empty
 
         sSql = "Select CodigoUtil As Codigo, "
@@ -159,7 +159,7 @@ Public Class cl_DataAcess
 
     Public Shared Function Utilizadores_Apagar(ByVal dt_Registo As DataTable) As Boolean
         Dim sSql As String = String.Empty
-        Dim sCodigoUtil As String = dt_Registo.Rows(0).Item("Sector_id").ToString
+        Dim sCodigoUtil As String = dt_Registo.Rows(0).Item("CodigoUtil").ToString
         'Apaga Utilizador
         sSql = "DELETE FROM isi_utilizadores "
         sSql += "WHERE (CodigoUtil = @CodigoUtil)"
@@ -318,6 +318,7 @@ Public Class cl_DataAcess
         Catch ex As Exception
             If IsNothing(ex.InnerException) Then
             End If
+            Return False
         End Try
         Return True
     End Function
@@ -342,7 +343,8 @@ Public Class cl_DataAcess
             End Using
             Return dt
         Catch ex As Exception
-            Return Nothing
+            Log_inserir(ex.Message.ToString)
+            Throw ex
         End Try
     End Function
 
@@ -567,9 +569,9 @@ Public Class cl_DataAcess
         Dim dt As New DataTable
         Dim sSql As String = String.Empty
 
-        sSql = "SELECT  Sector_Id as Código, "
-        sSql += " Sector_Nome as Descrição"
-        sSql += " FROM    isi_Sectores"
+        sSql = "SELECT  CodigoUtil, Accao, Data, Maquina "
+        sSql += " FROM    isi_Log"
+        sSql += " ORDER BY Data DESC"
 
         Try
             Using oConn As New SqlConnection(Variaveis.mySession.ConnectionString.ToString)
@@ -924,9 +926,11 @@ Public Class cl_DataAcess
                 Return True
             End Using
         Catch ex As Exception
+            Log_inserir(ex.Message.ToString)
             If IsNothing(ex.InnerException) Then
                 Return False
             End If
+            Return False
         End Try
     End Function
 
@@ -965,15 +969,15 @@ Public Class cl_DataAcess
 
     Public Shared Function Prepomente_Apagar(ByVal dt_Registo As DataTable) As Boolean
         Dim sSql As String = String.Empty
-        Dim sSector_Id As String = dt_Registo.Rows(0).Item("Sector_id").ToString
-        sSql = "DELETE FROM isi_Sectores "
-        sSql += " WHERE        (Sector_Id = @Sector_Id)"
+        Dim sNif As String = dt_Registo.Rows(0).Item("NIF").ToString
+        sSql = "DELETE FROM isi_entidades "
+        sSql += " WHERE        (NIF = @NIF)"
 
         Try
             Using oConn As New SqlConnection(Variaveis.mySession.ConnectionString.ToString)
                 Using oComm As New SqlCommand(sSql)
                     oComm.Connection = oConn
-                    oComm.Parameters.AddWithValue("@Sector_Id", sSector_Id)
+                    oComm.Parameters.AddWithValue("@NIF", sNif)
                     oConn.Open()
                     oComm.ExecuteNonQuery()
                     oConn.Close()
@@ -982,6 +986,7 @@ Public Class cl_DataAcess
         Catch ex As Exception
             If IsNothing(ex.InnerException) Then
             End If
+            Return False
         End Try
         Return True
     End Function
@@ -1131,8 +1136,10 @@ Public Class cl_DataAcess
             oDataAdapter.Update(ds, sNomeDataSet)
             Return True
         Catch ex As Exception
+            Log_inserir(ex.Message.ToString)
             Return False
-
+        Finally
+            oConn.Dispose()
         End Try
 
     End Function
