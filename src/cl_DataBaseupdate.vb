@@ -44,13 +44,14 @@ Public Class cl_DataBaseUpdate
         Dim myAcesso As AcessoDados = New AcessoDados
         myAcesso.ConectionString = mySession.ConnectionString.ToString
         Try
+            Update = True
             FileOpen(1, sFile, OpenMode.Input)
             Do While Not EOF(1)
                 sCr = LineInput(1)
                 'trabalhar com os registos
                 Select Case Trim$(sCr)
                     Case "GO"
-                        Update = myAcesso.ExecutaSql(s)
+                        If Not myAcesso.ExecutaSql(s) Then Update = False
                         s = ""
                     Case ""
 
@@ -59,6 +60,9 @@ Public Class cl_DataBaseUpdate
 
                 End Select
             Loop
+            If Trim$(s) <> "" Then
+                If Not myAcesso.ExecutaSql(s) Then Update = False
+            End If
             FileClose(1)
 
         Catch d As Exception
