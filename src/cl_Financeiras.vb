@@ -24,7 +24,7 @@ Public Class cl_Financeiras
         Apagar = myAcesso.ExecutaSql(sql)
         ''apaga os objectivos associado
         sql = "DELETE FROM isi_objectivos WHERE (Tipo = 0) AND (Codigo = N'" & SqlTexto(sCodigo) & "')"
-        Apagar = myAcesso.ExecutaSql(sql)
+        If Apagar Then Apagar = myAcesso.ExecutaSql(sql)
 
     End Function
     'actualiza 
