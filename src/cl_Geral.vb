@@ -207,7 +207,7 @@ Public Class cl_Geral
             Soma = 11 - Soma
         End If
 
-        If Soma = Right(sNIF.ToString, 1) Then
+        If CStr(Soma) = Right(sNIF.ToString, 1) Then
             Ok = True
         End If
 

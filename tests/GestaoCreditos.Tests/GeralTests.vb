@@ -14,6 +14,7 @@ Public Class GeralTests
         Dim oGeral As New cl_Geral
         Assert.False(oGeral.VerificaNIF("323456789"))
         Assert.False(oGeral.VerificaNIF("12345678"))
+        Assert.False(oGeral.VerificaNIF("12345678X"))
         Assert.False(oGeral.VerificaNIF(""))
     End Sub
 
