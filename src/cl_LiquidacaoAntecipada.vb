@@ -106,6 +106,7 @@ Public Class cl_LiquidacaoAntecipada
 
         End If
 
+        FrmLiquidacao.Dispose()
         Return bResposta
     End Function
 
