@@ -112,13 +112,13 @@ Public Class cl_Processo
                     sSql = sSql & "Documento = '" & SqlF(Linha.Item("Documento")) & "', "
                     sSql = sSql & "NumDoc = '" & SqlF(Linha.Item("NumDoc")) & "', "
                     sSql = sSql & "Descricao = '" & SqlF(Linha.Item("Descrição")) & "', "
-                    sSql = sSql & "Valor = " & Linha.Item("Valor") & ", "
+                    sSql = sSql & "Valor = " & sqlFN(Linha.Item("Valor")) & ", "
                     sSql = sSql & "Sentido = 'D' "
                     sSql = sSql & " WHERE (Reg_Id = " & Linha.Item("Reg_Id") & ")"
                 Else
                     sSql = sSql_Ins & myProcessoNumero & ","
                     sSql = sSql & sqlFD(Linha.Item("Data")) & ", "
-                    sSql = sSql & Linha.Item("Valor") & ", "
+                    sSql = sSql & sqlFN(Linha.Item("Valor")) & ", "
                     sSql = sSql & "'" & SqlF(Linha.Item("Descrição")) & "', "
                     sSql = sSql & "'D', "
                     sSql = sSql & "'" & SqlF(Linha.Item("Documento")) & "', "
@@ -326,12 +326,12 @@ Public Class cl_Processo
         sSql = sSql & " isi_processo.Seguros_Id"
         sSql = sSql & " FROM isi_Sectores RIGHT OUTER JOIN "
         sSql = sSql & "  isi_processo ON isi_Sectores.Sector_Id = isi_processo.Sector_id LEFT OUTER JOIN "
-        sSql = sSql & "  isi_entidades AS isi_entidades_2 ON isi_processo.Nif3 = isi_entidades_2.NIF RIGHT OUTER JOIN "
+        sSql = sSql & "  isi_entidades AS isi_entidades_2 ON isi_processo.Nif3 = isi_entidades_2.NIF LEFT OUTER JOIN "
         sSql = sSql & " isi_entidades ON isi_processo.Nif2 = isi_entidades.NIF LEFT OUTER JOIN "
         sSql = sSql & " isi_financeiras RIGHT OUTER JOIN "
         sSql = sSql & " isi_pedidos ON isi_financeiras.CodFinanceira = isi_pedidos.CodFinanceira ON isi_processo.PedidoSeleccionado = isi_pedidos.Reg_id LEFT OUTER JOIN "
         sSql = sSql & " isi_entidades AS isi_entidades_1 ON isi_processo.Nif = isi_entidades_1.NIF "
-        sSql = sSql & " where (isi_processo.NumeroProcesso <> " & Val(iNumero) & ")  And "
+        sSql = sSql & " where (NOT (isi_processo.NumeroProcesso = " & Val(iNumero) & " AND isi_processo.Sector_id = " & Val(iSector) & "))  And "
         sSql = sSql & "((isi_processo.Nif = N'" & sEntidadeSql & "') OR (isi_processo.Nif2 = N'" & sEntidadeSql & "') OR (isi_processo.Nif3 = N'" & sEntidadeSql & "')) "
 
         dbDados = New AcessoDados With {.ConectionString = mySession.ConnectionString.ToString}
@@ -717,7 +717,7 @@ Public Class cl_Processo
         Dim sSql As String = String.Empty
         sSql = "SELECT     txIva, minimo, maximo, despesas"
         sSql = sSql & " From isi_DespesasDossier"
-        sSql = sSql & " Where (Maximo >= " & dValor & " ) And (minimo <= " & dValor & ")"
+        sSql = sSql & " Where (Maximo >= " & sqlFN(dValor) & " ) And (minimo <= " & sqlFN(dValor) & ")"
         sSql = sSql & " ORDER BY maximo DESC"
 
         Dim dBDados As New AcessoDados With {.ConectionString = mySession.ConnectionString.ToString}
@@ -747,7 +747,7 @@ Public Class cl_Processo
         Dim sSql As String = String.Empty
         Dim dt As New DataTable
 
-        sSql = "SELECT NumeroProcesso, sector_id"
+        sSql = "SELECT NumeroProcesso, sector_id,"
         sSql = sSql & " Data, "
         sSql = sSql & " estado , "
         sSql = sSql & " DataFinanciamento, "
@@ -929,10 +929,10 @@ Public Class cl_Processo
             sNifs = "'" & Replace(sNif1, "'", "''") & "'"
         End If
         If Trim(sNif2) > "" Then
-            sNifs = sNifs & ",'" & Replace(sNif2, "'", "''") & "'"
+            sNifs = sNifs & If(sNifs > "", ",", "") & "'" & Replace(sNif2, "'", "''") & "'"
         End If
         If Trim(sNif3) > "" Then
-            sNifs = sNifs & ",'" & Replace(sNif3, "'", "''") & "'"
+            sNifs = sNifs & If(sNifs > "", ",", "") & "'" & Replace(sNif3, "'", "''") & "'"
         End If
         If Trim(sNif1) & Trim(sNif2) & Trim(sNif3) = "" Then
             Return Nothing
