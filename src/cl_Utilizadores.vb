@@ -24,9 +24,10 @@ Public Class cl_Utilizadores
                 sSql = sSql & "WHERE (CodigoUtil = '" & Replace(sCodigo, "'", "''") & "')"
                 ' The access rows are removed only when the user row was deleted.
                 oData.ExecutaSql(sSql)
+            Else
+                Return False
             End If
-            ' Returns False only when an exception is thrown; a False from ExecutaSql still yields
-            ' True.
+            ' Returns False when the user row is not deleted or when an exception is thrown.
             Return True
 
         Catch ex As Exception
