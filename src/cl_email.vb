@@ -8,6 +8,7 @@ Public Class cl_email
         sModelo = Modelos_get(iModelo)
         If File.Exists(Application.StartupPath & "\email\" & sModelo) = False Then
             MsgBox("Arquivo não encontrado!", MsgBoxStyle.Critical, "Envio de email")
+            Return False
         Else
 
 
@@ -35,7 +36,7 @@ Public Class cl_email
             Case 3
                 s = s & " WHERE (Tipo = 3)"
             Case Else
-                Modelos_get = ""
+                Return ""
         End Select
 
 

@@ -61,6 +61,13 @@ Public Class Programa
             End Try
         Loop
 
+        ' cl_email reads its templates from the "email" folder beside the running program, here the test host.
+        Dim sModelos = Path.Combine(Application.StartupPath, "email")
+        Directory.CreateDirectory(sModelos)
+        For Each sModelo In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "email"))
+            File.Copy(sModelo, Path.Combine(sModelos, Path.GetFileName(sModelo)), True)
+        Next
+
         UsaPasta(Pasta)
         EscreveIsi(Porta)
         Entra("admin", "admin")
