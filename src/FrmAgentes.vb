@@ -419,7 +419,7 @@ Public Class FrmAgentes
             e.Cancel = False
         Catch ex As Exception
             MsgBox(ex.Message)
-            e.Cancel = False
+            e.Cancel = True
         End Try
 
 

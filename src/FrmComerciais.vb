@@ -256,7 +256,7 @@ Public Class FrmComerciais
             e.Cancel = False
         Catch ex As Exception
             MsgBox(ex.Message)
-            e.Cancel = False
+            e.Cancel = True
         End Try
 
     End Sub

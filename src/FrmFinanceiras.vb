@@ -252,7 +252,7 @@ Public Class FrmFinanceiras
             e.Cancel = False
         Catch ex As Exception
             MsgBox(ex.Message)
-            e.Cancel = False
+            e.Cancel = True
         End Try
 
     End Sub

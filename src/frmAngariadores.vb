@@ -217,7 +217,7 @@ Public Class frmAngariadores
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            e.Cancel = False
+            e.Cancel = True
         End Try
     End Sub
 

@@ -175,7 +175,7 @@ Public Class frmCodPostal
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            e.Cancel = False
+            e.Cancel = True
         End Try
     End Sub
 
