@@ -84,8 +84,9 @@ Public Class frmLiqAntecipada
 
     Private Sub tb_EmpresaEmpresa_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tb_EmpresaEmpresa.KeyPress, tb_ComercialComissao.KeyPress, tb_AgenteComissao.KeyPress
 
-        ' Control keys such as backspace do not pass the first test, so they still reach the box.
-        If e.KeyChar > "31" And (e.KeyChar < "0" Or e.KeyChar > "9") Then
+        ' Control keys such as backspace do not pass the first test, so they still reach the box,
+        ' and the decimal comma is let through for the cents.
+        If AscW(e.KeyChar) > 31 And (e.KeyChar < "0"c Or e.KeyChar > "9"c) And e.KeyChar <> ","c Then
             e.Handled = True
         End If
     End Sub
