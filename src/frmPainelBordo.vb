@@ -249,7 +249,11 @@ Public Class frmPainelBordo
             .Series("Créditos").IsXValueIndexed = True
             ' The Y axis tops out at the largest month, so the tallest bar fills the chart. For
             ' example, a peak of 12,500.00 gives an axis maximum of 12,500.
-            .ChartAreas(0).AxisY.Maximum = MaxValor
+            If MaxValor > 0 Then
+                .ChartAreas(0).AxisY.Maximum = MaxValor
+            Else
+                .ChartAreas(0).AxisY.Maximum = Double.NaN
+            End If
 
             .Series("Créditos").Points.AddXY("Janeiro", VendasAno.Item(1))
             .Series("Créditos").Points.AddXY("Fevereiro", VendasAno.Item(2))
