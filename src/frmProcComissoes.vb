@@ -205,6 +205,7 @@ Public Class frmProcComissoes
 
         Grelha.Update()
         DtGr = DirectCast(Grelha.DataSource, DataTable)
+        If DtGr Is Nothing Then Exit Sub
 
         CodSector = CType(DirectCast(cb_SetorGrelha, ComboBoxAdv).SelectedValue, Integer)
 
@@ -277,6 +278,7 @@ Public Class frmProcComissoes
         minhaLOG = Nothing
 
         Pb.Visible = False
+        Grelha.DataSource = Nothing
         ' The screen is reset after saving and the grid is hidden, so a new search is needed
         ' before confirming again.
         LimpaEcran()
@@ -804,6 +806,7 @@ Public Class frmProcComissoes
     Private Sub gr_Grelha_TableControlCellDoubleClick(ByVal sender As Object, ByVal e As Syncfusion.Windows.Forms.Grid.Grouping.GridTableControlCellClickEventArgs) Handles Grelha.TableControlCellDoubleClick
         Dim prop As Integer
 
+        If Grelha.Table.CurrentRecord Is Nothing Then Exit Sub
         prop = CType(Grelha.Table.CurrentRecord.Item("Proposta"), Integer)
 
         Dim DescEmpresa As String = DirectCast(cb_SetorGrelha, ComboBoxAdv).Text.ToString
