@@ -119,6 +119,11 @@ Public Class frmRecProp
 
     End Sub
     Private Sub BtConfirmar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtConfirmar.Click
+        If Me.tb_Processo.Text = "" Then
+            MessageBox.Show("Indique o número do processo")
+            Me.tb_Processo.Select()
+            Exit Sub
+        End If
         ' Up to 10 digits fit here (MaxLength); 9999999999 exceeds Int32's 2147483647, hence
         ' Int64.
         If oProp.RecuperaProcesso(Me.cb_Setores.SelectedValue, Convert.ToInt64(Me.tb_Processo.Text)) Then

@@ -167,6 +167,9 @@ Public Class PaineisTests
         Dim f = Abre(Of frmRecProp)(myMain.RecuperaçãoDePropostaToolStripMenuItem)
         ' Only the sectors the user has access to (admin: sector 1, not 9).
         Assert.Equal({"Sede"}, Ui.Run(Function() CType(f.cb_Setores.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Descrição"))).ToArray()))
+        ' Confirming with no number asks for one.
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Assert.Equal("Indique o número do processo", Ui.UltimaMensagem())
         ' The pick list holds the sector's proposals.
         Dim lista As List(Of Integer) = Nothing
         Ui.Dialogos.Enqueue(Sub(j)
