@@ -53,7 +53,7 @@ Public Class frmSector
             cl_DataAcess.Sectores_Apagar(myDataTable)
             LimpaForm()
         Catch ex As Exception
-            If Not IsNothing(ex.InnerException) Then MsgBox(ex.InnerException.Message)
+            If Not IsNothing(ex.InnerException) Then MsgBox(ex.InnerException.Message) Else MsgBox(ex.Message)
         End Try
 
 
@@ -82,6 +82,7 @@ Public Class frmSector
             LimpaForm()
 
         Catch ex As Exception
+            If rsMode = rsTipo.NewRecord Then myDataTable.RejectChanges()
             If Not IsNothing(ex.InnerException) Then
                 MsgBox(ex.InnerException.Message & ex.Message.ToString)
             Else
@@ -151,7 +152,7 @@ Public Class frmSector
 
         With btSair
             .Top = BtConfirmar.Top
-            .Left = Me.Width - (btSair.Width + 10)
+            .Left = Me.ClientSize.Width - (btSair.Width + 10)
         End With
 
     End Sub
@@ -211,7 +212,7 @@ Public Class frmSector
             e.Cancel = False
         Catch ex As Exception
             MsgBox(ex.Message)
-            e.Cancel = False
+            e.Cancel = True
         End Try
 
     End Sub
