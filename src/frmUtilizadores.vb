@@ -107,7 +107,8 @@ Public Class frmUtilizadores
             oUtilizador.Escrever_Acessos(myDtAcessos, tb_Codigo.Text.ToString)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, "Confirmar")
+            Exit Sub
         Finally
             oLogs = Nothing
         End Try
