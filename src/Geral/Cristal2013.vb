@@ -3,7 +3,7 @@ Imports CrystalDecisions.Shared
 Imports CrystalDecisions.Windows.Forms
 
 ' The maker's library "Geral": its Crystal Reports wrapper, written from the callers (FrmMain.ExtrairMapa,
-' frmProcesso.4 contracts).
+' frmProcesso's contracts).
 Namespace Global.Geral
 
     ''' <summary>
