@@ -113,7 +113,7 @@ Partial Public Class frmProcesso
         '   verifica anomalias no encerramento do processo
         If Me.rsMode <> rsTipo.NewRecord Then
             If TransformaEmInteiro(myEstado) > dtProc.Rows(0).Item("Estado") Then
-                If dtProc.Rows(0).Item("Estado") = 30 Then
+                If dtProc.Rows(0).Item("Estado") = cl_Processo.sitProc.Pedido_de_elementos Then
 
                 End If
                 ' Contracts are issued only on a forward move into this state, and only before the
@@ -200,7 +200,7 @@ Partial Public Class frmProcesso
             dtProc.Rows(0).Item("Cp_Banco") = tb_Banco.Text.ToString
             ' Financing result fields are saved only for state codes 31 to 100, once a request is
             ' approved (a proposal suspended before its approval has none).
-            If dtProc.Rows(0).Item("Estado") > 30 And dtProc.Rows(0).Item("Estado") < 101 And tb_PedidoAprovado.Text <> "" Then
+            If dtProc.Rows(0).Item("Estado") > cl_Processo.sitProc.Pedido_de_elementos And dtProc.Rows(0).Item("Estado") < 101 And tb_PedidoAprovado.Text <> "" Then
                 dtProc.Rows(0).Item("DataFim") = dt_DataFimProcesso.Value
                 dtProc.Rows(0).Item("CodFinanceira") = tb_NumeroProcessoFinanceira.Text.ToString
                 dtProc.Rows(0).Item("CondicaoAprovacao") = tb_CondicaoAprovacao.Text

@@ -36,14 +36,14 @@ Partial Public Class frmProcesso
         gb_ProcessoResusado.Enabled = True
         gr_Pedidos.TableModel.ReadOnly = False
         Me.ToolResumoFinanceiro.Visible = False
-        ' The numbers are the numeric stage codes of cl_Processo.sitProc. Stages with no Case keep
-        ' only the hidden defaults from the reset above.
-        Select Case Val(myEstado)
+        ' Each Case is a stage of cl_Processo.sitProc, or -1 when no proposal is loaded. Stages with
+        ' no Case keep only the hidden defaults from the reset above.
+        Select Case myEstado
             'processo criado sem pedidos
-            Case -1, 0
+            Case -1, cl_Processo.sitProc.pCriacao
                 Toolbar_Novo.Enabled = True
                 'Envio dos pedidos de financiamento
-            Case 10
+            Case cl_Processo.sitProc.Aberto
                 Toolbar_Novo.Enabled = False
                 ToolBar_PedirFinanciamento.Visible = True
                 ToolBar_PedirDocumentacao.Visible = True
@@ -53,7 +53,7 @@ Partial Public Class frmProcesso
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
                 'Pedido de elementos
-            Case 20
+            Case cl_Processo.sitProc.Envio_de_pedidos
                 Toolbar_Novo.Enabled = False
                 ToolBar_PedirDocumentacao.Visible = True
                 ToolBar_ApCondicional.Visible = True
@@ -64,7 +64,7 @@ Partial Public Class frmProcesso
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
                 'Aprovação condicional
-            Case 30
+            Case cl_Processo.sitProc.Pedido_de_elementos
                 ToolBar_ApCondicional.Visible = True
                 ToolBar_Aprovar.Visible = True
                 ToolBar_Recusar1.Visible = True
@@ -73,7 +73,7 @@ Partial Public Class frmProcesso
                 ToolBar_Custos1.Visible = True
                 ToolBar_Suspender.Visible = True
                 'Processo aprovado
-            Case 40
+            Case cl_Processo.sitProc.Aprovação_condicional
                 Toolbar_Novo.Enabled = False
                 ToolBar_PedirDocumentacao.Visible = False
                 ToolBar_Aprovar.Visible = True
@@ -101,7 +101,7 @@ Partial Public Class frmProcesso
                 lb_DataFimProcesso.ForeColor = Color.Red
 
                 'processo Assinado
-            Case 50
+            Case cl_Processo.sitProc.Aprovado
 
                 Toolbar_Novo.Enabled = False
                 ToolBar_PedirDocumentacao.Visible = False
@@ -128,7 +128,7 @@ Partial Public Class frmProcesso
                 lb_DataFimProcesso.ForeColor = Color.Black
 
                 'Processo enviado a financeira
-            Case 70
+            Case cl_Processo.sitProc.Envio_de_contracto_para_assinatura
                 Toolbar_Novo.Enabled = False
                 ToolBar_PedirDocumentacao.Visible = False
                 ToolBar_EnvioFinanceira1.Visible = True
@@ -154,7 +154,7 @@ Partial Public Class frmProcesso
                 lb_NumeroProcessoFinanceira.ForeColor = Color.Black
                 lb_DataFimProcesso.ForeColor = Color.Black
 
-            Case 80
+            Case cl_Processo.sitProc.Envio_Do_processo_a_financeira
                 ' Early settlement is offered only when the same holders in the same sector
                 ' already have financed proposals.
                 If (oProc.ExistemPropostasFinanciadas(tb_Titular_1.Text.ToString, tb_Titular_2.Text.ToString, tb_Titular_3.Text.ToString, TransformaEmInteiro(cb_Setor.SelectedValue)) > 0) Then
@@ -172,7 +172,7 @@ Partial Public Class frmProcesso
 
 
                 'Processo concluido
-            Case 90
+            Case cl_Processo.sitProc.Recepção_Do_pagamento
 
                 Toolbar_Novo.Enabled = False
                 ToolBar_PedirDocumentacao.Visible = False
@@ -184,7 +184,7 @@ Partial Public Class frmProcesso
                 TabPage_Custos.TabVisible = True
                 TabPage_Documentos.TabVisible = True
 
-            Case 100
+            Case cl_Processo.sitProc.Processo_concluido
                 gb_ProcessoResusado.Visible = False
 
                 gr_Pedidos.TableModel.ReadOnly = True
@@ -215,7 +215,7 @@ Partial Public Class frmProcesso
                 End If
 
                 'processo recusado
-            Case 110
+            Case cl_Processo.sitProc.Processo_recusado
                 Toolbar_Novo.Enabled = False
                 ToolBar_Anular1.Visible = True
                 gb_ProcessoResusado.Visible = True
@@ -225,13 +225,13 @@ Partial Public Class frmProcesso
                 TabPage_Documentos.TabVisible = False
                 TabPage_Financiamento.TabVisible = False
 
-            Case 120
+            Case cl_Processo.sitProc.Processo_anulado
                 TabPage_Custos.TabVisible = False
                 TabPage_Documentos.TabVisible = False
                 TabPage_Financiamento.TabVisible = False
 
 
-            Case 130
+            Case cl_Processo.sitProc.Desistencia_do_cliente
                 ToolBar_Anular1.Visible = True
 
 
@@ -370,7 +370,7 @@ Partial Public Class frmProcesso
 
                         ' The state only moves forward. A case at stage 40 or below becomes
                         ' conditionally approved, and a later stage keeps its state.
-                        If myEstado <= 40 Then
+                        If myEstado <= cl_Processo.sitProc.Aprovação_condicional Then
                             myEstado = cl_Processo.sitProc.Aprovação_condicional
                         End If
 
@@ -379,7 +379,7 @@ Partial Public Class frmProcesso
 
                         ' The same forward-only rule applies: stages up to 50 become approved, and
                         ' later ones are left as they are.
-                        If myEstado <= 50 Then
+                        If myEstado <= cl_Processo.sitProc.Aprovado Then
                             myEstado = cl_Processo.sitProc.Aprovado
                         End If
 
@@ -398,7 +398,7 @@ Partial Public Class frmProcesso
         Select Case iTipoAprovacao
             Case 0 'Pedido aprovado condicionalmente
 
-                If myEstado <= 40 Then
+                If myEstado <= cl_Processo.sitProc.Aprovação_condicional Then
                     myEstado = cl_Processo.sitProc.Aprovação_condicional
                 End If
 
@@ -411,7 +411,7 @@ Partial Public Class frmProcesso
 
             Case 1 'Pedido Aprovado
 
-                If myEstado <= 50 Then
+                If myEstado <= cl_Processo.sitProc.Aprovado Then
                     myEstado = cl_Processo.sitProc.Aprovado
                 End If
 
