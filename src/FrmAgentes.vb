@@ -577,7 +577,7 @@ Public Class FrmAgentes
         End If
     End Sub
 
-    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles pb_Anexar.Click
+    Private Sub pb_Anexar_Click(sender As System.Object, e As System.EventArgs) Handles pb_Anexar.Click
         If Trim(tb_Codigo.Text) <> "" Then
             Dim frm As frmArquivoDigital = New frmArquivoDigital
             frm.iNumeroSector = 0

@@ -93,7 +93,7 @@ Partial Public Class FrmProponentes
         Me.Close()
     End Sub
 
-    Private Sub ButtonAdv1_Click(sender As Object, e As EventArgs) Handles bt_codigoPostal.Click
+    Private Sub bt_codigoPostal_Click(sender As Object, e As EventArgs) Handles bt_codigoPostal.Click
 
         Dim CodigoEscolhido As String = String.Empty
         CodigoEscolhido = oLista.CodigoPostal()

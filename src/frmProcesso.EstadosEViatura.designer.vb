@@ -36,7 +36,7 @@ Partial Class frmProcesso
     Friend WithEvents tb_ValorPvp As Syncfusion.Windows.Forms.Tools.CurrencyTextBox
     Friend WithEvents lb_matricula As Windows.Forms.Label
     Friend WithEvents mtb_Matricula As Syncfusion.Windows.Forms.Tools.MaskedEditBox
-    Friend WithEvents ButtonAdv2 As Syncfusion.Windows.Forms.ButtonAdv
+    Friend WithEvents bt_Modelos As Syncfusion.Windows.Forms.ButtonAdv
     Friend WithEvents lb_modelo As Windows.Forms.Label
     Friend WithEvents tb_Modelo As Syncfusion.Windows.Forms.Tools.TextBoxExt
     Friend WithEvents bt_Marcas As Syncfusion.Windows.Forms.ButtonAdv

@@ -465,33 +465,33 @@ Partial Public Class frmProcesso
         Me.Close()
 
     End Sub
-    Private Sub ButtonAdv2_Click(sender As Object, e As EventArgs) Handles bt_Lista_Titular1.Click
+    Private Sub bt_Lista_Titular1_Click(sender As Object, e As EventArgs) Handles bt_Lista_Titular1.Click
 
         ' bt_Lista_Titular1 to 3 pass 1 to 3, and bt_Lista_Fiador1 and 2 pass 4 and 5.
         lista_preponente(1)
 
     End Sub
-    Private Sub ButtonAdv2_Click_1(sender As Object, e As EventArgs) Handles ButtonAdv2.Click
+    Private Sub bt_Modelos_Click(sender As Object, e As EventArgs) Handles bt_Modelos.Click
 
         Lista_Modelos()
 
     End Sub
-    Private Sub ButtonAdv3_Click(sender As Object, e As EventArgs) Handles bt_Lista_Titular2.Click
+    Private Sub bt_Lista_Titular2_Click(sender As Object, e As EventArgs) Handles bt_Lista_Titular2.Click
 
         lista_preponente(2)
 
     End Sub
-    Private Sub ButtonAdv4_Click(sender As Object, e As EventArgs) Handles bt_Lista_Titular3.Click
+    Private Sub bt_Lista_Titular3_Click(sender As Object, e As EventArgs) Handles bt_Lista_Titular3.Click
 
         lista_preponente(3)
 
     End Sub
-    Private Sub ButtonAdv5_Click(sender As Object, e As EventArgs) Handles bt_Lista_Fiador1.Click
+    Private Sub bt_Lista_Fiador1_Click(sender As Object, e As EventArgs) Handles bt_Lista_Fiador1.Click
 
         lista_preponente(4)
 
     End Sub
-    Private Sub ButtonAdv6_Click(sender As Object, e As EventArgs) Handles bt_Lista_Fiador2.Click
+    Private Sub bt_Lista_Fiador2_Click(sender As Object, e As EventArgs) Handles bt_Lista_Fiador2.Click
 
         lista_preponente(5)
 

@@ -49,7 +49,7 @@ Partial Class frmProcesso
         Me.tb_ValorPvp = New Syncfusion.Windows.Forms.Tools.CurrencyTextBox()
         Me.lb_matricula = New System.Windows.Forms.Label()
         Me.mtb_Matricula = New Syncfusion.Windows.Forms.Tools.MaskedEditBox()
-        Me.ButtonAdv2 = New Syncfusion.Windows.Forms.ButtonAdv()
+        Me.bt_Modelos = New Syncfusion.Windows.Forms.ButtonAdv()
         Me.lb_modelo = New System.Windows.Forms.Label()
         Me.tb_Modelo = New Syncfusion.Windows.Forms.Tools.TextBoxExt()
         Me.bt_Marcas = New Syncfusion.Windows.Forms.ButtonAdv()
@@ -623,7 +623,7 @@ Partial Class frmProcesso
         Me.tab_Viatura.Controls.Add(Me.tb_ValorPvp)
         Me.tab_Viatura.Controls.Add(Me.lb_matricula)
         Me.tab_Viatura.Controls.Add(Me.mtb_Matricula)
-        Me.tab_Viatura.Controls.Add(Me.ButtonAdv2)
+        Me.tab_Viatura.Controls.Add(Me.bt_Modelos)
         Me.tab_Viatura.Controls.Add(Me.lb_modelo)
         Me.tab_Viatura.Controls.Add(Me.tb_Modelo)
         Me.tab_Viatura.Controls.Add(Me.bt_Marcas)
@@ -796,16 +796,16 @@ Partial Class frmProcesso
         Me.mtb_Matricula.Size = New System.Drawing.Size(55, 20)
         Me.mtb_Matricula.TabIndex = 14
         '
-        'ButtonAdv2
+        'bt_Modelos
         '
-        Me.ButtonAdv2.BeforeTouchSize = New System.Drawing.Size(23, 23)
-        Me.ButtonAdv2.CausesValidation = False
-        Me.ButtonAdv2.Location = New System.Drawing.Point(435, 6)
-        Me.ButtonAdv2.Name = "ButtonAdv2"
-        Me.ButtonAdv2.Size = New System.Drawing.Size(23, 23)
-        Me.ButtonAdv2.TabIndex = 74
-        Me.ButtonAdv2.TabStop = False
-        Me.ButtonAdv2.Text = "..."
+        Me.bt_Modelos.BeforeTouchSize = New System.Drawing.Size(23, 23)
+        Me.bt_Modelos.CausesValidation = False
+        Me.bt_Modelos.Location = New System.Drawing.Point(435, 6)
+        Me.bt_Modelos.Name = "bt_Modelos"
+        Me.bt_Modelos.Size = New System.Drawing.Size(23, 23)
+        Me.bt_Modelos.TabIndex = 74
+        Me.bt_Modelos.TabStop = False
+        Me.bt_Modelos.Text = "..."
         '
         'lb_modelo
         '
