@@ -927,9 +927,6 @@ Public Class cl_DataAcess
             End Using
         Catch ex As Exception
             Log_inserir(ex.Message.ToString)
-            If IsNothing(ex.InnerException) Then
-                Return False
-            End If
             Return False
         End Try
     End Function
