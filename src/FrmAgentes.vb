@@ -34,7 +34,7 @@ Public Class FrmAgentes
         Linha = cb_meses.SelectedIndex
         valor = tb_Valor.Value.Value
         Codigo_AG = tb_Codigo.Text.ToString
-        If rsMode = rsTipo.NewRecord Then
+        If rsMode <> rsTipo.UpdateRecord Then
             MsgBox("Deve gravar primeiro a ficha, antes de definir objectivos", MsgBoxStyle.Information, "")
             Exit Sub
         End If
@@ -256,6 +256,7 @@ Public Class FrmAgentes
 
         '-----------------------------------------------------
 
+        rsMode = 0
         myQueroSair = False
     End Sub
 

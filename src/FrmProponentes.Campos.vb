@@ -139,7 +139,7 @@ Partial Public Class FrmProponentes
                     End If
                     .Item("ActivEmpresa") = tb_ActividadeEmpresa.Text.ToString
                     .Item("AntigEmpresa") = tb_AntiguidadeEmpresa.Text.ToString
-                    .Item("Vencimento") = tb_VencimentoMensal.Value
+                    .Item("Vencimento") = TransformaEmDouble(tb_VencimentoMensal.Value)
                     .Item("NomeEmpresa") = tb_NomeEmpresa.Text.ToString
                     .Item("MoradaEmpresa") = tb_MoradaEmpresa.Text.ToString
                     .Item("Telef1Empresa") = tb_TelefoneEmpresa1.Text.ToString
@@ -152,7 +152,7 @@ Partial Public Class FrmProponentes
                         .Item("DataAdmissao") = dt_DataInicioContrato.Value
                     End If
                     .Item("NIF_Empresa") = tb_NifEmpresa.Text.ToString
-                    .Item("RendNaoComprov") = tb_RendimentosNao.Value
+                    .Item("RendNaoComprov") = TransformaEmDouble(tb_RendimentosNao.Value)
                     .Item("Obs") = tb_Observacoes.Text.ToString
 
 

@@ -198,11 +198,10 @@ Partial Public Class FrmProponentes
             End If
             tb_numSegSocial.Text = TransformaEmString(myDataTable.Rows(0)("NumSegSocial").ToString)
             ' The stored number is used as a list position, not matched against Id, so it only
-            ' selects the right row while the list order matches those numbers. A blank or
-            ' non-numeric value makes Int throw, and the Catch below leaves every later field as
-            ' cleared.
-            cb_EstadoCivil.SelectedIndex = Int(myDataTable.Rows(0)("EstadoCivil").ToString)
-            cb_Habitacao.SelectedIndex = Int(myDataTable.Rows(0)("Habitacao").ToString)
+            ' selects the right row while the list order matches those numbers. A blank value
+            ' selects the first entry.
+            cb_EstadoCivil.SelectedIndex = TransformaEmInteiro(myDataTable.Rows(0)("EstadoCivil").ToString)
+            cb_Habitacao.SelectedIndex = TransformaEmInteiro(myDataTable.Rows(0)("Habitacao").ToString)
             tb_MoradaDesde.Text = myDataTable.Rows(0)("dtMorada").ToString
             tb_CodigoValidacaoIrs.Text = myDataTable.Rows(0)("CodValIRS").ToString
             tb_NumeroDependentes.Text = TransformaEmInteiro(myDataTable.Rows(0)("NDependentes").ToString)
@@ -220,10 +219,10 @@ Partial Public Class FrmProponentes
             tb_Iban.Text = myDataTable.Rows(0)("Nib").ToString
 
             ' As above, the stored value is taken as a position in the list, not as its Id.
-            cb_SituacaoProfissional.SelectedIndex = Int(myDataTable.Rows(0)("SitProfissional").ToString)
+            cb_SituacaoProfissional.SelectedIndex = TransformaEmInteiro(myDataTable.Rows(0)("SitProfissional").ToString)
             tb_Profissao.Text = myDataTable.Rows(0)("Profissao").ToString
 
-            cb_SituacaoEmpresa.SelectedIndex = Int(myDataTable.Rows(0)("SituacaoNaEmpresa").ToString)
+            cb_SituacaoEmpresa.SelectedIndex = TransformaEmInteiro(myDataTable.Rows(0)("SituacaoNaEmpresa").ToString)
             If IsDBNull(myDataTable.Rows(0)("DataAdmissao")) Then
                 'Limpa o campo 
                 dt_DataInicioContrato.IsNullDate = True

@@ -69,18 +69,19 @@ Partial Public Class frmProcesso
     Private Sub PedeDocumentos(dt As DataTable)
         Dim myDOc As String, dr As DataRow
         Dim mstrPedido As String
+        Dim myPorEnviar As New List(Of DataRow)
 
         mstrPedido = String.Empty
 
         ' A null or False flag means the document has not been requested. Each such row is added
-        ' as one paragraph and flagged True here, before the e-mail call.
+        ' as one paragraph, and flagged True only once the e-mail has been sent.
         For Each dr In dt.Rows
             If IsDBNull(dr("Pedido Enviado")) = True Then
                 mstrPedido &= "<p>" & dr("Documento") & " - " & dr("Observações") & "</p>"
-                dr("Pedido Enviado") = True
+                myPorEnviar.Add(dr)
             ElseIf dr("Pedido Enviado") = False Then
                 mstrPedido &= "<p>" & dr("Documento") & " - " & dr("Observações") & "</p>"
-                dr("Pedido Enviado") = True
+                myPorEnviar.Add(dr)
             End If
         Next
 
@@ -88,6 +89,9 @@ Partial Public Class frmProcesso
         ' The recipient is looked up from the first holder's NIF. The reference is the sector text
         ' and process number joined by "/".
         If mymail.eMail_Enviar(oProc.eMailPessoal_Get(tb_Titular_1.Text.ToString), "", desc_Titular1.Text.ToString, cb_Setor.Text.ToString & "/" & tb_numero.Text, mstrPedido, 2, "Solicitação de Documentos") Then
+            For Each dr In myPorEnviar
+                dr("Pedido Enviado") = True
+            Next
             MsgBox("eMail enviado com suceso !", vbOKOnly + vbInformation, "")
         Else
             MsgBox("Não foi possivel enviar o email!", vbOKOnly + vbCritical, "Envio de email")
@@ -321,10 +325,11 @@ Partial Public Class frmProcesso
             ' proposal is saved once more without being read (AprovarProcesso saves first).
             CarregaGrelhas()
             Custos_Carregar()
+        Else
+            ' Nothing else is written when the process row is not.
+            Return False
         End If
 
-        ' Reached whether or not Escrever succeeded. Only the check on approved requests returns
-        ' False.
         Return True
 
     End Function

@@ -91,9 +91,15 @@ Public Class ManutencaoTests
 
     <Fact>
     Public Sub Proponentes_RecusaApagarComPropostasNifInvalidoECodigoPostalDesconhecido()
-        Executa("INSERT INTO isi_entidades (NIF, Nome) VALUES (N'210000015', N'Com Proposta')")
+        Executa("INSERT INTO isi_entidades (NIF, Nome, Profissao) VALUES (N'210000015', N'Com Proposta', N'Mecânico')")
         Executa("INSERT INTO isi_processo (Sector_Id, NumeroProcesso, Nif) VALUES (1, 9101, N'210000015')")
         Dim f = Abre(Of FrmProponentes)(Function(m) m.PropornentesToolStripMenuItem)
+        Escreve(f.Tb_Codigo, "210000015", f.tb_Nome)
+        ' Its blank lists and amounts are read and saved without losing the fields after them.
+        Assert.Equal("Mecânico", Ui.Run(Function() f.tb_Profissao.Text))
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Assert.Equal("Mecânico", Programa.Valor("SELECT Profissao FROM isi_entidades WHERE NIF = N'210000015'"))
+        Assert.Equal(0, CDbl(Programa.Valor("SELECT Vencimento FROM isi_entidades WHERE NIF = N'210000015'")))
         Escreve(f.Tb_Codigo, "210000015", f.tb_Nome)
         Ui.Run(Sub() f.btAnular.PerformClick())
         Assert.Equal("Não é possivel apagar o preponente porque tem processos !", Ui.UltimaMensagem())
@@ -177,6 +183,14 @@ Public Class ManutencaoTests
         Assert.Equal(12, Ui.Run(Function() f.grid_Objectivos.Table.Records.Count))
         Ui.Run(Sub() f.cb_MostraAno.SelectedIndex = 1)
         Assert.Equal(0, Ui.Run(Function() f.grid_Objectivos.Table.Records.Count))
+        ' Saved and cleared, the form waits for a point of sale before taking objectives.
+        Ui.Run(Sub()
+                   f.BtConfirmar.PerformClick()
+                   f.tb_Valor.Text = "600"
+                   f.bt_AddObjectivos.PerformClick()
+               End Sub)
+        Assert.Equal(0, Conta("isi_objectivos WHERE Codigo = N''"))
+        Escreve(f.tb_Codigo, "A91", f.tb_Nome)
 
         ' Attachments: the digital archive of "PV" & code.
         Levanta(f.pb_Anexar, "OnClick", EventArgs.Empty)

@@ -8,8 +8,10 @@ Public Class ProcessoTests
     Private Const Fiador As String = "250000003"
     Private Shared myDados As Boolean
     Private myMain As FrmMain
+    Private ReadOnly myPasta As String
 
     Public Sub New(ByVal oPrograma As Programa)
+        myPasta = oPrograma.Pasta
         If myDados Then Exit Sub
         Executa("INSERT INTO isi_vendedor (CodVen, NomeVendedor, Inactivo, eMail) VALUES (N'V1', N'Comercial Um', 0, N'comercial@exemplo.pt')")
         Executa("INSERT INTO isi_agente (CodAgente, Nome, CodVen, Inactivo) VALUES (N'A1', N'Agente Um', N'V1', 0)")
@@ -24,6 +26,14 @@ Public Class ProcessoTests
 
     Private Shared Sub Executa(ByVal sSql As String)
         Ui.Run(Sub() Assert.True(New AcessoDados().ExecutaSql(sSql), sSql))
+    End Sub
+
+    ''' <summary>Runs SQLite's own SQL on the stand-in's database file (python3's sqlite3).</summary>
+    Private Sub ExecutaSqlite(ByVal sSql As String)
+        Using p = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-c ""import sqlite3,sys; sqlite3.connect(sys.argv[1]).executescript(sys.argv[2])"" """ & myPasta & "/gc.db"" """ & sSql & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
     End Sub
 
     ''' <summary>Processamento › Proposta, as the user opens it.</summary>
@@ -100,6 +110,14 @@ Public Class ProcessoTests
         Assert.Equal("Titular Um", Ui.Run(Function() f.desc_Titular1.Text))
         Assert.Equal("Comercial Um", Ui.Run(Function() f.desc_Comercial.Text))
         Assert.Equal("Processo aberto", Ui.Run(Function() f.lb_Estado.Text))
+        ' A process row that cannot be written is not reported as saved: the screen keeps it.
+        ExecutaSqlite("CREATE TRIGGER SemEscrita BEFORE UPDATE ON isi_processo BEGIN SELECT RAISE(ABORT, 'bloqueada'); END")
+        Try
+            Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Finally
+            ExecutaSqlite("DROP TRIGGER SemEscrita")
+        End Try
+        Assert.Equal(n.ToString, Ui.Run(Function() f.tb_numero.Text))
         Assert.True(Visivel(f.ToolBar_PedirFinanciamento))
         Assert.True(Visivel(f.ToolBar_Desistir))
         ' Anexar opens the digital archive of this proposal.
@@ -433,6 +451,17 @@ Public Class ProcessoTests
         Ui.Run(Sub() f.ToolBar_PedirDocumentacao.PerformClick())
         Assert.Same(f.TabPage_Documentos, Ui.Run(Function() f.TabControl.SelectedTab))
         NovaLinha(f.gr_Documentos, "Data Pedido", Date.Today, "Documento", "IRS", "Observações", "Último ano")
+        ' No mail server answers: the request is saved as not sent, and asked about again.
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim oGeral As New cl_Geral
+        oGeral.ini_Escrever("eMail", "Servidor", "127.0.0.1")
+        oGeral.ini_Escrever("eMail", "Porta", CType(l.LocalEndpoint, Net.IPEndPoint).Port.ToString)
+        l.Stop()
+        Ui.Run(Sub() f.BtConfirmar.PerformClick())
+        Assert.Equal("Não foi possivel enviar o email!", Ui.UltimaMensagem())
+        Assert.False(TransformaEmBoolean(Programa.Valor("SELECT EnviouPedido FROM isi_pedidosDocumentos WHERE Sector_Id = 1 AND NumeroProcesso = " & n)))
+        Le(f, n)
         ' Saving asks whether to send the requests (Yes): the first holder gets them.
         Dim sCorreio = Correio(Sub() f.BtConfirmar.PerformClick())
         Assert.Contains("Deseja envia-los agora ?", String.Join("|", Ui.Mensagens))
